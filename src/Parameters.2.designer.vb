@@ -1,0 +1,49 @@
+Partial Class Parameters
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Updatebtn As System.Windows.Forms.Button
+    Friend WithEvents FactorySettingsbtn As System.Windows.Forms.Button
+    Friend WithEvents Loadbtn As System.Windows.Forms.Button
+    Friend WithEvents Savebtn As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ConnectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersLift1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersLift2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersLift3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersLift4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SCADAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Undobtn As System.Windows.Forms.Button
+    Friend WithEvents TabControl_Parameters As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_Door As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Drive As System.Windows.Forms.TabPage
+    Friend WithEvents DGV_1 As System.Windows.Forms.DataGridView
+    Friend WithEvents TabPage_Site As System.Windows.Forms.TabPage
+    Friend WithEvents DGV_2 As System.Windows.Forms.DataGridView
+    Friend WithEvents TabPage_General As System.Windows.Forms.TabPage
+    Friend WithEvents DGV_3 As System.Windows.Forms.DataGridView
+    Friend WithEvents DGV_4 As System.Windows.Forms.DataGridView
+    Friend WithEvents TabPage_Connection As System.Windows.Forms.TabPage
+    Friend WithEvents DGV_5 As System.Windows.Forms.DataGridView
+    Friend WithEvents DGV_DAP As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabPage_DAP As System.Windows.Forms.TabPage
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents myBoardAddress As System.Windows.Forms.GroupBox
+    Friend WithEvents ConnectionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LiftsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersLift1ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersLift2ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersLift3ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersLift4ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DGV_0 As System.Windows.Forms.DataGridView
+End Class

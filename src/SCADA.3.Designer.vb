@@ -1,0 +1,55 @@
+Partial Class SCADA
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ReservationButton3 As System.Windows.Forms.Label
+    Friend WithEvents C3Call24 As System.Windows.Forms.Label
+    Friend WithEvents C3Call25 As System.Windows.Forms.Label
+    Friend WithEvents C3Call26 As System.Windows.Forms.Label
+    Friend WithEvents C3Call27 As System.Windows.Forms.Label
+    Friend WithEvents C3Call28 As System.Windows.Forms.Label
+    Friend WithEvents C3Call29 As System.Windows.Forms.Label
+    Friend WithEvents C3Call30 As System.Windows.Forms.Label
+    Friend WithEvents C3Call31 As System.Windows.Forms.Label
+    Friend WithEvents C3Call16 As System.Windows.Forms.Label
+    Friend WithEvents C3Call17 As System.Windows.Forms.Label
+    Friend WithEvents C3Call18 As System.Windows.Forms.Label
+    Friend WithEvents C3Call19 As System.Windows.Forms.Label
+    Friend WithEvents C3Call20 As System.Windows.Forms.Label
+    Friend WithEvents C3Call21 As System.Windows.Forms.Label
+    Friend WithEvents C3Call22 As System.Windows.Forms.Label
+    Friend WithEvents C3Call23 As System.Windows.Forms.Label
+    Friend WithEvents C3Call8 As System.Windows.Forms.Label
+    Friend WithEvents C3Call9 As System.Windows.Forms.Label
+    Friend WithEvents C3Call10 As System.Windows.Forms.Label
+    Friend WithEvents C3Call11 As System.Windows.Forms.Label
+    Friend WithEvents C3Call12 As System.Windows.Forms.Label
+    Friend WithEvents C3Call13 As System.Windows.Forms.Label
+    Friend WithEvents C3Call14 As System.Windows.Forms.Label
+    Friend WithEvents C3Call15 As System.Windows.Forms.Label
+    Friend WithEvents C3Call0 As System.Windows.Forms.Label
+    Friend WithEvents C3Call1 As System.Windows.Forms.Label
+    Friend WithEvents C3Call2 As System.Windows.Forms.Label
+    Friend WithEvents C3Call3 As System.Windows.Forms.Label
+    Friend WithEvents C3Call4 As System.Windows.Forms.Label
+    Friend WithEvents C3Call5 As System.Windows.Forms.Label
+    Friend WithEvents C3Call6 As System.Windows.Forms.Label
+    Friend WithEvents C3Call7 As System.Windows.Forms.Label
+    Friend WithEvents StatusLift3 As System.Windows.Forms.Label
+    Friend WithEvents OOSButton3 As System.Windows.Forms.Label
+    Friend WithEvents DoorType3 As System.Windows.Forms.Label
+    Friend WithEvents DoorReservation2 As System.Windows.Forms.Label
+    Friend WithEvents Cam2 As System.Windows.Forms.Label
+    Friend WithEvents Position2 As System.Windows.Forms.Label
+    Friend WithEvents Speed2 As System.Windows.Forms.Label
+    Friend WithEvents StatusDoor2 As System.Windows.Forms.Label
+    Friend WithEvents LampLift2 As System.Windows.Forms.Label
+    Friend WithEvents PanelCar2 As System.Windows.Forms.Panel
+    Friend WithEvents Homing2 As System.Windows.Forms.Label
+    Friend WithEvents ReservationButton2 As System.Windows.Forms.Label
+    Friend WithEvents C2Call24 As System.Windows.Forms.Label
+    Friend WithEvents C2Call25 As System.Windows.Forms.Label
+    Friend WithEvents C2Call26 As System.Windows.Forms.Label
+    Friend WithEvents C2Call27 As System.Windows.Forms.Label
+    Friend WithEvents C2Call28 As System.Windows.Forms.Label
+    Friend WithEvents C2Call29 As System.Windows.Forms.Label
+End Class

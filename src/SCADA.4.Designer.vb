@@ -1,0 +1,56 @@
+Partial Class SCADA
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents C2Call30 As System.Windows.Forms.Label
+    Friend WithEvents C2Call31 As System.Windows.Forms.Label
+    Friend WithEvents C2Call16 As System.Windows.Forms.Label
+    Friend WithEvents C2Call17 As System.Windows.Forms.Label
+    Friend WithEvents C2Call18 As System.Windows.Forms.Label
+    Friend WithEvents C2Call19 As System.Windows.Forms.Label
+    Friend WithEvents C2Call20 As System.Windows.Forms.Label
+    Friend WithEvents C2Call21 As System.Windows.Forms.Label
+    Friend WithEvents C2Call22 As System.Windows.Forms.Label
+    Friend WithEvents C2Call23 As System.Windows.Forms.Label
+    Friend WithEvents C2Call8 As System.Windows.Forms.Label
+    Friend WithEvents C2Call9 As System.Windows.Forms.Label
+    Friend WithEvents C2Call10 As System.Windows.Forms.Label
+    Friend WithEvents C2Call11 As System.Windows.Forms.Label
+    Friend WithEvents C2Call12 As System.Windows.Forms.Label
+    Friend WithEvents C2Call13 As System.Windows.Forms.Label
+    Friend WithEvents C2Call14 As System.Windows.Forms.Label
+    Friend WithEvents C2Call15 As System.Windows.Forms.Label
+    Friend WithEvents C2Call0 As System.Windows.Forms.Label
+    Friend WithEvents C2Call1 As System.Windows.Forms.Label
+    Friend WithEvents C2Call2 As System.Windows.Forms.Label
+    Friend WithEvents C2Call3 As System.Windows.Forms.Label
+    Friend WithEvents C2Call4 As System.Windows.Forms.Label
+    Friend WithEvents C2Call5 As System.Windows.Forms.Label
+    Friend WithEvents C2Call6 As System.Windows.Forms.Label
+    Friend WithEvents C2Call7 As System.Windows.Forms.Label
+    Friend WithEvents StatusLift2 As System.Windows.Forms.Label
+    Friend WithEvents OOSButton2 As System.Windows.Forms.Label
+    Friend WithEvents DoorType2 As System.Windows.Forms.Label
+    Friend WithEvents DoorReservation1 As System.Windows.Forms.Label
+    Friend WithEvents Cam1 As System.Windows.Forms.Label
+    Friend WithEvents LampLift1 As System.Windows.Forms.Label
+    Friend WithEvents Position1 As System.Windows.Forms.Label
+    Friend WithEvents Speed1 As System.Windows.Forms.Label
+    Friend WithEvents StatusDoor1 As System.Windows.Forms.Label
+    Friend WithEvents PanelCar1 As System.Windows.Forms.Panel
+    Friend WithEvents ReservationButton1 As System.Windows.Forms.Label
+    Friend WithEvents C1Call24 As System.Windows.Forms.Label
+    Friend WithEvents C1Call25 As System.Windows.Forms.Label
+    Friend WithEvents C1Call26 As System.Windows.Forms.Label
+    Friend WithEvents C1Call27 As System.Windows.Forms.Label
+    Friend WithEvents C1Call28 As System.Windows.Forms.Label
+    Friend WithEvents C1Call29 As System.Windows.Forms.Label
+    Friend WithEvents C1Call30 As System.Windows.Forms.Label
+    Friend WithEvents C1Call31 As System.Windows.Forms.Label
+    Friend WithEvents C1Call16 As System.Windows.Forms.Label
+    Friend WithEvents C1Call17 As System.Windows.Forms.Label
+    Friend WithEvents C1Call18 As System.Windows.Forms.Label
+    Friend WithEvents C1Call19 As System.Windows.Forms.Label
+    Friend WithEvents C1Call20 As System.Windows.Forms.Label
+    Friend WithEvents C1Call21 As System.Windows.Forms.Label
+    Friend WithEvents C1Call22 As System.Windows.Forms.Label
+End Class

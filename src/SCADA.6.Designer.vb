@@ -1,0 +1,60 @@
+Partial Class SCADA
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents H2Call20 As System.Windows.Forms.Label
+    Friend WithEvents H2Call21 As System.Windows.Forms.Label
+    Friend WithEvents H2Call22 As System.Windows.Forms.Label
+    Friend WithEvents H2Call23 As System.Windows.Forms.Label
+    Friend WithEvents H2Call24 As System.Windows.Forms.Label
+    Friend WithEvents H2Call25 As System.Windows.Forms.Label
+    Friend WithEvents H2Call26 As System.Windows.Forms.Label
+    Friend WithEvents H2Call27 As System.Windows.Forms.Label
+    Friend WithEvents H2Call28 As System.Windows.Forms.Label
+    Friend WithEvents H2Call29 As System.Windows.Forms.Label
+    Friend WithEvents H2Call30 As System.Windows.Forms.Label
+    Friend WithEvents LiftsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UC_ElevatorViewBS2 As ObmeTec.UC_ElevatorViewBS
+    Friend WithEvents UC_ElevatorViewBS1 As ObmeTec.UC_ElevatorViewBS
+    Friend WithEvents UC_ElevatorViewBS4 As ObmeTec.UC_ElevatorViewBS
+    Friend WithEvents UC_ElevatorViewBS3 As ObmeTec.UC_ElevatorViewBS
+    Friend WithEvents ZoomOut As System.Windows.Forms.GroupBox
+    Friend WithEvents MyGroupBox4 As ObmeTec.myGroupBox
+    Friend WithEvents MyGroupBox3 As ObmeTec.myGroupBox
+    Friend WithEvents MyGroupBox2 As ObmeTec.myGroupBox
+    Friend WithEvents MyGroupBox1 As ObmeTec.myGroupBox
+    Friend WithEvents H1Call1 As System.Windows.Forms.Label
+    Friend WithEvents H1Call2 As System.Windows.Forms.Label
+    Friend WithEvents H1Call3 As System.Windows.Forms.Label
+    Friend WithEvents H1Call4 As System.Windows.Forms.Label
+    Friend WithEvents H1Call5 As System.Windows.Forms.Label
+    Friend WithEvents H1Call6 As System.Windows.Forms.Label
+    Friend WithEvents H1Call7 As System.Windows.Forms.Label
+    Friend WithEvents H1Call8 As System.Windows.Forms.Label
+    Friend WithEvents H1Call9 As System.Windows.Forms.Label
+    Friend WithEvents H1Call10 As System.Windows.Forms.Label
+    Friend WithEvents H1Call11 As System.Windows.Forms.Label
+    Friend WithEvents H1Call12 As System.Windows.Forms.Label
+    Friend WithEvents H1Call13 As System.Windows.Forms.Label
+    Friend WithEvents H1Call14 As System.Windows.Forms.Label
+    Friend WithEvents H1Call15 As System.Windows.Forms.Label
+    Friend WithEvents H1Call16 As System.Windows.Forms.Label
+    Friend WithEvents H1Call17 As System.Windows.Forms.Label
+    Friend WithEvents H1Call18 As System.Windows.Forms.Label
+    Friend WithEvents H1Call19 As System.Windows.Forms.Label
+    Friend WithEvents H1Call20 As System.Windows.Forms.Label
+    Friend WithEvents H1Call21 As System.Windows.Forms.Label
+    Friend WithEvents H1Call22 As System.Windows.Forms.Label
+    Friend WithEvents H1Call23 As System.Windows.Forms.Label
+    Friend WithEvents H1Call24 As System.Windows.Forms.Label
+    Friend WithEvents H1Call25 As System.Windows.Forms.Label
+    Friend WithEvents H1Call26 As System.Windows.Forms.Label
+    Friend WithEvents H1Call27 As System.Windows.Forms.Label
+    Friend WithEvents H1Call28 As System.Windows.Forms.Label
+    Friend WithEvents H1Call29 As System.Windows.Forms.Label
+    Friend WithEvents H1Call30 As System.Windows.Forms.Label
+    Friend WithEvents H1Call31 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ConnectionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LiftsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+
+End Class
