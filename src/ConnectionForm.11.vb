@@ -5,9 +5,6 @@ Imports System.Runtime.CompilerServices
 Partial Public Class ConnectionForm
     Inherits System.Windows.Forms.Form
 
-    <DllImport("user32", CharSet:=CharSet.Ansi, SetLastError:=True, ExactSpelling:=True)> _
-       Private Shared Sub keybd_event(ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Byte, ByVal dwExtraInfo As Byte)
-    End Sub
 
     Sub ShowAutomaticMsgBox(ByVal message As String, ByVal style As MsgBoxStyle, ByVal title As String)
         'abort other msgbox

@@ -18,11 +18,9 @@ Partial Public Class ConnectionForm
     Private Const LineModemInitialisingString As String = "ATE0L0M2N0Q0V0X4&C1&D0+IPR=9600;+IFC=0,0"
 
 
-    Public Const HUBCode As Integer = &H66
 
 
 
-    Public Const HUB_PCReqBroadcastSUBFC As Integer = 44
 
     Public Const lengthBuffParam As Integer = 1007
 

@@ -100,7 +100,6 @@ Partial Public Class ConnectionForm
 
     ' ----- Length of the frame sent to the HUB -----
 
-    Public Const NbreOfPossibleFaults As Integer = &H1C 'Number of possible faults (check in Firmware)
 
 #Region "------- CRC generation. Lookup table and bytes initialization --------"
 

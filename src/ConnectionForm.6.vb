@@ -6,8 +6,6 @@ Partial Public Class ConnectionForm
 
 #Region "Fields"
 
-    Public Const HUBCode As Integer = 102
-    Public Const Ack_setConnParamSubFC As Integer = 39
 
 #End Region
 

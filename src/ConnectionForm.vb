@@ -318,9 +318,6 @@ Partial Public Class ConnectionForm
     ''' </summary>
     Const OnLineCommandMode As String = "+++"
     Const CarriageReturn As Integer = 13
-    Const Nocarrier = &H33
-    Const ErrorReply = &H34
-    Const NoDialTone = &H36
     Const BusyTone = &H37
 
     Dim modemStatus As Integer
@@ -335,35 +332,19 @@ Partial Public Class ConnectionForm
 
     '********************************************************************
     '************** Constants used for communication with HUB ***********
-    Public Const HUBCode = 102
 
     Public FC As Byte 'Function Code
 
-    Public Const HUB_PCReqInfoSUBFC = 31
-    Public Const HUB_PCReqInfoSUBFC_v3_3 = 40
-    Public Const HUB_NormalDataSUBFC = 32
-    Public Const HUB_RegisterCallsSUBFC = 33
-    Public Const HUB_EraseFaultsSUBFC = 34
-    Public Const HUB_HomingReqSUBFC = 35
-    Public Const HUB_ViewFaultsSUBFC = 36
-    Public Const HUB_ReqToSetParamSUBFC = 37
     Public Const HUB_NotifyParamSetSUBFC = 99
     Public Const HUB_PollParamSetSUBFC = 99
     Public Const HUB_AckPollParamSetSUBFC = 99
     Public Const HUB_AckNotifyParamSetSUBFC = 99
-    Public Const HUB_CommErrSUBFC = 43
-    Public Const HUB_CRCErrSUBFC = 45
-    Public Const HUB_ReqToSetConnParamSUBFC = 38
     Public Const HUB_ResetSUBFC = 55
-    Public Const Ack_setConnParamSubFC = 39
-    Public Const Ack_USBIdleSubFC = 47
-    Public Const Ack_HUBIdle = 30
 
     Public SubFC(3) As Byte
     Public Const PCReqBroadcastBytes = 6
     Public Const PCReqBroadcastBytesReceived = 7
     Public Const HUB_PCReqInfoBytes = 7
-    Public Const HUB_NormalDataBytesReceived = 41
     Public Const HUB_NormalDataBytes = 8
     Public Const HUB_EraseFaultsBytes = 8
     Public Const HUB_ViewFaultsBytes = 9

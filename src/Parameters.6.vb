@@ -9,7 +9,7 @@ Partial Public Class Parameters
         'Load the buffer parameters into the DGV Table
         Dim indexWMulFact As UInt32 = 16777216
         Dim i As Object
-        Dim j As UInt32
+        Dim j As Integer
         Dim companyName As String = ""
         Dim phoneNbr As String = ""
         Dim offsetvalue As Decimal

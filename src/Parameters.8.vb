@@ -6,7 +6,6 @@ Partial Public Class Parameters
 
 
 #Region "      GLOBAL VARIABLES"
-    Public Const cam_close_delay_byte As Int32 = 20
 
 
 

@@ -45,7 +45,6 @@ Partial Public Class Parameters
     Public Const light_inverted = 16
     Public Const releveling_feature = 17
     Public Const contact_start_byte = 21
-    Public Const [extension] = 35
     Public Const HomingSpd_Config = 38
     Public Const UpdateCounterFeature = 65
 
