@@ -23,8 +23,8 @@ Partial Public Class ConnectionForm
             End If
         Next
         If ftmp = 0 Then
-            SCADA.ParametersToolStripMenuItem1.Enabled = True
-            SCADA.ViewFaultsToolStripMenuItem1.Enabled = True
+            SCADA.ParametersToolStripMenuItem.Enabled = True
+            SCADA.ViewFaultsToolStripMenuItem.Enabled = True
             For j As Integer = 0 To 7
                 RegisteredHallCalls(j) = 0
             Next

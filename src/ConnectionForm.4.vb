@@ -218,7 +218,7 @@ Partial Public Class ConnectionForm
                 initByteIndex = 0
                 ' The initialising string is tracked by position from initByteIndex 0 up to its
                 ' full length.
-                nbreOfInitBytes = LineModemInitialisingString.Length
+                nbreOfInitBytes = InitialisingString.Length
                 'We set the threshold at 1 because the first two bytes received will be discarded
                 Serial_Port.ReceivedBytesThreshold = 1
                 modemStatus = 1

@@ -241,7 +241,7 @@ Partial Public Class ConnectionForm
                 WriteToStatus("Not Connected")
                 Refresh()
                 istempMessage = False
-                LiftsToolStripMenuItem.Enabled = False
+                LiftsToolStripMenuItem3.Enabled = False
                 COMModem_Line_GSM.Enabled = False
                 ' Port scanning resumes only once disconnected.
                 FindPorts.Enabled = True
@@ -575,8 +575,8 @@ Partial Public Class ConnectionForm
     End Sub
 
     Sub DisabledControlsWhenRegistringCalls()
-        SCADA.ParametersToolStripMenuItem1.Enabled = False
-        SCADA.ViewFaultsToolStripMenuItem1.Enabled = False
+        SCADA.ParametersToolStripMenuItem.Enabled = False
+        SCADA.ViewFaultsToolStripMenuItem.Enabled = False
         For i As Integer = 0 To 3
             ' Homing is disabled only for lifts that are registering calls; other lifts are left
             ' as they are.

@@ -251,6 +251,102 @@ Partial Public Class Parameters
         Updatebtn.PerformClick()
     End Sub
 
+    Private Sub Updatebtn_Click(sender As Object, e As EventArgs) Handles Updatebtn.Click
+        Dim liftIndex As Integer = ConnectionForm.liftNo - 1
+        Dim paramIndexes As New List(Of Integer)
+        Dim connParamIndexes As New List(Of Integer)
+        With ConnectionForm
+            If .liftPresenceArray(liftIndex) = 0 Then Exit Sub
+            ' Only the bytes that differ from the lift's stored values are sent: those below
+            ' EthSettingsOffset as parameters, the Ethernet and HUB settings with their own request.
+            For i = 0 To 1006
+                If .buffParam(liftIndex, i) <> .AllParamAllLifts(liftIndex, i) Then
+                    If i < ConnectionForm.EthSettingsOffset Then paramIndexes.Add(i) Else connParamIndexes.Add(i)
+                End If
+            Next
+            If paramIndexes.Count > 0 Then
+                ' Div counts the packages of DelayForReqInfo parameters including a partial last
+                ' one, and Mod is the size of that partial package (0 when the last one is full).
+                .indexesOfParamToSet = paramIndexes.ToArray()
+                .nbreOfParamToSetDiv = (paramIndexes.Count + ConnectionForm.DelayForReqInfo - 1) \ ConnectionForm.DelayForReqInfo
+                .nbreOfParamToSetMod = paramIndexes.Count Mod ConnectionForm.DelayForReqInfo
+                .paramToSetPackageNo = 0
+                .UpdateParam(liftIndex) = True
+            End If
+            If connParamIndexes.Count > 0 Then
+                .indexesOfConnParamToSet = connParamIndexes.ToArray()
+                .nbreOfConnParamToSet = connParamIndexes.Count
+                .SubFC(0) = ConnectionForm.HUB_ReqToSetConnParamSUBFC
+            End If
+            ' The acknowledgement code enables the menu again.
+            If paramIndexes.Count + connParamIndexes.Count > 0 Then MenuStrip1.Enabled = False
+        End With
+    End Sub
+
+    Private Sub Undobtn_Click(sender As Object, e As EventArgs) Handles Undobtn.Click
+        ' Same refresh as the form's Load, from the lift's stored values. A board address change
+        ' that was not sent is dropped with the rest.
+        ConnectionForm.boardAddressChanged = False
+        ApplyParametersTobuffParam(ConnectionForm.liftNo - 1)
+        BuffParamToDGVParam()
+        UpdateParamAffectingVisibility()
+        ParametersVisibility()
+        ColorDataGridView(DGV_0, 12)
+        ColorDataGridView(DGV_1, 14)
+        ColorDataGridView(DGV_2, 14)
+        ColorDataGridView(DGV_3, 21)
+        ColorDataGridView(DGV_4, 14)
+        ColorDataGridView(DGV_5, 7)
+        ColorDataGridView(DGV_FloorPos, perm_closing)
+        ColorDataGridView(DGV_DAP, perm_closing)
+        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Or ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 2 Then
+            MakeSomeNotAccessible()
+            ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0
+        Else
+            MakeThemAccessible()
+        End If
+    End Sub
+
+    Private Sub FactorySettingsbtn_MouseEnter(sender As Object, e As EventArgs) Handles FactorySettingsbtn.MouseEnter
+        FactorySettingsbtn.ForeColor = Color.Crimson
+    End Sub
+
+    Private Sub FactorySettingsbtn_MouseLeave(sender As Object, e As EventArgs) Handles FactorySettingsbtn.MouseLeave
+        FactorySettingsbtn.ForeColor = Color.Black
+    End Sub
+
+    Private Sub Loadbtn_MouseEnter(sender As Object, e As EventArgs) Handles Loadbtn.MouseEnter
+        Loadbtn.ForeColor = Color.Crimson
+    End Sub
+
+    Private Sub Loadbtn_MouseLeave(sender As Object, e As EventArgs) Handles Loadbtn.MouseLeave
+        Loadbtn.ForeColor = Color.Black
+    End Sub
+
+    Private Sub Savebtn_MouseEnter(sender As Object, e As EventArgs) Handles Savebtn.MouseEnter
+        Savebtn.ForeColor = Color.Crimson
+    End Sub
+
+    Private Sub Savebtn_MouseLeave(sender As Object, e As EventArgs) Handles Savebtn.MouseLeave
+        Savebtn.ForeColor = Color.Black
+    End Sub
+
+    Private Sub Undobtn_MouseEnter(sender As Object, e As EventArgs) Handles Undobtn.MouseEnter
+        Undobtn.ForeColor = Color.Crimson
+    End Sub
+
+    Private Sub Undobtn_MouseLeave(sender As Object, e As EventArgs) Handles Undobtn.MouseLeave
+        Undobtn.ForeColor = Color.Black
+    End Sub
+
+    Private Sub Updatebtn_MouseEnter(sender As Object, e As EventArgs) Handles Updatebtn.MouseEnter
+        Updatebtn.ForeColor = Color.Crimson
+    End Sub
+
+    Private Sub Updatebtn_MouseLeave(sender As Object, e As EventArgs) Handles Updatebtn.MouseLeave
+        Updatebtn.ForeColor = Color.Black
+    End Sub
+
     Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         Dim FileContentToSave() As Byte
         Dim FileName As String = SaveFileDialog1.FileName

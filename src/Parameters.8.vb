@@ -291,7 +291,7 @@ Partial Public Class Parameters
         e.CellStyle.BackColor = Color.LightSkyBlue
     End Sub
 
-    Private Sub DGV_0_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGV_0_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV_0.CellLeave
         canSelectFirstCell = True
     End Sub
 
