@@ -271,7 +271,7 @@ Partial Public Class Parameters
         Select Case DGV_0.CurrentCell.RowIndex
             Case iDoorType, iDZ, iPreOpening
 
-                combo0 = DirectCast(e.Control, ComboBox)
+                combo0 = TryCast(e.Control, ComboBox)
                 If combo0 IsNot Nothing Then
                     RemoveHandler combo0.SelectedIndexChanged, AddressOf ComboBox0_SelectedIndexChanged
                     AddHandler combo0.SelectedIndexChanged, AddressOf ComboBox0_SelectedIndexChanged
@@ -315,7 +315,7 @@ Partial Public Class Parameters
     Private Sub DGV_1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DGV_1.EditingControlShowing
         Select Case DGV_1.CurrentCell.RowIndex
             Case iDrive, iEncoder, iSpare1, iSpare2, iSpare3, iSpare4
-                combo1 = DirectCast(e.Control, ComboBox)
+                combo1 = TryCast(e.Control, ComboBox)
                 If combo1 IsNot Nothing Then
                     RemoveHandler combo1.SelectedIndexChanged, AddressOf ComboBox1_SelectedIndexChanged
                     AddHandler combo1.SelectedIndexChanged, AddressOf ComboBox1_SelectedIndexChanged
@@ -337,7 +337,7 @@ Partial Public Class Parameters
     Private Sub DGV_2_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DGV_2.EditingControlShowing
         Select Case DGV_2.CurrentCell.RowIndex
             Case iCollective, iMode
-                combo2 = DirectCast(e.Control, ComboBox)
+                combo2 = TryCast(e.Control, ComboBox)
                 If combo2 IsNot Nothing Then
                     RemoveHandler combo2.SelectedIndexChanged, AddressOf ComboBox2_SelectedIndexChanged
                     AddHandler combo2.SelectedIndexChanged, AddressOf ComboBox2_SelectedIndexChanged
@@ -411,7 +411,7 @@ Partial Public Class Parameters
                     AddHandler combo3.TextChanged, AddressOf ComboBox3_TextChanged
                 End If
             Case iMainLanding + 1, iClientPass, iUserPass
-                textbo3 = DirectCast(e.Control, TextBox)
+                textbo3 = TryCast(e.Control, TextBox)
                 If textbo3 IsNot Nothing Then
                     RemoveHandler textbo3.TextChanged, AddressOf TextBox3_TextChanged
                     AddHandler textbo3.TextChanged, AddressOf TextBox3_TextChanged
@@ -431,7 +431,7 @@ Partial Public Class Parameters
                     AddHandler textbo3.TextChanged, AddressOf TextBox3_TextChanged
                 End If
             Case iRTCDevice
-                combo3 = DirectCast(e.Control, ComboBox)
+                combo3 = TryCast(e.Control, ComboBox)
                 If combo3 IsNot Nothing Then
                     RemoveHandler combo3.SelectedIndexChanged, AddressOf ComboBox3_SelectedIndexChanged
                     AddHandler combo3.SelectedIndexChanged, AddressOf ComboBox3_SelectedIndexChanged

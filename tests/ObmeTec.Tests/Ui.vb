@@ -13,7 +13,7 @@ Module Ui
         If main Is Nothing Then
             Dim ready As New ManualResetEvent(False)
             uiThread = New Thread(Sub()
-                                      main = Global.ObmeTec.My.MyProject.Forms.ConnectionForm
+                                      main = My.MyProject.Forms.ConnectionForm
                                       main.Show()
                                       ready.Set()
                                       Application.Run(main)

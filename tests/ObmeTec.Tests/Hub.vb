@@ -1,0 +1,81 @@
+Imports System.Diagnostics
+Imports System.Threading
+
+''' <summary>
+''' The HUB stand-in (stubs/HubStandIn) on loopback, and the steps a user takes to reach it.
+''' </summary>
+Module Hub
+    Private proc As Process
+    Private lifts As Integer
+    Private ReadOnly log As New List(Of String)
+
+    ''' <summary>Starts the stand-in with n lifts unless it already runs with n.</summary>
+    Public Sub Start(ByVal n As Integer)
+        If proc IsNot Nothing AndAlso Not proc.HasExited AndAlso lifts = n Then Return
+        [Stop]()
+        Dim ready As New ManualResetEvent(False)
+        Dim info As New ProcessStartInfo("mono", "HubStandIn.exe --lifts " & n) With {
+            .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory,
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        proc = Process.Start(info)
+        AddHandler proc.OutputDataReceived, Sub(s, e)
+                                                SyncLock log
+                                                    log.Add(e.Data)
+                                                End SyncLock
+                                                ready.Set()
+                                            End Sub
+        proc.BeginOutputReadLine()
+        Assert.True(ready.WaitOne(20000), "HUB stand-in did not start")
+        lifts = n
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() [Stop]()
+    End Sub
+
+    Public Sub [Stop]()
+        If proc IsNot Nothing AndAlso Not proc.HasExited Then proc.Kill() : proc.WaitForExit()
+        proc = Nothing
+    End Sub
+
+    ''' <summary>True once the stand-in has logged a line holding text.</summary>
+    Public Function Logged(ByVal text As String) As Boolean
+        SyncLock log
+            Return log.Any(Function(l) l IsNot Nothing AndAlso l.Contains(text))
+        End SyncLock
+    End Function
+
+    Public Function Forms() As My.MyProject.MyForms
+        Return My.MyProject.Forms
+    End Function
+
+    ''' <summary>Ethernet, 127.0.0.1 in the HUB ID box, Connect; returns when Login shows.</summary>
+    Public Sub Connect(ByVal n As Integer)
+        Start(n)
+        Disconnect()
+        Ui.Run(Sub()
+                   Dim f = Ui.Form()
+                   f.btnEthernetCheck.Checked = True
+                   f.Combo_IDs.Text = "127.0.0.1"
+                   f.btnConnect.PerformClick()
+               End Sub)
+        Assert.True(Ui.WaitFor(Function() Forms().Login.Visible, 40), "no Login after Connect")
+    End Sub
+
+    ''' <summary>Types the password into Login and presses OK (a wrong one opens a message box).</summary>
+    Public Sub Login(ByVal password As String)
+        Ui.Post(Sub()
+                    Forms().Login.PasswordText.Text = password
+                    Forms().Login.OKbtn.PerformClick()
+                End Sub)
+    End Sub
+
+    ''' <summary>Connects and logs in with the user password: SCADA shows.</summary>
+    Public Sub ConnectToScada(ByVal n As Integer)
+        Connect(n)
+        Login("111222")
+        Assert.True(Ui.WaitFor(Function() Forms().SCADA.Visible), "no SCADA after Login")
+    End Sub
+
+    ''' <summary>The program's own Disconnect: back to the connection screen, other windows closed.</summary>
+    Public Sub Disconnect()
+        Ui.Run(Sub() Ui.Form().Disconnect())
+    End Sub
+End Module
