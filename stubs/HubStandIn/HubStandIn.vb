@@ -245,7 +245,7 @@ Module HubStandIn
         d(21) = 0                                        ' no active fault
         If lf.Moving Then d(22) = 1000 >> 8 : d(23) = 1000 And 255   ' speed mm/s
         PutU32(d, 24, CUInt(lf.Floor * 3000))            ' position mm, 3 m per floor
-        PutU32(d, 28, lf.Trips)
+        PutU32(d, 30, lf.Trips)                          ' trip counter in frame bytes 34-37, where the program reads it
         d(34) = CByte(Floors - 1)
         Return Frame(a, code, d)
     End Function

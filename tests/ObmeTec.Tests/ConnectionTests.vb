@@ -6,10 +6,10 @@ Public Class ConnectionTests
         Dim result = Ui.Run(Function() New Object() {Ui.Form().liftPresenceArray.ToArray(), Ui.Form().ArrayOfPasswords(0), Ui.Form().ArrayOfPasswords(1), Ui.Form().ArrayOfPasswords(3)})
         Hub.Disconnect()
         Assert.Equal(New Byte() {1, 1, 0, 0}, CType(result(0), Byte()))
-        ' LiftData.txt: user 111222 (offsets 77-80), client 333444 (offsets 73-76).
-        Assert.Equal("111222", result(1))
-        Assert.Equal("333444", result(2))
-        Assert.Equal("333444", result(3))
+        ' LiftData.txt: client 333444 at offsets 77-80, user 111222 at offsets 73-76, for each lift.
+        Assert.Equal("333444", result(1))
+        Assert.Equal("111222", result(2))
+        Assert.Equal("111222", result(3))
     End Sub
 
     <Fact>
