@@ -61,4 +61,17 @@ Public Class ConnectionTests
                             End Function)
         Assert.Equal(New String() {"1", "2", "0"}, counts)
     End Sub
+    <Fact>
+    Public Sub LiftsMenuAsksForLoginUntilLoggedInThenOpensScadaDirectly()
+        Hub.Connect(1)
+        Ui.Run(Sub() Hub.Forms().Login.Cancelbtn.PerformClick())
+        Ui.Run(Sub() Ui.Form().LiftsToolStripMenuItem3.PerformClick())
+        Assert.True(Ui.Run(Function() Hub.Forms().Login.Visible And Not Hub.Forms().SCADA.Visible))
+        Hub.Login("111222")
+        Assert.True(Ui.WaitFor(Function() Hub.Forms().SCADA.Visible))
+        Ui.Run(Sub() Hub.Forms().SCADA.ConnectionToolStripMenuItem.PerformClick())
+        Ui.Run(Sub() Ui.Form().LiftsToolStripMenuItem3.PerformClick())
+        Assert.True(Ui.Run(Function() Hub.Forms().SCADA.Visible And Not Ui.Form().Visible And Not Hub.Forms().Login.Visible))
+        Hub.Disconnect()
+    End Sub
 End Class
