@@ -86,6 +86,8 @@ Public Class CalendarEditingControl
     End Function
 
     Public Sub PrepareEditingControlForEdit(ByVal selectAll As Boolean) Implements IDataGridViewEditingControl.PrepareEditingControlForEdit
+        ' Mono's grid keeps the focus and acts on the arrow keys it passes on as well: the editor takes it.
+        Focus()
     End Sub
 
     Public ReadOnly Property RepositionEditingControlOnValueChange() As Boolean Implements IDataGridViewEditingControl.RepositionEditingControlOnValueChange

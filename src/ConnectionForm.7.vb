@@ -277,7 +277,7 @@ Partial Public Class ConnectionForm
                                             SCADA.MenuStrip1.Enabled = True
                                             Parameters.Hide()
                                             nowInParamForm = False
-                                        ElseIf Not nowInParamForm Then
+                                        ElseIf Not nowInParamForm And Not isRepetetiveReqInfo(LiftN) Then
                                             If securityLevel = 0 Then
                                                 currentForm = 1
                                                 Login.Show()

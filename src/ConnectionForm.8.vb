@@ -623,7 +623,7 @@ Partial Public Class ConnectionForm
             help_trip = DoorStatus(LiftN).Text
             If help_trip.Contains("/RSV") Then 'if not reserved
                 If (NormalDataFrame(LiftN, 24) And &H80) = 0 Then
-                    DoorStatus(LiftN).Text.Remove(DoorStatus(LiftN).Text.IndexOf("/") - 1, 5)
+                    DoorStatus(LiftN).Text = DoorStatus(LiftN).Text.Remove(DoorStatus(LiftN).Text.IndexOf("/") - 1, 5)
                 End If
             Else 'if reserved
                 ' For states 0 to 7 the door text was just rewritten, so " /RSV" is appended to

@@ -108,6 +108,9 @@ Public Class NumericUpDownEditingControl
     End Function
 
     Public Sub PrepareEditingControlForEdit(ByVal selectAll As Boolean) Implements IDataGridViewEditingControl.PrepareEditingControlForEdit
+        ' Mono's grid keeps the focus and acts on the arrow keys it passes on as well: the editor takes it.
+        Focus()
+        If selectAll Then [Select](0, Text.Length)
     End Sub
 
     Public ReadOnly Property RepositionEditingControlOnValueChange() As Boolean Implements IDataGridViewEditingControl.RepositionEditingControlOnValueChange

@@ -2,7 +2,7 @@
 ' machine lacks. It speaks the program's HUB protocol over UDP as shared/HUB_PROTOCOL.md sections 1-8 tell:
 ' frames "address 66 code length data CRC-hi CRC-lo" with CRC-16/MODBUS sent high byte first. Each reply is
 ' computed from the request and a small simulated state per lift (parameter image, floor, calls, door, faults).
-' Usage: mono HubStandIn.exe [--bind ADDR] [--lifts N] [--data FILE]
+' Usage: mono HubStandIn.exe [--bind ADDR] [--lifts N] [--data FILE] [--inspection N]
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -15,7 +15,7 @@ Module HubStandIn
         Public Floor, Dir As Integer    ' Dir: 1 up, -1 down, 0 idle
         Public Car As UInteger          ' car calls, bit i = floor index i
         Public HubReq As Integer        ' bits of the last request: 1 out of service, 2 reservation, 4 door reservation
-        Public Homing, DoorOpen, Moving As Boolean
+        Public Homing, DoorOpen, Moving, Inspection As Boolean
         Public Trips As UInteger
     End Class
 
@@ -24,7 +24,7 @@ Module HubStandIn
     Dim Floors As Integer = 8, Version As Integer = 4, SasA, SasB As Integer
 
     Sub Main(args() As String)
-        Dim bindAddr = "127.0.0.1", nLifts = 1
+        Dim bindAddr = "127.0.0.1", nLifts = 1, inspLift = 0
         Dim dataFile = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LiftData.txt")
         If Not File.Exists(dataFile) Then dataFile = "LiftData.txt"
         For i = 0 To args.Length - 1
@@ -32,8 +32,9 @@ Module HubStandIn
                 Case "--bind" : i += 1 : bindAddr = args(i)
                 Case "--lifts" : i += 1 : nLifts = Math.Max(1, Math.Min(4, CInt(args(i))))
                 Case "--data" : i += 1 : dataFile = args(i)
+                Case "--inspection" : i += 1 : inspLift = CInt(args(i))
                 Case Else
-                    Console.WriteLine("usage: mono HubStandIn.exe [--bind ADDR (127.0.0.1)] [--lifts 1-4 (1)] [--data FILE (LiftData.txt)]")
+                    Console.WriteLine("usage: mono HubStandIn.exe [--bind ADDR (127.0.0.1)] [--lifts 1-4 (1)] [--data FILE (LiftData.txt)] [--inspection LIFT (none)]")
                     Return
             End Select
         Next
@@ -45,6 +46,7 @@ Module HubStandIn
             Lifts(n) = New Lift
             image.CopyTo(Lifts(n).Image, 0)
             Lifts(n).Image(45) = CByte(n + 1)            ' board address: lift n+1, bus address 9+n
+            Lifts(n).Inspection = (n + 1 = inspLift)    ' its inspection switch on: state 0
             Lifts(n).Faults.AddRange(faults)
             Lifts(n).Trips = (CUInt(image(103)) << 24) Or (CUInt(image(104)) << 16) Or (CUInt(image(105)) << 8) Or image(106)
         Next
@@ -240,7 +242,7 @@ Module HubStandIn
         For k = 0 To 5
             d(13 + k) = CByte((io >> (8 * k)) And 255UL)
         Next
-        d(19) = CByte(If(lf.Homing, 1, If((lf.HubReq And 1) <> 0, 8, If((lf.HubReq And 2) <> 0, 2, If(Version = 3, 14, 15)))))
+        d(19) = CByte(If(lf.Inspection, 0, If(lf.Homing, 1, If((lf.HubReq And 1) <> 0, 8, If((lf.HubReq And 2) <> 0, 2, If(Version = 3, 14, 15))))))
         d(20) = CByte(If(lf.DoorOpen, 1, 0) Or If((lf.HubReq And 4) <> 0, &H80, 0))
         d(21) = 0                                        ' no active fault
         If lf.Moving Then d(22) = 1000 >> 8 : d(23) = 1000 And 255   ' speed mm/s

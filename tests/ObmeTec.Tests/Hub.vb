@@ -7,17 +7,28 @@ Imports System.Threading
 Module Hub
     Private proc As Process
     Private lifts As Integer
+    Private started As String
     Private ReadOnly log As New List(Of String)
+    ' The test host can end without ProcessExit: a stand-in left by an earlier run is ended through this file.
+    Private ReadOnly pidFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HubStandIn.pid")
 
-    ''' <summary>Starts the stand-in with n lifts unless it already runs with n.</summary>
-    Public Sub Start(ByVal n As Integer)
-        If proc IsNot Nothing AndAlso Not proc.HasExited AndAlso lifts = n Then Return
+    ''' <summary>Starts the stand-in with n lifts (and options, e.g. "--inspection 1") unless it already runs so.</summary>
+    Public Sub Start(ByVal n As Integer, Optional ByVal options As String = "")
+        If proc IsNot Nothing AndAlso Not proc.HasExited AndAlso lifts = n AndAlso started = options Then Return
         [Stop]()
+        If IO.File.Exists(pidFile) Then
+            Try
+                Dim left = Process.GetProcessById(CInt(IO.File.ReadAllText(pidFile)))
+                If left.ProcessName.StartsWith("mono") Then left.Kill() : left.WaitForExit()
+            Catch ex As ArgumentException
+            End Try
+        End If
         Dim ready As New ManualResetEvent(False)
-        Dim info As New ProcessStartInfo("mono", "HubStandIn.exe --lifts " & n) With {
+        Dim info As New ProcessStartInfo("mono", "HubStandIn.exe --lifts " & n & " " & options) With {
             .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory,
             .UseShellExecute = False, .RedirectStandardOutput = True}
         proc = Process.Start(info)
+        IO.File.WriteAllText(pidFile, proc.Id.ToString())
         AddHandler proc.OutputDataReceived, Sub(s, e)
                                                 SyncLock log
                                                     log.Add(e.Data)
@@ -27,6 +38,7 @@ Module Hub
         proc.BeginOutputReadLine()
         Assert.True(ready.WaitOne(20000), "HUB stand-in did not start")
         lifts = n
+        started = options
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() [Stop]()
     End Sub
 
@@ -42,13 +54,20 @@ Module Hub
         End SyncLock
     End Function
 
+    ''' <summary>How many lines holding text the stand-in has logged so far.</summary>
+    Public Function Count(ByVal text As String) As Integer
+        SyncLock log
+            Return log.Where(Function(l) l IsNot Nothing AndAlso l.Contains(text)).Count()
+        End SyncLock
+    End Function
+
     Public Function Forms() As My.MyProject.MyForms
         Return My.MyProject.Forms
     End Function
 
     ''' <summary>Ethernet, 127.0.0.1 in the HUB ID box, Connect; returns when Login shows.</summary>
-    Public Sub Connect(ByVal n As Integer)
-        Start(n)
+    Public Sub Connect(ByVal n As Integer, Optional ByVal options As String = "")
+        Start(n, options)
         Disconnect()
         Ui.Run(Sub()
                    Dim f = Ui.Form()

@@ -49,4 +49,21 @@ Module Ui
         Loop While Date.Now < stopAt
         Return False
     End Function
+
+    ''' <summary>Clicks c as the mouse does (shown and enabled): its Click event runs the program's handler (a label has no PerformClick).</summary>
+    Public Sub Click(ByVal c As Control)
+        Assert.True(Run(Function() c.Visible And c.Enabled), c.Name & " is hidden or disabled")
+        Run(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>The text of the message box open now, or Nothing (Mono's message box is a form holding it in msgbox_text).</summary>
+    Public Function BoxText() As String
+        Return Run(Function()
+                       For Each f As Form In Application.OpenForms
+                           Dim t = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                           If t IsNot Nothing Then Return CStr(t.GetValue(f))
+                       Next
+                       Return Nothing
+                   End Function)
+    End Function
 End Module
