@@ -2,7 +2,8 @@
 ' machine lacks. It speaks the program's HUB protocol over UDP as shared/HUB_PROTOCOL.md sections 1-8 tell:
 ' frames "address 66 code length data CRC-hi CRC-lo" with CRC-16/MODBUS sent high byte first. Each reply is
 ' computed from the request and a small simulated state per lift (parameter image, floor, calls, door, faults).
-' Usage: mono HubStandIn.exe [--bind ADDR] [--lifts N] [--data FILE] [--inspection N]
+' Usage: mono HubStandIn.exe [--bind ADDR] [--lifts N] [--data FILE] [--inspection N]; a line "reset" on standard
+' input resets the HUB.
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -22,6 +23,7 @@ Module HubStandIn
     Dim Lifts() As Lift
     Dim UpCalls, DnCalls As UInteger    ' hall calls belong to the group, as the program sends them
     Dim Floors As Integer = 8, Version As Integer = 4, SasA, SasB As Integer
+    Dim ResetPending As Boolean                         ' set by a line "reset" on standard input
 
     Sub Main(args() As String)
         Dim bindAddr = "127.0.0.1", nLifts = 1, inspLift = 0
@@ -51,6 +53,15 @@ Module HubStandIn
             Lifts(n).Trips = (CUInt(image(103)) << 24) Or (CUInt(image(104)) << 16) Or (CUInt(image(105)) << 8) Or image(106)
         Next
 
+        ' A line "reset" on standard input resets the HUB: the next lift request is answered with the reset frame (55).
+        Dim commands As New Threading.Thread(Sub()
+                                                 Dim line = Console.ReadLine()
+                                                 While line IsNot Nothing
+                                                     If line.Trim() = "reset" Then ResetPending = True
+                                                     line = Console.ReadLine()
+                                                 End While
+                                             End Sub) With {.IsBackground = True}
+        commands.Start()
         Dim udp As New UdpClient(New IPEndPoint(IPAddress.Parse(bindAddr), 31313))
         Log(String.Format("HUB stand-in on {0}:31313, {1} lift(s), {2} floors, v3.{3}, data {4}", bindAddr, nLifts, Floors, Version, dataFile))
         While True
@@ -120,6 +131,11 @@ Module HubStandIn
             End If
             Dim lift = Lifts(a - 9)
             what = String.Format("lift {0} <- {1:X2} ", a - 8, code)
+            If ResetPending Then
+                ResetPending = False
+                Log(what & "-> 37 reset")
+                Return Frame(a, 55)
+            End If
             If code >= &H20 And code <= &H25 Then lift.HubReq = f(5) And 7
             Select Case code
                 Case &H1F                                     ' info package p of the parameter image

@@ -26,7 +26,7 @@ Module Hub
         Dim ready As New ManualResetEvent(False)
         Dim info As New ProcessStartInfo("mono", "HubStandIn.exe --lifts " & n & " " & options) With {
             .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory,
-            .UseShellExecute = False, .RedirectStandardOutput = True}
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardInput = True}
         proc = Process.Start(info)
         IO.File.WriteAllText(pidFile, proc.Id.ToString())
         AddHandler proc.OutputDataReceived, Sub(s, e)
@@ -45,6 +45,11 @@ Module Hub
     Public Sub [Stop]()
         If proc IsNot Nothing AndAlso Not proc.HasExited Then proc.Kill() : proc.WaitForExit()
         proc = Nothing
+    End Sub
+
+    ''' <summary>Resets the HUB: it answers the next lift request with the reset frame.</summary>
+    Public Sub ResetHub()
+        proc.StandardInput.WriteLine("reset")
     End Sub
 
     ''' <summary>True once the stand-in has logged a line holding text.</summary>

@@ -183,4 +183,16 @@ Public Class ScadaTests
         Hub.Disconnect()
     End Sub
 
+    <Fact>
+    Public Sub AHubResetPausesThenReconnectsTheLifts()
+        Hub.ConnectToScada(1)
+        Dim f = Ui.Form()
+        Hub.ResetHub()
+        Assert.True(Ui.WaitFor(Function() f.ToolStripStatusLabel2.Text.Contains("Hub is resetting") And f.liftPresenceArray(0) = 0, 10))
+        ' About 4 s without sending, then a new discovery and download; SCADA shows the lift again.
+        Assert.True(Ui.WaitFor(Function() f.liftPresenceArray(0) = 1 And f.SubFC(0) = ConnectionForm.HUB_NormalDataSUBFC And Hub.Forms().SCADA.Visible, 40))
+        Assert.True(Hub.Logged("-> 37 reset"))
+        Hub.Disconnect()
+    End Sub
+
 End Class
