@@ -20,6 +20,8 @@ Partial Public Class Parameters
         With Me.DGV_0
             .Columns.Add("Parameters", "Parameters")
             .Columns.Add("Values", "Values")
+            ' Read-only before the rows come: Mono starts editing the first cell when they are added.
+            .Columns(0).ReadOnly = True
 
             ' Only versions 1 and 0 are handled. With any other value no rows are added here, and
             ' the Item writes below run past the rows that exist.
@@ -35,7 +37,6 @@ Partial Public Class Parameters
 
             ' The two columns take 200 + 257 = 457 pixels in each of the six parameter grids.
             .Columns(0).Width = 200
-            .Columns(0).ReadOnly = True
             ' Rows must stay in the order they are filled. The i-prefixed fields hold fixed row
             ' numbers, and sorting would move rows away from those numbers.
             .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable

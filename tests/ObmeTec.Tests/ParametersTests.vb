@@ -263,7 +263,7 @@ Public Class ParametersTests
                End Sub)
         Hub.Login(password)
         Assert.True(Ui.WaitFor(Function() P().Visible), "no Parameters after Login")
-        ' The first view must hold the lift's values (the HUB ID is filled last but a few).
+        ' The first view holds the lift's values (HUB ID is one of the last cells filled).
         Assert.True(Ui.Run(Function() Value(P().DGV_5, "HUB ID") IsNot Nothing), "Parameters shown without the lift's values")
     End Sub
 
