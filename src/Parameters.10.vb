@@ -181,26 +181,7 @@ Partial Public Class Parameters
         ' Order matters: the grids must exist before the buffer is filled and copied into them.
         ' The visibility flags must be read from the buffer before ParametersVisibility uses them.
         InitializeDataGridView()
-        ApplyParametersTobuffParam(ConnectionForm.liftNo - 1)
-        BuffParamToDGVParam()
-        UpdateParamAffectingVisibility()
-        ParametersVisibility()
-        ColorDataGridView(DGV_0, 12)
-        ColorDataGridView(DGV_1, 14)
-        ColorDataGridView(DGV_2, 14)
-        ColorDataGridView(DGV_3, 21)
-        ColorDataGridView(DGV_4, 14)
-        ColorDataGridView(DGV_5, 7)
-        ColorDataGridView(DGV_FloorPos, perm_closing)
-        ColorDataGridView(DGV_DAP, perm_closing)
-
-        'make parameters accessible or not depending on the access level of the user
-        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Or ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 2 Then
-            MakeSomeNotAccessible()
-            ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0
-        Else
-            MakeThemAccessible()
-        End If
+        ShowLiftValues()
 
         Dim pos As Point
         ' "/" yields a Double, and assigning it to X or Y rounds half to even. For example, 601 /
@@ -284,9 +265,16 @@ Partial Public Class Parameters
     End Sub
 
     Private Sub Undobtn_Click(sender As Object, e As EventArgs) Handles Undobtn.Click
-        ' Same refresh as the form's Load, from the lift's stored values. A board address change
-        ' that was not sent is dropped with the rest.
+        ' A board address change that was not sent is dropped with the rest.
         ConnectionForm.boardAddressChanged = False
+        ShowLiftValues()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the grids from the lift's stored values, then sets their visibility, colours and access
+    ''' (the form's Load and Undo).
+    ''' </summary>
+    Private Sub ShowLiftValues()
         ApplyParametersTobuffParam(ConnectionForm.liftNo - 1)
         BuffParamToDGVParam()
         UpdateParamAffectingVisibility()
@@ -299,6 +287,8 @@ Partial Public Class Parameters
         ColorDataGridView(DGV_5, 7)
         ColorDataGridView(DGV_FloorPos, perm_closing)
         ColorDataGridView(DGV_DAP, perm_closing)
+
+        'make parameters accessible or not depending on the access level of the user
         If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Or ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 2 Then
             MakeSomeNotAccessible()
             ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0

@@ -16,6 +16,17 @@ Public Class RecordsTests
                 End Sub)
     End Sub
 
+    ''' <summary>Leaves the connection screen and the working folder without records for the next test.</summary>
+    Private Shared Sub ForgetRecords()
+        Ui.Run(Sub()
+                   Dim f = Ui.Form()
+                   f.NbreOfRecords = 0
+                   f.Combo_IDs.Items.Clear()
+                   f.Combo_Descr.Items.Clear()
+               End Sub)
+        File.Delete(ConnectionForm.EthernetRecordsFile)
+    End Sub
+
     <Fact>
     Public Sub StartReadsTheSavedRecordsIntoBothBoxes()
         File.WriteAllText(ConnectionForm.EthernetRecordsFile, "HUB001" & vbTab & "Tower A" & vbLf & "HUB002" & vbTab & "Tower B" & vbLf)
@@ -55,13 +66,7 @@ Public Class RecordsTests
             Ui.Run(Sub() Hub.Forms().Records.Close())
             Assert.Equal(New String() {"HUB009" & vbTab & "Tower C"}, File.ReadAllLines(ConnectionForm.EthernetRecordsFile))
         Finally
-            Ui.Run(Sub()
-                       Dim f = Ui.Form()
-                       f.NbreOfRecords = 0
-                       f.Combo_IDs.Items.Clear()
-                       f.Combo_Descr.Items.Clear()
-                   End Sub)
-            File.Delete(ConnectionForm.EthernetRecordsFile)
+            ForgetRecords()
         End Try
     End Sub
 
@@ -90,13 +95,7 @@ Public Class RecordsTests
             Assert.Equal(New String() {"HUB002" & vbTab & "Tower B"}, File.ReadAllLines(ConnectionForm.EthernetRecordsFile))
             Assert.Equal(New Object() {"HUB002", "Tower B"}, Ui.Run(Function() New Object() {Ui.Form().Combo_IDs.Text, Ui.Form().Combo_Descr.Text}))
         Finally
-            Ui.Run(Sub()
-                       Dim f = Ui.Form()
-                       f.NbreOfRecords = 0
-                       f.Combo_IDs.Items.Clear()
-                       f.Combo_Descr.Items.Clear()
-                   End Sub)
-            File.Delete(ConnectionForm.EthernetRecordsFile)
+            ForgetRecords()
         End Try
     End Sub
 
