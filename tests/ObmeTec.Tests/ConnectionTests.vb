@@ -61,6 +61,7 @@ Public Class ConnectionTests
                             End Function)
         Assert.Equal(New String() {"1", "2", "0"}, counts)
     End Sub
+
     <Fact>
     Public Sub LiftsMenuAsksForLoginUntilLoggedInThenOpensScadaDirectly()
         Hub.Connect(1)

@@ -12,6 +12,10 @@ Module Hub
     ' The test host can end without ProcessExit: a stand-in left by an earlier run is ended through this file.
     Private ReadOnly pidFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HubStandIn.pid")
 
+    Sub New()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() [Stop]()
+    End Sub
+
     ''' <summary>Starts the stand-in with n lifts (and options, e.g. "--inspection 1") unless it already runs so.</summary>
     Public Sub Start(ByVal n As Integer, Optional ByVal options As String = "")
         If proc IsNot Nothing AndAlso Not proc.HasExited AndAlso lifts = n AndAlso started = options Then Return
@@ -39,7 +43,6 @@ Module Hub
         Assert.True(ready.WaitOne(20000), "HUB stand-in did not start")
         lifts = n
         started = options
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() [Stop]()
     End Sub
 
     Public Sub [Stop]()
