@@ -32,6 +32,8 @@ Public Class FaultsTests
                      "3|Fail to close door|5|15 / 6         3 : 45  PM",
                      "4|Car is jammed|7|16 / 6         8 : 00  AM"}, Rows(w))
         Assert.True(Ui.Run(Function() w.FaultsDGV.Columns(3).Visible))
+        ' Save and Erase stay below the list at the forms' designed font size (fonts.conf).
+        Assert.False(Ui.Run(Function() w.FaultsDGV.Bounds.IntersectsWith(w.SaveFaultsbtn.Bounds) Or w.FaultsDGV.Bounds.IntersectsWith(w.EraseFaultsbtn.Bounds)))
         Hub.Disconnect()
     End Sub
 
