@@ -372,14 +372,14 @@ Partial Public Class ConnectionForm
         Dim RowInTheMatrix As Integer
         Dim ColInTheMatrix As Integer
 
-        Dim newFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
-        Dim newFontGrasBig As New Font("Microsoft Sans Serif", 11, FontStyle.Regular)
-        Dim newFontGrasBold As New Font("Microsoft Sans Serif", 11, FontStyle.Bold)
-        Dim newFontBigBigBold As New Font("Microsoft Sans Serif", 12, FontStyle.Bold)
+        Static newFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        Static newFontGrasBig As New Font("Microsoft Sans Serif", 11, FontStyle.Regular)
+        Static newFontGrasBold As New Font("Microsoft Sans Serif", 11, FontStyle.Bold)
+        Static newFontBigBigBold As New Font("Microsoft Sans Serif", 12, FontStyle.Bold)
 
 
-        Dim newFontBold As New Font("Microsoft Sans Serif", 8, FontStyle.Bold)
-        Dim newFontMediumBold As New Font("Microsoft Sans Serif", 9, FontStyle.Bold)
+        Static newFontBold As New Font("Microsoft Sans Serif", 8, FontStyle.Bold)
+        Static newFontMediumBold As New Font("Microsoft Sans Serif", 9, FontStyle.Bold)
         Dim newSize As New Size
         Dim newLoc As New Point
         If toBig = True Then
@@ -604,8 +604,8 @@ Partial Public Class ConnectionForm
                     liftLeftTheBus(i) = 0
                 End If
             Next
-            ' With two or fewer lifts left, the big layout is used.
-            If nbreOfPresentLifts <= 2 Then
+            ' With one or two lifts left, the big layout is used.
+            If nbreOfPresentLifts <= 2 AndAlso nbreOfPresentLifts > 0 Then
                 ResizeDisplay(True)
             End If
         End If
