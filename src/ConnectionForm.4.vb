@@ -192,7 +192,7 @@ Partial Public Class ConnectionForm
             'If it is a Serial Port connection
             serialConnectionCutted = False
             'Get the port name from the combo box that shows the names
-            If Not lstCOMPorts.Items.Contains(lstCOMPorts.Text) Then
+            If Not lstCOMPorts.Items.Contains(lstCOMPorts.Text) AndAlso lstCOMPorts.Items.Count <> 0 Then
                 lstCOMPorts.Text = lstCOMPorts.Items.Item(0)
             End If
             Try
@@ -265,6 +265,9 @@ Partial Public Class ConnectionForm
 
             Catch ex As Exception
                 Disconnect()
+                WriteToStatus(ex.Message)
+                Me.Refresh()
+                istempMessage = False
             End Try
         End If
     End Sub
@@ -327,7 +330,7 @@ Partial Public Class ConnectionForm
             If answer = Microsoft.VisualBasic.MsgBoxResult.Yes Then
                 ' Each later row moves down one place over the selected row, so row i + 1 must
                 ' exist up to NbreOfRecords.
-                If Combo_IDs.SelectedIndex <> NbreOfRecords Then
+                If Combo_IDs.SelectedIndex <> NbreOfRecords AndAlso Combo_IDs.SelectedIndex <> -1 Then
                     For i As Byte = Combo_IDs.SelectedIndex To (NbreOfRecords - 1)
                         records_Array(0, i) = records_Array(0, i + 1)
                         records_Array(1, i) = records_Array(1, i + 1)
