@@ -80,7 +80,7 @@ FrameProcessing:
                 actualFC = receivedFrameBuffer(1)
                 If actualFC = HUBCode Then   ' we received a frame from the HUB
                     actualSUBFC = receivedFrameBuffer(2)
-                    ReDim Preserve receivedFrameBuffer(0 To receivedFrameBuffer(3) - 1)
+                    ReDim Preserve receivedFrameBuffer(0 To Math.Max(CInt(receivedFrameBuffer(3)), 4) - 1)
                     If receivedFrameBuffer.Length < 6 Then
                         waitingAnAnswer = False
                         framesRead = 0
