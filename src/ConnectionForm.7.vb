@@ -179,8 +179,8 @@ Partial Public Class ConnectionForm
                             Me.Refresh()
                             istempMessage = False
                             Parameters.MenuStrip1.Enabled = False
-                            If BackgroundWorker1.IsBusy Then BackgroundWorker1.CancelAsync()
-                            BackgroundWorker1.RunWorkerAsync()
+                            ' A worker still busy is already closing the port.
+                            If Not BackgroundWorker1.IsBusy Then BackgroundWorker1.RunWorkerAsync()
                             Communication_Timer.Enabled = False
                             Communication_Timer.Interval = 50
                             Communication_Timer.Enabled = True
