@@ -74,7 +74,7 @@ Partial Public Class ConnectionForm
                 Else
                     tabOfPorts = System.IO.Ports.SerialPort.GetPortNames()
                     ' See if port has been removed
-                    For j As Integer = 0 To i - 1
+                    For j As Integer = i - 1 To 0 Step -1
                         ' A port that WMI lists but GetPortNames does not is dropped by shifting
                         ' later entries down.
                         If Array.IndexOf(tabOfPorts, tabCOMPorts(j)) = -1 Then
@@ -137,12 +137,12 @@ Partial Public Class ConnectionForm
                     Try
                         Serial_Port.DiscardInBuffer()
                         Serial_Port.Write(vbCr)
+                        modemStatus = 2
                     Catch ex As Exception
                         WriteToStatus("Connection error")
                         istempMessage = False
                         modemStatus = 9
                     End Try
-                    modemStatus = 2
                     initByteIndex = 0
                     COMModem_Line_GSM.Enabled = False
                     COMModem_Line_GSM.Interval = 5000
@@ -175,12 +175,12 @@ Partial Public Class ConnectionForm
                     Try
                         Serial_Port.DiscardInBuffer()
                         Serial_Port.Write(DialString + phoneNbre + vbCr)
+                        modemStatus = 5
                     Catch ex As Exception
                         WriteToStatus("Connection error")
                         istempMessage = False
                         modemStatus = 9
                     End Try
-                    modemStatus = 5
                 Else
                     WriteToStatus("No answer")
                     istempMessage = False
