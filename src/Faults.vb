@@ -58,6 +58,7 @@ Public Class Faults
                 ConnectionForm.faultPackageNbre(ConnectionForm.liftNo - 1) = 0
             End If
             Me.Close()
+            Return
         End Try
         Dim NewForm As New Size(Me.Width, Me.Height)
         Dim NewGrid As New Size(FaultsDGV.Width, FaultsDGV.Height)
@@ -110,6 +111,7 @@ Public Class Faults
     Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
 
         Dim ex1 As New Microsoft.Office.Interop.Excel.ApplicationClass
+        Try
         Dim Sheet As Microsoft.Office.Interop.Excel.Sheets
         Dim Wbk As Microsoft.Office.Interop.Excel.Workbook
         Dim wsh As Microsoft.Office.Interop.Excel.Workbooks
@@ -153,7 +155,9 @@ Public Class Faults
 
         Next i
         Wbk.SaveAs(Path.GetFullPath(SaveFileDialog1.FileName))
-        ex1.Quit()
+        Finally
+            ex1.Quit()
+        End Try
     End Sub
 
     Private Sub SaveFaultsbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveFaultsbtn.Click
