@@ -35,14 +35,13 @@ Public Class Login
                     If ok Then Exit For
                 Next
             Else
-                .loginPassword = passw
                 ' Cleared before matching so a failed attempt does not keep the level of an
                 ' earlier login.
                 .securityLevel = Nothing
                 ' Select Case takes the first matching Case, so the order sets precedence: SASPass
                 ' gives 3 even if it equals a lift password, then the first slot gives 2 and the
                 ' second slot gives 1.
-                Select Case .loginPassword
+                Select Case passw
                     Case .SASPass
                         .securityLevel = 3
                         ok = True
@@ -53,6 +52,7 @@ Public Class Login
                         .securityLevel = 1
                         ok = True
                 End Select
+                If ok Then .loginPassword = passw
             End If
             If Not ok Then
                 ' The title names the lift number only when more than one lift is present.
