@@ -376,9 +376,9 @@ Partial Public Class Parameters
             Next
 
 
-            ' The new upper bound is Length - 3. For example, a 1009-byte file leaves indexes 0 to
-            ' 1006.
-            ReDim Preserve ConnectionForm.buffParam(3, FileContentToLoad.Length - 3)
+            ' The new upper bound is Length - 3, but never below 1006. For example, a 1009-byte
+            ' file leaves indexes 0 to 1006.
+            ReDim Preserve ConnectionForm.buffParam(3, Math.Max(1006, FileContentToLoad.Length - 3))
 
             ' At levels up to 2, both passwords and xram_installed are taken from the lift's
             ' current values, so a loaded file cannot replace them.
