@@ -192,6 +192,7 @@ Partial Public Class Parameters
             Me.DGV_0.Item(1, iCount) = combocell2
 
             iCount += 1 : iDoorNudgingDelay = iCount
+            Me.DGV_0.Item(0, iCount).Value = "Door Nudging Delay (sec)"
             ' numcell3 holds the delay on both versions: here as the nudging delay on its own row,
             ' and on version 1 as the obstruction delay.
             Me.DGV_0.Item(1, iCount) = numcell3
