@@ -80,7 +80,7 @@ Partial Public Class Parameters
         DHCPConn = False
 
         ' Only MZ_Version 0 and 1 assign a name here.
-        Dim company_namestring As String
+        Dim company_namestring As String = ""
         If ConnectionForm.MZ_Version = 1 Then 'israel
             company_namestring = "Example Lifts"
         ElseIf ConnectionForm.MZ_Version = 0 Then 'itaian
