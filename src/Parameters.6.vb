@@ -189,8 +189,10 @@ Partial Public Class Parameters
                     ' 30000) * 60 * speed / (RPM * roping * pulses). Example: count 31000, speed
                     ' 1.000, RPM 1500, roping 1, pulses 1024 gives 60000 / 1536000 = 0.0390625,
                     ' floored to 0.039.
-                    offsetvalue = ((FloorPosition - 30000) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
-                    DGV_4.Item(1, iOffsetApplied).Value = Math.Floor(offsetvalue * 1000) / 1000
+                    If temp1 <> 0 AndAlso temp2 <> 0 AndAlso .buffParam(i, Roping_Ratio) <> 0 Then
+                        offsetvalue = ((FloorPosition - 30000) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                        DGV_4.Item(1, iOffsetApplied).Value = Math.Floor(offsetvalue * 1000) / 1000
+                    End If
                     ' The floor tables are read only when encoder_feature in AllParamAllLifts is
                     ' 1, not the copy in buffParam.
                     If ConnectionForm.AllParamAllLifts(i, encoder_feature) = 1 Then
@@ -239,10 +241,9 @@ Partial Public Class Parameters
                 DGV_3.Item(1, iTotalTrips).Value = (.buffParam(i, total_trips) * indexWMulFact + .buffParam(i, 104) * 65536 + .buffParam(i, 105) * 256 + .buffParam(i, 106))
                 If (.buffParam(i, xram_installed) = 1) Then
                     Try
-                        ' Builds a month/day/year text for CDate, which parses by the current
-                        ' culture. The hour is _ampm * 12 + _hour. A failed parse shows the PC's
-                        ' current time instead.
-                        myDateTimePicker.Value = CDate(.buffParam(i, _month).ToString & "/" & .buffParam(i, _date).ToString & "/" & (.buffParam(i, _year) + 2000).ToString & " " & (.buffParam(i, _ampm) * 12 + .buffParam(i, _hour)).ToString & ":" & .buffParam(i, _min).ToString & ":00")
+                        ' Builds the date from its parts, whatever the current culture. The hour is
+                        ' _ampm * 12 + _hour. An invalid date shows the PC's current time instead.
+                        myDateTimePicker.Value = New DateTime(.buffParam(i, _year) + 2000, .buffParam(i, _month), .buffParam(i, _date), .buffParam(i, _ampm) * 12 + .buffParam(i, _hour), .buffParam(i, _min), 0)
                     Catch ex As Exception
                         myDateTimePicker.Value = DateTime.Now
                     End Try
