@@ -227,6 +227,7 @@ Partial Public Class Parameters
                 DGV_1.Rows(iEncoder).Visible = False
 
                 TabControl_Parameters.TabPages.Remove(TabPage_DAP)
+                ConnectionForm.DAP_TabControlVisible = False
 
                 DGV_4.Rows(iUpdateCounter).Visible = False
                 DGV_4.Rows(iPulseRevolution).Visible = False
@@ -260,7 +261,7 @@ Partial Public Class Parameters
                     DGV_2.Rows(iPassengerCap).Visible = True
                     DGV_2.Rows(iCallIndication).Visible = False
                     DGV_0.Rows(iDoorObstructedDelay).Visible = True
-                ElseIf ConnectionForm.MZ_Version = 0 Then
+                Else
                     DGV_2.Rows(iPassengerCap).Visible = False
                     DGV_2.Rows(iCallIndication).Visible = True
                     DGV_0.Rows(iDoorObstructedDelay).Visible = False
