@@ -27,9 +27,9 @@ Partial Public Class Parameters
         End If
         Select Case rowIndex
             Case iMainLanding
-                ' An invalid entry or the first list item shows Items(0) and hides the
+                ' An invalid entry or any accepted non-numeric entry shows Items(0) and hides the
                 ' go-to-office row beneath it.
-                If ((Not correct) Or (correct And combo3.Text.ToLower = combo3.Items(0).ToString.ToLower)) Then   '1 auto disabled
+                If ((Not correct) Or (correct And Not Integer.TryParse(combo3.Text, lll))) Then   '1 auto disabled
                     combocell4.Value = combocell4.Items(0)
                     DGV_3.Rows(iMainLanding + 1).Visible = False
                 Else
@@ -52,7 +52,7 @@ Partial Public Class Parameters
                     DGV_3.CurrentCell.Value = "0 : 10"
                 End If
             Case iMaxCntOfErr
-                If (correct And combo3.Text.ToLower = combo3.Items(0).ToLower) Then 'no entry
+                If (correct And Not Integer.TryParse(combo3.Text, lll)) Then 'no entry
                     combocell12.Value = combocell12.Items(0)
                 Else
                     If (Not correct) Then
@@ -63,7 +63,7 @@ Partial Public Class Parameters
                     combocell12.Value = lll
                 End If
             Case iCarJammedDelay
-                If (correct And combo3.Text.ToLower = combo3.Items(0).ToLower) Then   '1 auto disabled
+                If (correct And Not Integer.TryParse(combo3.Text, lll)) Then   '1 auto disabled
                     combocell13.Value = combocell13.Items(0)
                 Else
                     If (Not correct) Then
