@@ -374,84 +374,84 @@ Partial Public Class SCADA
     End Sub
 
     Private Sub ReservationButton1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReservationButton1.MouseEnter
-        ' Every mouse entry creates a new ToolTip and overwrites ConnectionForm.mToolTip. Only the
-        ' latest instance is held there, and it is shared by all sixteen buttons.
-        ConnectionForm.mToolTip = New ToolTip()
+        ' The first mouse entry creates the ToolTip held in ConnectionForm.mToolTip, and later
+        ' entries reuse it. It is shared by all sixteen buttons.
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(ReservationButton1, "Lift Reservation")
     End Sub
 
     Private Sub Homing1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Homing1.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(Homing1, "Homing Trip")
     End Sub
 
     Private Sub OOSButton1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles OOSButton1.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(OOSButton1, "Out Of Service")
     End Sub
 
     Private Sub DoorReservation1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DoorReservation1.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(DoorReservation1, "Door Reservation")
     End Sub
 
     Private Sub ReservationButton2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReservationButton2.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(ReservationButton2, "Lift Reservation")
     End Sub
 
     Private Sub Homing2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Homing2.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(Homing2, "Homing Trip")
     End Sub
 
     Private Sub OOSButton2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles OOSButton2.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(OOSButton2, "Out Of Service")
     End Sub
 
     Private Sub DoorReservation2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DoorReservation2.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(DoorReservation2, "Door Reservation")
     End Sub
 
     Private Sub ReservationButton3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReservationButton3.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(ReservationButton3, "Lift Reservation")
     End Sub
 
     Private Sub Homing3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Homing3.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(Homing3, "Homing Trip")
     End Sub
 
     Private Sub OOSButton3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles OOSButton3.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(OOSButton3, "Out Of Service")
     End Sub
 
     Private Sub DoorReservation3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DoorReservation3.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(DoorReservation3, "Door Reservation")
     End Sub
 
     Private Sub ReservationButton4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReservationButton4.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(ReservationButton4, "Lift Reservation")
     End Sub
 
     Private Sub Homing4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Homing4.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(Homing4, "Homing Trip")
     End Sub
 
     Private Sub OOSButton4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles OOSButton4.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(OOSButton4, "Out Of Service")
     End Sub
 
     Private Sub DoorReservation4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DoorReservation4.MouseEnter
-        ConnectionForm.mToolTip = New ToolTip()
+        If ConnectionForm.mToolTip Is Nothing Then ConnectionForm.mToolTip = New ToolTip()
         ConnectionForm.mToolTip.SetToolTip(DoorReservation4, "Door Reservation")
     End Sub
 
