@@ -23,6 +23,8 @@ Public Class UC_ElevatorViewBS
     Protected mBasements As Integer = 0
     Protected mFirstStop As Integer = 0
     Protected mSizeBig As Boolean = False
+    Private mLabelsFont As Font
+    Private mTitleFont As Font
 
 
     ''' <summary>
@@ -554,31 +556,31 @@ Public Class UC_ElevatorViewBS
         Floor7.Text = label_text + IIf((label_text >= 0), FirstStop, 0)
         label_text = 8 - Basements
         Floor8.Text = label_text + IIf((label_text >= 0), FirstStop, 0)
-        ' From Floor9 up, FirstStop is added without the sign test. This gives the same text as
-        ' the pattern above only while Basements is at most 9.
-        Floor9.Text = 9 - Basements + FirstStop
-        Floor10.Text = 10 - Basements + FirstStop
-        Floor11.Text = 11 - Basements + FirstStop
-        Floor12.Text = 12 - Basements + FirstStop
-        Floor13.Text = 13 - Basements + FirstStop
-        Floor14.Text = 14 - Basements + FirstStop
-        Floor15.Text = 15 - Basements + FirstStop
-        Floor16.Text = 16 - Basements + FirstStop
-        Floor17.Text = 17 - Basements + FirstStop
-        Floor18.Text = 18 - Basements + FirstStop
-        Floor19.Text = 19 - Basements + FirstStop
-        Floor20.Text = 20 - Basements + FirstStop
-        Floor21.Text = 21 - Basements + FirstStop
-        Floor22.Text = 22 - Basements + FirstStop
-        Floor23.Text = 23 - Basements + FirstStop
-        Floor24.Text = 24 - Basements + FirstStop
-        Floor25.Text = 25 - Basements + FirstStop
-        Floor26.Text = 26 - Basements + FirstStop
-        Floor27.Text = 27 - Basements + FirstStop
-        Floor28.Text = 28 - Basements + FirstStop
-        Floor29.Text = 29 - Basements + FirstStop
-        Floor30.Text = 30 - Basements + FirstStop
-        Floor31.Text = 31 - Basements + FirstStop
+        ' From Floor9 up, the same sign test is written inline, so the text matches the pattern
+        ' above for any Basements value.
+        Floor9.Text = 9 - Basements + IIf((9 - Basements >= 0), FirstStop, 0)
+        Floor10.Text = 10 - Basements + IIf((10 - Basements >= 0), FirstStop, 0)
+        Floor11.Text = 11 - Basements + IIf((11 - Basements >= 0), FirstStop, 0)
+        Floor12.Text = 12 - Basements + IIf((12 - Basements >= 0), FirstStop, 0)
+        Floor13.Text = 13 - Basements + IIf((13 - Basements >= 0), FirstStop, 0)
+        Floor14.Text = 14 - Basements + IIf((14 - Basements >= 0), FirstStop, 0)
+        Floor15.Text = 15 - Basements + IIf((15 - Basements >= 0), FirstStop, 0)
+        Floor16.Text = 16 - Basements + IIf((16 - Basements >= 0), FirstStop, 0)
+        Floor17.Text = 17 - Basements + IIf((17 - Basements >= 0), FirstStop, 0)
+        Floor18.Text = 18 - Basements + IIf((18 - Basements >= 0), FirstStop, 0)
+        Floor19.Text = 19 - Basements + IIf((19 - Basements >= 0), FirstStop, 0)
+        Floor20.Text = 20 - Basements + IIf((20 - Basements >= 0), FirstStop, 0)
+        Floor21.Text = 21 - Basements + IIf((21 - Basements >= 0), FirstStop, 0)
+        Floor22.Text = 22 - Basements + IIf((22 - Basements >= 0), FirstStop, 0)
+        Floor23.Text = 23 - Basements + IIf((23 - Basements >= 0), FirstStop, 0)
+        Floor24.Text = 24 - Basements + IIf((24 - Basements >= 0), FirstStop, 0)
+        Floor25.Text = 25 - Basements + IIf((25 - Basements >= 0), FirstStop, 0)
+        Floor26.Text = 26 - Basements + IIf((26 - Basements >= 0), FirstStop, 0)
+        Floor27.Text = 27 - Basements + IIf((27 - Basements >= 0), FirstStop, 0)
+        Floor28.Text = 28 - Basements + IIf((28 - Basements >= 0), FirstStop, 0)
+        Floor29.Text = 29 - Basements + IIf((29 - Basements >= 0), FirstStop, 0)
+        Floor30.Text = 30 - Basements + IIf((30 - Basements >= 0), FirstStop, 0)
+        Floor31.Text = 31 - Basements + IIf((31 - Basements >= 0), FirstStop, 0)
 
     End Sub
 
@@ -651,6 +653,7 @@ Public Class UC_ElevatorViewBS
         lbls_location.X = (labels_size.Width - LiftTitle.Size.Width) / 2
         LiftTitle.Location = lbls_location
         LiftTitle.Size = lift_title_size
+        LiftTitle.Font = lift_title_font
 
         lbls_location.X = 8
         ' Each label is placed one step higher than the one before. For example, in big mode with
@@ -783,6 +786,10 @@ Public Class UC_ElevatorViewBS
         Me.Floor31.Location = lbls_location
         Me.Floor31.Size = labels_size
         Floor31.Font = labels_font
+        If mLabelsFont IsNot Nothing Then mLabelsFont.Dispose()
+        If mTitleFont IsNot Nothing Then mTitleFont.Dispose()
+        mLabelsFont = labels_font
+        mTitleFont = lift_title_font
 
     End Sub
 
