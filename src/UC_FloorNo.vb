@@ -104,14 +104,13 @@ Public Class UC_FloorNo
         If mFloor > -10 And mFloor < 100 Then
             If mFloor < 0 Then
                 LedNbD(ToLedNumber(10))
-                ' Negating mFloor itself lets the units digit use a non-negative value, and
-                ' FloorNumber then reads back the magnitude: setting -3 leaves 3.
-                mFloor = mFloor * -1
+                ' The units digit uses the magnitude of mFloor, and mFloor keeps its sign,
+                ' so FloorNumber reads back what was set: setting -3 leaves -3.
             Else
                 ' 47 \ 10 = 4; a single-digit floor shows 0 in the tens cell.
                 LedNbD(ToLedNumber(mFloor \ 10))
             End If
-            LedNbU(ToLedNumber(mFloor Mod 10))
+            LedNbU(ToLedNumber(Math.Abs(mFloor) Mod 10))
         Else
             LedNbD(ToLedNumber(11))
             LedNbU(ToLedNumber(11))
