@@ -275,17 +275,13 @@ Public Class UC_IOView_IST
             Case 21
                 I11.FillColor = IIf(IO_OnOff, System.Drawing.Color.Red, System.Drawing.Color.Black)
             Case 20
-                If Not mSwingDoor Then
-                    I12.FillColor = IIf(IO_OnOff, System.Drawing.Color.Red, System.Drawing.Color.Black)
-                End If
+                I12.FillColor = IIf(IO_OnOff, System.Drawing.Color.Red, System.Drawing.Color.Black)
             Case 16
                 If Not mSwingDoor Then
                     I13.FillColor = IIf(IO_OnOff, System.Drawing.Color.Red, System.Drawing.Color.Black)
                 End If
             Case 17
-                If Not mSwingDoor Then
-                    I14.FillColor = IIf(IO_OnOff, System.Drawing.Color.Red, System.Drawing.Color.Black)
-                End If
+                I14.FillColor = IIf(IO_OnOff, System.Drawing.Color.Red, System.Drawing.Color.Black)
             Case 18
                 I15.FillColor = IIf(IO_OnOff, System.Drawing.Color.Red, System.Drawing.Color.Black)
             Case 19
