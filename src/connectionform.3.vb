@@ -507,6 +507,7 @@ Partial Public Class ConnectionForm
                 Combo_Descr.Items.Add(records_Array(1, NbreOfRecords))
                 NbreOfRecords = NbreOfRecords + 1
             Loop
+            RecordParam.Close()
         End If
 
         If Combo_IDs.Items.Count <> 0 Then
