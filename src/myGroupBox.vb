@@ -42,7 +42,9 @@ Public Class myGroupBox
         rectText.Width = s.Width
         rectText.Height = s.Height
         e.Graphics.FillRectangle(Brushes.LightSlateGray, rectText)
-        e.Graphics.DrawString(Text, Font, New SolidBrush(ForeColor), rectText)
+        Using textBrush As New SolidBrush(ForeColor)
+            e.Graphics.DrawString(Text, Font, textBrush, rectText)
+        End Using
     End Sub
 
 End Class
