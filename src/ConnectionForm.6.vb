@@ -220,7 +220,7 @@ FrameProcessing:
                         liftLeftTheBus(cntr) = 0
                     End If
                 Next
-                If nbreOfPresentLifts <= 2 Then
+                If nbreOfPresentLifts <= 2 AndAlso nbreOfPresentLifts > 0 Then
                     ResizeDisplay(True)
                 End If
             End If
