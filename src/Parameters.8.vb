@@ -300,7 +300,7 @@ Partial Public Class Parameters
         If combo0 IsNot Nothing Then Integer.TryParse(combo0.Text, lll)
 
         If DGV_0.CurrentCell.RowIndex = iAutodoorOperation Then
-            If (correct And combo0.Text.ToLower = combo0.Items(0).ToLower) Then
+            If (correct And Not Integer.TryParse(combo0.Text, lll)) Then
                 combocell14.Value = combocell14.Items(0)
             Else
                 If Not correct Then lll = cam_close_delay_byte
@@ -368,9 +368,9 @@ Partial Public Class Parameters
         Select Case rowIndex
             Case iReLeveling
                 If driveType = 2 Then
-                    If Not correct Or (correct And combo2.Text.ToLower = combo2.Items(0).ToString.ToLower) Then
+                    If Not correct Or (correct And combo2.Items(0).ToString.ToLower.StartsWith(combo2.Text.ToLower)) Then
                         combocell8.Value = combocell8.Items(0)
-                    ElseIf correct And combo2.Text.ToLower = combo2.Items(1).ToString.ToLower Then
+                    ElseIf correct And combo2.Items(1).ToString.ToLower.StartsWith(combo2.Text.ToLower) Then
                         combocell8.Value = combocell8.Items(1)
                     Else
                         combocell8.Items(2) = lll
