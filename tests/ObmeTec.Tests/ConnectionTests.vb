@@ -42,6 +42,31 @@ Public Class ConnectionTests
     End Sub
 
     <Fact>
+    Public Sub ConnectOnAPortInUseShowsWhyItFailed()
+        Hub.Disconnect()
+        ' Another program holds the reply port for itself.
+        Using busy As New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Dgram, Net.Sockets.ProtocolType.Udp) With {.ExclusiveAddressUse = True}
+            busy.Bind(New Net.IPEndPoint(Net.IPAddress.Any, 31304))
+            Dim why As String = Nothing
+            Try
+                Using again As New Net.Sockets.UdpClient(31304)
+                End Using
+            Catch ex As Net.Sockets.SocketException
+                why = ex.Message
+            End Try
+            Assert.NotNull(why)
+            Dim state = Ui.Run(Function()
+                                   Dim f = Ui.Form()
+                                   f.btnEthernetCheck.Checked = True
+                                   f.Combo_IDs.Text = "127.0.0.1"
+                                   f.btnConnect.PerformClick()
+                                   Return New Object() {f.ToolStripStatusLabel2.Text.Trim(), f.btnConnect.Enabled}
+                               End Function)
+            Assert.Equal(New Object() {why, True}, state)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CrcErrorReportsCountUpAndResetClearsThem()
         Hub.Disconnect()
         Dim counts = Ui.Run(Function()

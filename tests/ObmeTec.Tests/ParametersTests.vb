@@ -13,11 +13,18 @@ Public Class ParametersTests
 
     <Fact>
     Public Sub ViewShowsTheLiftsValuesAndThePasswordRowsOnlyAboveUserLevel()
-        Open(User)
+        ' A PC set to day-first dates shows the lift's clock all the same.
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Open(User)
+        Finally
+            Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
+        End Try
         Dim atUser = Ui.Run(Function() New Object() {Value(P().DGV_3, StopTime), Value(P().DGV_3, "Light Time (sec)"),
                                 Value(P().DGV_5, "IP Adress"), Value(P().DGV_5, "HUB ID"), Value(P().DGV_3, "Co."),
-                                Shown(P().DGV_3, "User Password"), Shown(P().DGV_3, "Client Password"), P().FactorySettingsbtn.Enabled})
-        Assert.Equal(New Object() {3D, 10, "192.168.0.18", "HUB001", "Sample Company  ", False, False, False}, atUser)
+                                Shown(P().DGV_3, "User Password"), Shown(P().DGV_3, "Client Password"), P().FactorySettingsbtn.Enabled,
+                                Value(P().DGV_3, "Adjust Date/Time"), Shown(P().DGV_0, "Door Nudging Delay (sec)")})
+        Assert.Equal(New Object() {3D, 10, "192.168.0.18", "HUB001", "Sample Company  ", False, False, False, New Date(2024, 6, 15, 10, 30, 0), True}, atUser)
         Hub.Disconnect()
         Open(Sas)
         Dim atSas = Ui.Run(Function() New Object() {Shown(P().DGV_3, "User Password"), Value(P().DGV_3, "User Password"),
@@ -189,6 +196,7 @@ Public Class ParametersTests
                    Edit(P().DGV_3, StopTime, Sub(c) CType(c, NumericUpDownEditingControl).Value = 2.5D)
                    P().ParametersLift2ToolStripMenuItem1.PerformClick()
                End Sub)
+        Ui.Run(Sub() Hub.Forms().Login.PasswordCheckBox.Checked = True)
         Hub.Login(Sas)
         Assert.True(Ui.WaitFor(Function() P().myBoardAddress.Text = "Lift 2 parameters"), "Lift 2 not shown")
         Dim shown = Ui.Run(Function()
@@ -197,8 +205,16 @@ Public Class ParametersTests
                                P().LiftsToolStripMenuItem.PerformClick()
                                Return lift2.Concat({Hub.Forms().SCADA.Visible, P().Visible, Ui.Form().nowInParamForm, Ui.Form().buffParam(1, 3)}).ToArray()
                            End Function)
+        ' The remembered password is offered again, also after a wrong one was tried and the login cancelled.
+        Ui.Run(Sub() Hub.Forms().SCADA.ParametersLift1ToolStripMenuItem.PerformClick())
+        Hub.Login("999999")
+        Assert.True(Ui.WaitFor(Function() Hub.Forms().Login.PasswordText.Text = "", 10))
+        Ui.Run(Sub() Hub.Forms().Login.Cancelbtn.PerformClick())
+        Ui.Run(Sub() Hub.Forms().SCADA.ParametersLift1ToolStripMenuItem.PerformClick())
+        Dim offered = Ui.Run(Function() Hub.Forms().Login.PasswordText.Text)
         Hub.Disconnect()
         Assert.Equal(New Object() {2, 2, 3D, True, False, False, CByte(30)}, shown)
+        Assert.Equal(Sas, offered)
     End Sub
 
     ''' <summary>16 changed bytes go out as a package of 15 and one of 1. Depends on the automatic box closing.</summary>

@@ -94,6 +94,18 @@ Public Class RecordsTests
             Assert.True(Ui.WaitFor(Function() Ui.Form().NbreOfRecords = 1, 10))
             Assert.Equal(New String() {"HUB002" & vbTab & "Tower B"}, File.ReadAllLines(ConnectionForm.EthernetRecordsFile))
             Assert.Equal(New Object() {"HUB002", "Tower B"}, Ui.Run(Function() New Object() {Ui.Form().Combo_IDs.Text, Ui.Form().Combo_Descr.Text}))
+            ' A typed IP, which no record holds (typing leaves no item selected, as Mono's ComboBox does only when told):
+            ' nothing is deleted and the boxes go back to the first record.
+            Ui.Post(Sub()
+                        Ui.Form().Combo_IDs.SelectedIndex = -1
+                        Ui.Form().Combo_IDs.Text = "127.0.0.1"
+                        Ui.Form().btnDeleteRecord.PerformClick()
+                    End Sub)
+            Threading.Thread.Sleep(1500)
+            keybd_event(&HD, 0, 0, 0)
+            keybd_event(&HD, 0, 2, 0)
+            Assert.True(Ui.WaitFor(Function() Ui.Form().Combo_IDs.Text = "HUB002", 10))
+            Assert.Equal(New String() {"HUB002" & vbTab & "Tower B"}, File.ReadAllLines(ConnectionForm.EthernetRecordsFile))
         Finally
             ForgetRecords()
         End Try
