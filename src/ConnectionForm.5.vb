@@ -19,10 +19,6 @@ Partial Public Class ConnectionForm
 
     ' Error codes returned as Ack
     Private Const OK As Integer = 48
-    ''' <summary>
-    ''' These codes, like most of the protocol constants below, double as positions in the
-    ''' FillCRCSet tables, so changing a value here also changes the CRC tables.
-    ''' </summary>
     Private Const Connect As Integer = 49
     Private Const Nocarrier As Integer = 51
     Private Const ErrorReply As Integer = 52
@@ -129,10 +125,7 @@ Partial Public Class ConnectionForm
         CRCHiSet(17) = 192
         CRCHiSet(18) = 128
         CRCHiSet(19) = 65
-        ' The named constants used as indices here and in the low table (20, 28, 30 to 45, 47
-        ' to 49, 51, 52, 54 and 57) only happen to equal these positions. Changing any of
-        ' those constants' values moves a table entry and corrupts every CRC.
-        CRCHiSet(HUB_RegisterCallsBytes) = 0
+        CRCHiSet(20) = 0
         CRCHiSet(21) = 193
         CRCHiSet(22) = 129
         CRCHiSet(23) = 64
@@ -140,36 +133,36 @@ Partial Public Class ConnectionForm
         CRCHiSet(25) = 193
         CRCHiSet(26) = 129
         CRCHiSet(27) = 64
-        CRCHiSet(NbreOfPossibleFaults) = 1
+        CRCHiSet(28) = 1
         CRCHiSet(29) = 192
-        CRCHiSet(Ack_HUBIdle) = 128
-        CRCHiSet(HUB_PCReqInfoSUBFC) = 65
-        CRCHiSet(HUB_NormalDataSUBFC) = 1
-        CRCHiSet(HUB_RegisterCallsSUBFC) = 192
-        CRCHiSet(HUB_EraseFaultsSUBFC) = 128
-        CRCHiSet(HUB_HomingReqSUBFC) = 65
-        CRCHiSet(HUB_ViewFaultsSUBFC) = 0
-        CRCHiSet(HUB_ReqToSetParamSUBFC) = 193
-        CRCHiSet(HUB_ReqToSetConnParamSUBFC) = 129
-        CRCHiSet(Ack_setConnParamSubFC) = 64
-        CRCHiSet(HUB_PCReqInfoSUBFC_v3_3) = 0
-        CRCHiSet(HUB_NormalDataBytesReceived) = 193
+        CRCHiSet(30) = 128
+        CRCHiSet(31) = 65
+        CRCHiSet(32) = 1
+        CRCHiSet(33) = 192
+        CRCHiSet(34) = 128
+        CRCHiSet(35) = 65
+        CRCHiSet(36) = 0
+        CRCHiSet(37) = 193
+        CRCHiSet(38) = 129
+        CRCHiSet(39) = 64
+        CRCHiSet(40) = 0
+        CRCHiSet(41) = 193
         CRCHiSet(42) = 129
-        CRCHiSet(HUB_CommErrSUBFC) = 64
-        CRCHiSet(HUB_PCReqBroadcastSUBFC) = 1
-        CRCHiSet(HUB_CRCErrSUBFC) = 192
+        CRCHiSet(43) = 64
+        CRCHiSet(44) = 1
+        CRCHiSet(45) = 192
         CRCHiSet(46) = 128
-        CRCHiSet(Ack_USBIdleSubFC) = 65
-        CRCHiSet(OK) = 0
-        CRCHiSet(Connect) = 193
+        CRCHiSet(47) = 65
+        CRCHiSet(48) = 0
+        CRCHiSet(49) = 193
         CRCHiSet(50) = 129
-        CRCHiSet(Nocarrier) = 64
-        CRCHiSet(ErrorReply) = 1
+        CRCHiSet(51) = 64
+        CRCHiSet(52) = 1
         CRCHiSet(53) = 192
-        CRCHiSet(NoDialTone) = 128
+        CRCHiSet(54) = 128
         CRCHiSet(55) = 65
         CRCHiSet(56) = 1
-        CRCHiSet(HUB_PCReqInfoBytesReceived) = 192
+        CRCHiSet(57) = 192
         CRCHiSet(58) = 128
         CRCHiSet(59) = 65
         CRCHiSet(60) = 0
@@ -371,8 +364,7 @@ Partial Public Class ConnectionForm
 
         '---- CRC Lo ----
         CRCLoSet(0) = 0
-        ' This is the low-byte half of the same table. The entries at constant-named indices
-        ' follow the same rule as in the high table.
+        ' This is the low-byte half of the same table.
         CRCLoSet(1) = 192
         CRCLoSet(2) = 193
         CRCLoSet(3) = 1
@@ -392,7 +384,7 @@ Partial Public Class ConnectionForm
         CRCLoSet(17) = 12
         CRCLoSet(18) = 13
         CRCLoSet(19) = 205
-        CRCLoSet(HUB_RegisterCallsBytes) = 15
+        CRCLoSet(20) = 15
         CRCLoSet(21) = 207
         CRCLoSet(22) = 206
         CRCLoSet(23) = 14
@@ -400,36 +392,36 @@ Partial Public Class ConnectionForm
         CRCLoSet(25) = 202
         CRCLoSet(26) = 203
         CRCLoSet(27) = 11
-        CRCLoSet(NbreOfPossibleFaults) = 201
+        CRCLoSet(28) = 201
         CRCLoSet(29) = 9
-        CRCLoSet(Ack_HUBIdle) = 8
-        CRCLoSet(HUB_PCReqInfoSUBFC) = 200
-        CRCLoSet(HUB_NormalDataSUBFC) = 216
-        CRCLoSet(HUB_RegisterCallsSUBFC) = 24
-        CRCLoSet(HUB_EraseFaultsSUBFC) = 25
-        CRCLoSet(HUB_HomingReqSUBFC) = 217
-        CRCLoSet(HUB_ViewFaultsSUBFC) = 27
-        CRCLoSet(HUB_ReqToSetParamSUBFC) = 219
-        CRCLoSet(HUB_ReqToSetConnParamSUBFC) = 218
-        CRCLoSet(Ack_setConnParamSubFC) = 26
-        CRCLoSet(HUB_PCReqInfoSUBFC_v3_3) = 30
-        CRCLoSet(HUB_NormalDataBytesReceived) = 222
+        CRCLoSet(30) = 8
+        CRCLoSet(31) = 200
+        CRCLoSet(32) = 216
+        CRCLoSet(33) = 24
+        CRCLoSet(34) = 25
+        CRCLoSet(35) = 217
+        CRCLoSet(36) = 27
+        CRCLoSet(37) = 219
+        CRCLoSet(38) = 218
+        CRCLoSet(39) = 26
+        CRCLoSet(40) = 30
+        CRCLoSet(41) = 222
         CRCLoSet(42) = 223
-        CRCLoSet(HUB_CommErrSUBFC) = 31
-        CRCLoSet(HUB_PCReqBroadcastSUBFC) = 221
-        CRCLoSet(HUB_CRCErrSUBFC) = 29
+        CRCLoSet(43) = 31
+        CRCLoSet(44) = 221
+        CRCLoSet(45) = 29
         CRCLoSet(46) = 28
-        CRCLoSet(Ack_USBIdleSubFC) = 220
-        CRCLoSet(OK) = 20
-        CRCLoSet(Connect) = 212
+        CRCLoSet(47) = 220
+        CRCLoSet(48) = 20
+        CRCLoSet(49) = 212
         CRCLoSet(50) = 213
-        CRCLoSet(Nocarrier) = 21
-        CRCLoSet(ErrorReply) = 215
+        CRCLoSet(51) = 21
+        CRCLoSet(52) = 215
         CRCLoSet(53) = 23
-        CRCLoSet(NoDialTone) = 22
+        CRCLoSet(54) = 22
         CRCLoSet(55) = 214
         CRCLoSet(56) = 210
-        CRCLoSet(HUB_PCReqInfoBytesReceived) = 18
+        CRCLoSet(57) = 18
         CRCLoSet(58) = 19
         CRCLoSet(59) = 211
         CRCLoSet(60) = 17
