@@ -26,9 +26,7 @@ Partial Public Class ConnectionForm
         TabOfPossibleFaults(10) = "Door is obstructed"
         TabOfPossibleFaults(12) = "Door clsd,not sfty"
         TabOfPossibleFaults(13) = "Fail to close door"
-        ' This slot is indexed by DelayForReqInfo rather than a literal number, so changing that
-        ' value moves this text to a different fault code.
-        TabOfPossibleFaults(DelayForReqInfo) = "Contactors jammed"
+        TabOfPossibleFaults(15) = "Contactors jammed"
         TabOfPossibleFaults(16) = "Motor overheating"
         TabOfPossibleFaults(18) = "External err.(VVVF)"
 
@@ -47,9 +45,7 @@ Partial Public Class ConnectionForm
             TabOfPossibleFaults(19) = "Wrong dir. moving"
         End If
 
-        ' Indexed by HUB_RegisterCallsBytes, not a literal number; changing that value moves this
-        ' text to another code, as with the slot above.
-        TabOfPossibleFaults(HUB_RegisterCallsBytes) = "No MCI CANx2 Data"
+        TabOfPossibleFaults(20) = "No MCI CANx2 Data"
         TabOfPossibleFaults(21) = "No Data from CANBUS"
         TabOfPossibleFaults(22) = "Limit switch Dn fault"
         TabOfPossibleFaults(23) = "Safety Gear fault"

@@ -11,10 +11,6 @@ Partial Public Class ConnectionForm
 #Region "Constants"
 
     Public Const messageToScrollLength As Integer = 100
-    ''' <summary>
-    ''' Besides its name, FrameBuild uses this value as the number of parameters per
-    ''' set-parameter package.
-    ''' </summary>
     Public Const DelayForReqInfo As Integer = 15
 
     ' Error codes returned as Ack
@@ -734,16 +730,15 @@ Partial Public Class ConnectionForm
 
 
                     For k = 0 To (frame(6) - 1) Step 1
-                        ' DelayForReqInfo (15) acts as the package stride here, so it has to
-                        ' match the 15 parameters behind the 54-byte size. The index is sent
-                        ' plus 256: index 5 becomes 261 and goes out as 1, 5. Indices above
-                        ' 65279 would not fit in the two bytes.
-                        paramIndex = indexesOfParamToSet((paramToSetPackageNo * DelayForReqInfo) + k) + 256
+                        ' A package holds 15 parameters, as in the 54-byte size above. The
+                        ' index is sent plus 256: index 5 becomes 261 and goes out as 1, 5.
+                        ' Indices above 65279 would not fit in the two bytes.
+                        paramIndex = indexesOfParamToSet((paramToSetPackageNo * 15) + k) + 256
                         frame(7 + (k * 3)) = paramIndex >> 8
                         frame(8 + (k * 3)) = paramIndex And 255
                         ' The value is read from this lift's row of buffParam at the unshifted
                         ' index.
-                        frame(9 + (k * 3)) = buffParam(LiftN, indexesOfParamToSet((paramToSetPackageNo * DelayForReqInfo) + k))
+                        frame(9 + (k * 3)) = buffParam(LiftN, indexesOfParamToSet((paramToSetPackageNo * 15) + k))
                     Next
 
                 'PC want to set new connection parameters

@@ -68,7 +68,7 @@ Partial Public Class ConnectionForm
                                         End If
                                     Else
                                         LiftDisplay(indexLift, False)
-                                        nbreOfFloors(indexLift) = HUB_RegisterCallsSUBFC
+                                        nbreOfFloors(indexLift) = 33
                                     End If
                                 Next indexLift
                                 nbreOfPresentLifts = liftPresenceArray(0) + liftPresenceArray(1) + liftPresenceArray(2) + liftPresenceArray(3)
@@ -128,7 +128,7 @@ Partial Public Class ConnectionForm
                             Else
                                 singleNbOfCommErr(LiftN) = 0
                                 liftLeftTheBus(LiftN) = 1
-                                nbreOfFloors(LiftN) = HUB_RegisterCallsSUBFC
+                                nbreOfFloors(LiftN) = 33
                                 nbOfCommErr += 1
                                 If (liftNo - 1) = LiftN Then
                                     Faults.Close()
@@ -202,16 +202,16 @@ Partial Public Class ConnectionForm
                                                 Normal = 14
                                             ElseIf MZ_Version = 0 Then
                                                 MCI_HC_Assignment = 14
-                                                Normal = DelayForReqInfo
+                                                Normal = 15
                                             End If
                                         Else
                                             EvdelinVersion(LiftN) = 3
                                             MCI_HC_Assignment = 999
                                             Normal = 14
                                         End If
-                                    ElseIf infoPackageNbreReceived(LiftN) = HUB_RegisterCallsBytes Then
+                                    ElseIf infoPackageNbreReceived(LiftN) = 20 Then
                                         SubFC(LiftN) = HUB_NormalDataSUBFC
-                                        j = HUB_ReqToSetConnParamSUBFC
+                                        j = 38
                                         k = 973
                                     End If
 
@@ -257,8 +257,8 @@ Partial Public Class ConnectionForm
                                                 Parameters.ColorDataGridView(Parameters.DGV_3, 21)
                                                 Parameters.ColorDataGridView(Parameters.DGV_4, 14)
                                                 Parameters.ColorDataGridView(Parameters.DGV_5, 7)
-                                                Parameters.ColorDataGridView(Parameters.DGV_FloorPos, HUB_NormalDataSUBFC)
-                                                Parameters.ColorDataGridView(Parameters.DGV_DAP, HUB_NormalDataSUBFC)
+                                                Parameters.ColorDataGridView(Parameters.DGV_FloorPos, 32)
+                                                Parameters.ColorDataGridView(Parameters.DGV_DAP, 32)
                                                 If AccessibilityOfSomeParam(LiftN) = 0 Or AccessibilityOfSomeParam(LiftN) = 2 Then
                                                     Parameters.MakeSomeNotAccessible()
                                                     AccessibilityOfSomeParam(LiftN) = 0
@@ -471,7 +471,7 @@ Partial Public Class ConnectionForm
                             waitAnswerTime = 0
                         Case 6 ' Reqfaults 
                             If SubFC(LiftN) = HUB_ViewFaultsSUBFC Then
-                                k = OK
+                                k = 48
                                 faultPackageNbreReceived(LiftN) = receivedFrameBuffer(4)
                                 If faultPackageNbreReceived(LiftN) = 0 Then
                                     nb = receivedFrameBuffer(5) 'Nbre of faults
@@ -485,7 +485,7 @@ Partial Public Class ConnectionForm
                                 If nb <> 0 Then
                                     If faultPackageNbreReceived(LiftN) = faultPackageNbre(LiftN) Then
                                         If faultPackageNbreReceived(LiftN) = faultPackageNbreDiv - 1 Then
-                                            If faultPackageNbreMod <> 0 Then k = faultPackageNbreMod * 4 Else k = OK
+                                            If faultPackageNbreMod <> 0 Then k = faultPackageNbreMod * 4 Else k = 48
                                         End If
                                         For faultFrameLine As Integer = 0 To k - 1
                                             If faultPackageNbre(LiftN) * 12 * 4 + faultFrameLine > faultsBuff.GetUpperBound(0) Or 6 + faultFrameLine > length - 3 Then Exit For

@@ -518,7 +518,7 @@ Partial Public Class ConnectionForm
                     ' Cleaning-up of the values
                     For i As Integer = 0 To 3
                         liftPresenceArray(i) = 0
-                        nbreOfFloors(i) = HUB_RegisterCallsSUBFC
+                        nbreOfFloors(i) = 33
                         hubRequest(i) = 0
                         BackToReqInfo_Normal(i) = False
                         For j As Integer = 0 To 3

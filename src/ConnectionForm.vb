@@ -451,17 +451,17 @@ Partial Public Class ConnectionForm
 
     '*************************************************************************
     'Variables used to store and display calls
-    Public CarCallsLift(3, HUB_NormalDataSUBFC - 1) As Label
+    Public CarCallsLift(3, 31) As Label
 
     ''' <summary>
-    ''' Also 32 labels, taken from HUB_NormalDataSUBFC.
+    ''' Also 32 labels.
     ''' </summary>
-    Public HallCalls1(HUB_NormalDataSUBFC - 1) As Label
+    Public HallCalls1(31) As Label
 
     ''' <summary>
-    ''' HUB_PCReqInfoSUBFC - 1 = 30 gives 31 labels, one fewer than HallCalls1.
+    ''' Upper bound 30 gives 31 labels, one fewer than HallCalls1.
     ''' </summary>
-    Public HallCalls2(HUB_PCReqInfoSUBFC - 1) As Label
+    Public HallCalls2(30) As Label
 
     ''' <summary>
     ''' Four bytes per lift hold 32 bits, the same count as the CarCallsLift labels per lift.
@@ -563,11 +563,9 @@ Partial Public Class ConnectionForm
     Public MCI_HC_Assignment = 14
 
     ''' <summary>
-    ''' Normal takes its value from DelayForReqInfo (15), one above MCI_HC_Assignment (14) and the
-    ''' status codes 0 to 13. Changing DelayForReqInfo moves Normal too, and a value such as 5 would
-    ''' make it equal Landing.
+    ''' Normal is 15, one above MCI_HC_Assignment (14) and the status codes 0 to 13.
     ''' </summary>
-    Public Normal = DelayForReqInfo
+    Public Normal = 15
 
     Public changeInDisplay = False
 

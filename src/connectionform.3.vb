@@ -457,7 +457,7 @@ Partial Public Class ConnectionForm
 
             HomingLab(LiftNbre).Image = My.Resources.HomingOff2
             ' Every lift starts with the same floor count until set otherwise.
-            nbreOfFloors(LiftNbre) = HUB_RegisterCallsSUBFC
+            nbreOfFloors(LiftNbre) = 33
             'Accessibility to params
             AccessibilityOfSomeParam(LiftNbre) = 2
         Next
