@@ -36,8 +36,8 @@ Partial Public Class ConnectionForm
         If MsgBoxResult = Nothing Then
             ' Key down, then key up (flag 2 releases it); Enter goes to whichever window has
             ' focus, expected to be the message box.
-            keybd_event(Keys.Return, 0, 0, 0)
-            keybd_event(Keys.Return, 0, 2, 0)
+            keybd_event(Keys.Return, 0, KEYEVENTF_KEYDOWN, 0)
+            keybd_event(Keys.Return, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
 

@@ -33,12 +33,12 @@ Partial Public Class ConnectionForm
         ' Codes 11, 14, 17 and 19 mean different faults on each controller version. For any
         ' MZ_Version other than 0 or 1, none of these four slots is written, and each keeps
         ' whatever it held before.
-        If MZ_Version = 1 Then
+        If MZ_Version = MZ_Version_IST Then
             TabOfPossibleFaults(11) = "C Door opnd in travl"
             TabOfPossibleFaults(14) = "Replace board damaged"
             TabOfPossibleFaults(17) = "Limit Switch Flt"
             TabOfPossibleFaults(19) = "Power failure"
-        ElseIf MZ_Version = 0 Then
+        ElseIf MZ_Version = MZ_Version_Standard Then
             TabOfPossibleFaults(11) = "Fail to open door"
             TabOfPossibleFaults(14) = "Operat. days exprd"
             TabOfPossibleFaults(17) = "Limit Sw. Up Flt"

@@ -47,7 +47,7 @@ Partial Public Class ConnectionForm
         If btnEthernetCheck.Checked = True Then
             ' Type 5 is Ethernet. Types 1 to 4 are RS232, USB, line modem and GSM modem, as set in
             ' btnConnect_Click.
-            connectionType = 5
+            connectionType = Conn_Ethernet
             EthernetComponentsAppear()
             'Disapear the Rs232 Comports
             Label2.Visible = False
@@ -164,31 +164,31 @@ Partial Public Class ConnectionForm
         Next
 
         'Initialise and Get the Current Connection Type
-        securityLevel = 0	'To give access to variables' values of all the types (User, Technician and Expert)
+        securityLevel = DummyLevel	'To give access to variables' values of all the types (User, Technician and Expert)
         loginPassword = ""	'To initialize the loginPassword
         rememberPasswordChecked = False ' To initialise the check Box "remember password"
-        currentForm = 1
+        currentForm = ConnectionF
         nowInParamForm = False
 
         Select Case connectionType
-            Case 1
+            Case Conn_RS232
                 connString = "RS232"
                 'If it is a serial port connection
-            Case 2
+            Case Conn_USB
                 connString = "USB"
                 'If it is a USB connection
-            Case 3
+            Case Conn_LineModem
                 connString = "Line Modem"
                 'If it is a serial port connection through modem
-            Case 4
+            Case Conn_GSMModem
                 connString = "GSM Modem"
                 'If it is a serial port connection through GSM modem
-            Case 5
+            Case Conn_Ethernet
                 connString = "Ethernet"
                 'If it is an ethernet connection
         End Select
 
-        If connectionType <> 5 Then
+        If connectionType <> Conn_Ethernet Then
             'If it is a Serial Port connection
             serialConnectionCutted = False
             'Get the port name from the combo box that shows the names
@@ -210,9 +210,9 @@ Partial Public Class ConnectionForm
                 istempMessage = False
                 Exit Sub
             End Try
-            currentForm = 1
+            currentForm = ConnectionF
 
-            If connectionType = 3 Or connectionType = 4 Then
+            If connectionType = Conn_LineModem Or connectionType = Conn_GSMModem Then
                 tryToConnectToModem = True
                 'INITIALIZE THE VARIABLES
                 initByteIndex = 0
@@ -221,7 +221,7 @@ Partial Public Class ConnectionForm
                 nbreOfInitBytes = InitialisingString.Length
                 'We set the threshold at 1 because the first two bytes received will be discarded
                 Serial_Port.ReceivedBytesThreshold = 1
-                modemStatus = 1
+                modemStatus = ModemInitialization
                 COMModem_Line_GSM.Interval = 50
 
                 'START THE INITIALISING TIMER
@@ -510,7 +510,7 @@ Partial Public Class ConnectionForm
         Communication_Timer.Enabled = False
 
         Me.Show()
-        currentForm = 1 '<------------NAME OF FORM (CONNECTION FORM)
+        currentForm = ConnectionF '<------------NAME OF FORM (CONNECTION FORM)
         SCADA.Hide() '<--------------Name of the formthat will disapear as the program is disconnecting -> SCADA Form
         Parameters.Hide()
         nowInParamForm = False
@@ -525,18 +525,18 @@ Partial Public Class ConnectionForm
         Select Case connectionType
             ' For modems the screen is not restored here. The modem timer is restarted at 50 ms
             ' with status 7 if the modem had reached status 6, otherwise with status 8.
-            Case 3, 4 'A modem connection
+            Case Conn_LineModem, Conn_GSMModem 'A modem connection
                 COMModem_Line_GSM.Enabled = False
                 COMModem_Line_GSM.Interval = 50
                 COMModem_Line_GSM.Enabled = True
-                If modemStatus = 6 Then
-                    modemStatus = 7
+                If modemStatus = ModemDATA Then
+                    modemStatus = ModemEscapeToCommandMode
                 Else
-                    modemStatus = 8
+                    modemStatus = ModemEscapeToCommandModeSent
                 End If
-            Case 1, 2, 5 'A serial port connection or ethernet
+            Case Conn_RS232, Conn_USB, Conn_Ethernet 'A serial port connection or ethernet
                 DisconnectDisplay()
-                If Not connectionType = 5 Then
+                If Not connectionType = Conn_Ethernet Then
                     lstCOMPorts.Items.Clear()
                     ' Skipped when the port failed to open, because there is nothing to discard or
                     ' drain.
@@ -559,7 +559,7 @@ Partial Public Class ConnectionForm
                 btnConnect.Enabled = True
                 btnDisconnect.Enabled = False
                 MenuStrip1.Enabled = False
-                If connectionType = 5 Then
+                If connectionType = Conn_Ethernet Then
                     'Exception occurs if the task is not well canceled
                     Try
                         UDP_Port.Close()

@@ -655,10 +655,10 @@ Partial Public Class ConnectionForm
 
                 Case HUB_PCReqBroadcastSUBFC
                     '######################### Break frame when no special function is used ####################     
-                    If connectionType = 5 Then
+                    If connectionType = Conn_Ethernet Then
                         ' Six bytes in all: the header with length 6, then the CRC at
                         ' positions 4 and 5.
-                        frame(3) = 6
+                        frame(3) = PCReqBroadcastBytes
                         ReDim Preserve frame(5)
                     Else
                         ' Other connection types get an extra leading byte holding the total
@@ -670,13 +670,13 @@ Partial Public Class ConnectionForm
                         frame(1) = hubAdress
                         frame(2) = HUBCode
                         frame(3) = subfc
-                        frame(4) = 6
+                        frame(4) = PCReqBroadcastBytes
                         ReDim Preserve frame(6)
                     End If
 
                 Case HUB_PCReqInfoSUBFC      ' PC req info to the HUB = send 1 = Break Frame
 
-                    frame(3) = 7
+                    frame(3) = HUB_PCReqInfoBytes
                     ' Sizing the array to frame(3) bytes makes the length byte decide where
                     ' the CRC goes. Here frame(4) carries the info package number and the CRC
                     ' sits at 5 and 6.
@@ -694,7 +694,7 @@ Partial Public Class ConnectionForm
 
                     ' Nine bytes: the two request bytes and the fault package number, with the
                     ' CRC at 7 and 8.
-                    frame(3) = 9        'Frame length = number of bytes send by PC
+                    frame(3) = HUB_ViewFaultsBytes        'Frame length = number of bytes send by PC
                     ReDim Preserve frame(frame(3) - 1)
                     frame(4) = hubRequest(LiftN) >> 8 'Send high byte of HUB settings 
                     frame(5) = hubRequest(LiftN) And 255
@@ -744,7 +744,7 @@ Partial Public Class ConnectionForm
                 'PC want to set new connection parameters
                 Case HUB_ReqToSetConnParamSUBFC
 
-                    If connectionType = 5 Then
+                    If connectionType = Conn_Ethernet Then
 
                         ' 7 + 2n bytes: the header, the count n, n pairs of (offset index,
                         ' value), then the CRC. For n = 3 that is 13 bytes.
@@ -770,7 +770,7 @@ Partial Public Class ConnectionForm
                         ReDim frame(4)
                         frame(0) = 8 + (nbreOfConnParamToSet * 2)
                         frame(1) = hubAdress
-                        frame(2) = 102
+                        frame(2) = HUBCode
                         frame(3) = subfc
                         frame(4) = 7 + (nbreOfConnParamToSet * 2)
                         ' ReDim up to index frame(4) gives frame(4) + 1 elements, which leaves
@@ -810,7 +810,7 @@ Partial Public Class ConnectionForm
 
 
         '----- CRC(Frame information) calculation, fc and data only, CRC is not included in this calculation -----
-        If ((subfc = HUB_PCReqBroadcastSUBFC Or subfc = HUB_ReqToSetConnParamSUBFC) And connectionType <> 5) Then
+        If ((subfc = HUB_PCReqBroadcastSUBFC Or subfc = HUB_ReqToSetConnParamSUBFC) And connectionType <> Conn_Ethernet) Then
             ' For prefixed frames the length is read from frame(0) and the CRC starts at
             ' frame(1), so the prefix byte is never checksummed.
             frameLength = frame(0)

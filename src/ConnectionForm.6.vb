@@ -22,40 +22,40 @@ Partial Public Class ConnectionForm
             statusLabelText = ""
 
             Select Case connectionType
-                Case Is = 3, Is = 4 ' if connection type = modems
+                Case Is = Conn_LineModem, Is = Conn_GSMModem ' if connection type = modems
                     Select Case modemStatus
-                        Case 2
+                        Case ModemInitSent
 
-                            If buffer(0) = OK And buffer(1) = 13 Then ' we received an OK Message when excuting AT&F command
+                            If buffer(0) = OK And buffer(1) = CarriageReturn Then ' we received an OK Message when excuting AT&F command
                                 statusLabelText = "Modem Initialized ..."
                                 Me.Invoke(New MethodInvoker(AddressOf BtnDisconnectEnable))
-                                modemStatus = 4
+                                modemStatus = ModemNbreDialing
                                 nbreOfDialAttempts = 0
                             Else ' we received an ERROR or FAIL Messagae when excuting AT&F command.
                                 statusLabelText = "Error initializing Modem ..."
                             End If
-                        Case Is = 5 'if we sent ATD command
+                        Case Is = ModemNbreDialed 'if we sent ATD command
                             Select Case buffer(0) ' we are checking the first byte of the message we received
-                                Case Is = 49 ' we received 1 meaning Connecting.
-                                    modemStatus = 6
-                                Case Is = 51 ' we received 3 meaning No Carrier
-                                    modemStatus = 4
+                                Case Is = Connect ' we received 1 meaning Connecting.
+                                    modemStatus = ModemDATA
+                                Case Is = Nocarrier ' we received 3 meaning No Carrier
+                                    modemStatus = ModemNbreDialing
                                     statusLabelText = "No Carrier ..."
-                                Case Is = 52 'we received 4 meaning Error
-                                    modemStatus = 4
+                                Case Is = ErrorReply 'we received 4 meaning Error
+                                    modemStatus = ModemNbreDialing
                                     statusLabelText = "Error ..."
-                                Case Is = 54 'we received 6 meaning no dial tone
-                                    modemStatus = 4
+                                Case Is = NoDialTone 'we received 6 meaning no dial tone
+                                    modemStatus = ModemNbreDialing
                                     statusLabelText = "No dial Tone ..."
-                                Case Is = 55 'we received 7 meaning busy tone
-                                    modemStatus = 4
+                                Case Is = BusyTone 'we received 7 meaning busy tone
+                                    modemStatus = ModemNbreDialing
                                     statusLabelText = "Busy Tone ..."
                             End Select
-                        Case 8 ' waiting for CONNECT message
-                            If buffer(1) = 13 Then ' we have recived a connect
-                                modemStatus = 9
+                        Case ModemEscapeToCommandModeSent ' waiting for CONNECT message
+                            If buffer(1) = CarriageReturn Then ' we have recived a connect
+                                modemStatus = ModemGoesOnHook
                             End If
-                        Case 6 ' connected, we go direct to frame processing
+                        Case ModemDATA ' connected, we go direct to frame processing
                             GoTo FrameProcessing
                     End Select
                     If Not statusLabelText = "" Then
@@ -67,7 +67,7 @@ Partial Public Class ConnectionForm
                     Serial_Port.DiscardInBuffer()
                     Exit Sub
 
-                Case Is = 1, Is = 2 ' cable and fiber-Optic Connection---we go direct to frame processing
+                Case Is = Conn_RS232, Is = Conn_USB ' cable and fiber-Optic Connection---we go direct to frame processing
                 Case Else
                     Exit Sub
             End Select
@@ -232,12 +232,12 @@ FrameProcessing:
                 ParametersMenu(index).Visible = False
             ElseIf nbreOfPresentLifts = 0 Then
                 Me.Show()
-                currentForm = 1
+                currentForm = ConnectionF
                 Me.MenuStrip1.Enabled = False
                 SCADA.MenuStrip1.Enabled = True
                 EnabledControlsAfterSendingRegistringCalls()
                 SCADA.Hide()
-                securityLevel = 0
+                securityLevel = DummyLevel
                 loginPassword = ""
                 rememberPasswordChecked = False
                 Faults.Close()

@@ -31,7 +31,7 @@ Partial Public Class ConnectionForm
             If FC = HUBCode And receivedFrameBuffer(1) = HUBCode Then
                 ' Only the Hub/PC communication is treated, and the frame is disregarded if the transmitting board is not already in the lift presence table
 
-                If (liftPresenceArray(receivedFrameBuffer(0) - 9) = 1 Or receivedFrameBuffer(2) = HUB_PCReqBroadcastSUBFC Or receivedFrameBuffer(2) = Ack_setConnParamSubFC Or receivedFrameBuffer(2) = 55) Then ' To be sure the frame was emitted by a board already known by the PC
+                If (liftPresenceArray(receivedFrameBuffer(0) - 9) = 1 Or receivedFrameBuffer(2) = HUB_PCReqBroadcastSUBFC Or receivedFrameBuffer(2) = Ack_setConnParamSubFC Or receivedFrameBuffer(2) = HUB_ResetSUBFC) Then ' To be sure the frame was emitted by a board already known by the PC
                     hubX_Adress = receivedFrameBuffer(0)
                     LiftN = hubX_Adress - 9
 
@@ -90,7 +90,7 @@ Partial Public Class ConnectionForm
                                     Me.Refresh()
                                     istempMessage = False
                                     Me.Show()
-                                    currentForm = 1 ' stay in connection form 
+                                    currentForm = ConnectionF ' stay in connection form 
                                     MenuStrip1.Enabled = False
                                     Parameters.Hide()
                                     nowInParamForm = False
@@ -141,7 +141,7 @@ Partial Public Class ConnectionForm
                                         nowInParamForm = False
                                         Parameters.MenuStrip1.Enabled = True
                                         Me.Show()
-                                        currentForm = 1
+                                        currentForm = ConnectionF
                                     End If
                                 End If
                                 ShowAutomaticMsgBox("evdeLin Board numbered : " & (LiftN + 1).ToString & " left the Bus !", MsgBoxStyle.Information, (LiftN + 1).ToString)
@@ -196,16 +196,16 @@ Partial Public Class ConnectionForm
                                         j = 23
                                         k = 950
                                         If receivedFrameBuffer(2) = HUB_PCReqInfoSUBFC Then
-                                            EvdelinVersion(LiftN) = 4
-                                            If MZ_Version = 1 Then
+                                            EvdelinVersion(LiftN) = EvdelinV3_4
+                                            If MZ_Version = MZ_Version_IST Then
                                                 MCI_HC_Assignment = 999
                                                 Normal = 14
-                                            ElseIf MZ_Version = 0 Then
+                                            ElseIf MZ_Version = MZ_Version_Standard Then
                                                 MCI_HC_Assignment = 14
                                                 Normal = 15
                                             End If
                                         Else
-                                            EvdelinVersion(LiftN) = 3
+                                            EvdelinVersion(LiftN) = EvdelinV3_3
                                             MCI_HC_Assignment = 999
                                             Normal = 14
                                         End If
@@ -259,9 +259,9 @@ Partial Public Class ConnectionForm
                                                 Parameters.ColorDataGridView(Parameters.DGV_5, 7)
                                                 Parameters.ColorDataGridView(Parameters.DGV_FloorPos, 32)
                                                 Parameters.ColorDataGridView(Parameters.DGV_DAP, 32)
-                                                If AccessibilityOfSomeParam(LiftN) = 0 Or AccessibilityOfSomeParam(LiftN) = 2 Then
+                                                If AccessibilityOfSomeParam(LiftN) = NotAccessible Or AccessibilityOfSomeParam(LiftN) = MaybeAccessOrNot Then
                                                     Parameters.MakeSomeNotAccessible()
-                                                    AccessibilityOfSomeParam(LiftN) = 0
+                                                    AccessibilityOfSomeParam(LiftN) = NotAccessible
                                                 Else
                                                     Parameters.MakeThemAccessible()
                                                 End If
@@ -278,12 +278,12 @@ Partial Public Class ConnectionForm
                                             Parameters.Hide()
                                             nowInParamForm = False
                                         ElseIf Not nowInParamForm And Not isRepetetiveReqInfo(LiftN) Then
-                                            If securityLevel = 0 Then
-                                                currentForm = 1
+                                            If securityLevel = DummyLevel Then
+                                                currentForm = ConnectionF
                                                 Login.Show()
                                             Else
                                                 SCADA.Show()
-                                                currentForm = 2
+                                                currentForm = SCADAF
                                                 SCADA.MenuStrip1.Enabled = True
                                                 Me.Hide()
 

@@ -18,7 +18,7 @@ Partial Public Class ConnectionForm
         i = 0
 
         Select Case connectionType
-            Case 1, 2
+            Case Conn_RS232, Conn_USB
                 objSearcher = New ManagementObjectSearcher("SELECT * FROM Win32_PNPEntity")
 
                 Dim PnPEntity As ManagementBaseObject
@@ -31,11 +31,11 @@ Partial Public Class ConnectionForm
                             If deviceId.Contains("USB\") Then
                                 ' USB COM devices count only for type 2 and only with that id
                                 ' string. Non-USB COM devices count only for type 1.
-                                If connectionType = 2 And deviceId.Contains("VID_227C") Then
+                                If connectionType = Conn_USB And deviceId.Contains("VID_227C") Then
                                     found = True
                                 End If
                             Else
-                                If connectionType = 1 Then
+                                If connectionType = Conn_RS232 Then
                                     found = True
                                 End If
                             End If
@@ -49,7 +49,7 @@ Partial Public Class ConnectionForm
                         End If
                     End If
                 Next
-            Case 3, 4
+            Case Conn_LineModem, Conn_GSMModem
                 ' Types 3 and 4 take every modem by the port it is attached to.
                 objSearcher = New ManagementObjectSearcher("SELECT * FROM Win32_POTSModem")
                 Dim potsModem As ManagementBaseObject
@@ -61,7 +61,7 @@ Partial Public Class ConnectionForm
         End Select
 
         ' Type 5 builds no searcher here and uses no COM list.
-        If (connectionType <> 5) Then
+        If (connectionType <> Conn_Ethernet) Then
             objSearcher.Dispose()
             ' The loop runs once. Continue While re-enters only when removals emptied the list, so
             ' it ends in the "Ports Not Found" branch.
@@ -114,7 +114,7 @@ Partial Public Class ConnectionForm
     Private Sub COMModem_Line_GSM_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COMModem_Line_GSM.Tick
 
         Select Case modemStatus
-            Case 1
+            Case ModemInitialization
                 btnDisconnect.Enabled = False
                 WriteToStatus("Modem initialization in progress")
                 istempMessage = False
@@ -130,18 +130,18 @@ Partial Public Class ConnectionForm
                     Catch ex As Exception
                         WriteToStatus("Connection error")
                         istempMessage = False
-                        modemStatus = 9
+                        modemStatus = ModemGoesOnHook
                     End Try
                 ElseIf (echo = False) Then
                     Serial_Port.ReceivedBytesThreshold = 2
                     Try
                         Serial_Port.DiscardInBuffer()
                         Serial_Port.Write(vbCr)
-                        modemStatus = 2
+                        modemStatus = ModemInitSent
                     Catch ex As Exception
                         WriteToStatus("Connection error")
                         istempMessage = False
-                        modemStatus = 9
+                        modemStatus = ModemGoesOnHook
                     End Try
                     initByteIndex = 0
                     COMModem_Line_GSM.Enabled = False
@@ -151,9 +151,9 @@ Partial Public Class ConnectionForm
                     echo = False
                 End If
 
-            Case 2 ' Initialization of the modem failed
+            Case ModemInitSent ' Initialization of the modem failed
                 initByteIndex = 0
-                modemStatus = 1
+                modemStatus = ModemInitialization
                 Serial_Port.ReceivedBytesThreshold = 1
                 WriteToStatus("Modem initialization failed.Wait...")
                 istempMessage = False
@@ -162,7 +162,7 @@ Partial Public Class ConnectionForm
                 COMModem_Line_GSM.Interval = 50
                 COMModem_Line_GSM.Enabled = True
 
-            Case 4 ' modem initialized ==> call...
+            Case ModemNbreDialing ' modem initialized ==> call...
                 nbreOfDialAttempts = nbreOfDialAttempts + 1
                 ' Five dial attempts, 2 s apart. The sixth tick goes to hang-up in state 8.
                 If (nbreOfDialAttempts <= 5) Then
@@ -175,40 +175,40 @@ Partial Public Class ConnectionForm
                     Try
                         Serial_Port.DiscardInBuffer()
                         Serial_Port.Write(DialString + phoneNbre + vbCr)
-                        modemStatus = 5
+                        modemStatus = ModemNbreDialed
                     Catch ex As Exception
                         WriteToStatus("Connection error")
                         istempMessage = False
-                        modemStatus = 9
+                        modemStatus = ModemGoesOnHook
                     End Try
                 Else
                     WriteToStatus("No answer")
                     istempMessage = False
-                    modemStatus = 8
+                    modemStatus = ModemEscapeToCommandModeSent
                 End If
 
             ' From here Communication_Timer takes over and this timer stops.
-            Case 6 'After the call, a pool of the CD line is made in the function of the communication timer
+            Case ModemDATA 'After the call, a pool of the CD line is made in the function of the communication timer
                 Communication_Timer.Enabled = True
                 COMModem_Line_GSM.Enabled = False
 
-            Case 7 'Disconnect
+            Case ModemEscapeToCommandMode 'Disconnect
                 Try
                     Serial_Port.DiscardInBuffer()
                     ' OnLineCommandMode is sent first, and ATH0 follows in state 8 after 2 s.
                     Serial_Port.Write(OnLineCommandMode)
-                    modemStatus = 8
+                    modemStatus = ModemEscapeToCommandModeSent
                 Catch ex As Exception
                     WriteToStatus("Connection error")
                     istempMessage = False
-                    modemStatus = 9
+                    modemStatus = ModemGoesOnHook
                 End Try
                 COMModem_Line_GSM.Enabled = False
                 COMModem_Line_GSM.Interval = 2000
                 COMModem_Line_GSM.Enabled = True
                 Serial_Port.ReceivedBytesThreshold = 2
 
-            Case 8
+            Case ModemEscapeToCommandModeSent
                 ' ATH0 is resent every 50 ms until modemStatus is changed elsewhere.
                 COMModem_Line_GSM.Enabled = False
                 COMModem_Line_GSM.Interval = 50
@@ -219,10 +219,10 @@ Partial Public Class ConnectionForm
                 Catch ex As Exception
                     WriteToStatus("Connection error")
                     istempMessage = False
-                    modemStatus = 9
+                    modemStatus = ModemGoesOnHook
                 End Try
 
-            Case 9
+            Case ModemGoesOnHook
                 btnConnect.Enabled = True
                 btnDisconnect.Enabled = False
                 Try
@@ -370,7 +370,7 @@ Partial Public Class ConnectionForm
                         framesRead = 0
                         If (Not repetetiveBroadcast) Then
                             Me.Show()
-                            currentForm = 1
+                            currentForm = ConnectionF
                             MenuStrip1.Enabled = False
                             SCADA.MenuStrip1.Enabled = True
                             EnabledControlsAfterSendingRegistringCalls()
@@ -480,7 +480,7 @@ Partial Public Class ConnectionForm
                     ' Ethernet sends the lift frames as they are. Serial sends a leading byte
                     ' holding the total length, which includes that byte. Two 6-byte lift frames
                     ' give index 13 and buffer(0) = 13, so the total must stay under 256.
-                    If connectionType = 5 Then
+                    If connectionType = Conn_Ethernet Then
                         ReDim buffer(index - 1)
                     Else
                         index = index + 1
@@ -542,7 +542,7 @@ Partial Public Class ConnectionForm
 
             If sendFrame Then
                 nbOfCommErr = 0
-                If (connectionType <> 5) Then
+                If (connectionType <> Conn_Ethernet) Then
                     Try
                         Serial_Port.DiscardOutBuffer()
                         Serial_Port.DiscardInBuffer()

@@ -327,7 +327,7 @@ Partial Public Class ConnectionForm
         FloorNumbre(3) = SCADA.UC_FloorNo4
 
         ' Any value other than 0 or 1 leaves InOut unassigned and all eight IO views visible.
-        If MZ_Version = 1 Then  'CAN
+        If MZ_Version = MZ_Version_IST Then  'CAN
             InOut(0) = SCADA.UC_IOView_IST1
             InOut(1) = SCADA.UC_IOView_IST2
             InOut(2) = SCADA.UC_IOView_IST3
@@ -336,7 +336,7 @@ Partial Public Class ConnectionForm
             SCADA.UC_IOView2.Visible = False
             SCADA.UC_IOView3.Visible = False
             SCADA.UC_IOView4.Visible = False
-        ElseIf MZ_Version = 0 Then  'RS485
+        ElseIf MZ_Version = MZ_Version_Standard Then  'RS485
             InOut(0) = SCADA.UC_IOView1
             InOut(1) = SCADA.UC_IOView2
             InOut(2) = SCADA.UC_IOView3
@@ -459,7 +459,7 @@ Partial Public Class ConnectionForm
             ' Every lift starts with the same floor count until set otherwise.
             nbreOfFloors(LiftNbre) = 33
             'Accessibility to params
-            AccessibilityOfSomeParam(LiftNbre) = 2
+            AccessibilityOfSomeParam(LiftNbre) = MaybeAccessOrNot
         Next
 
 
@@ -531,7 +531,7 @@ Partial Public Class ConnectionForm
         If btnRS232Check.Checked Then
             ' Every switch resets the indicator to red, disables btnConnect and empties the port
             ' list, so a port found for the previous type is never kept.
-            connectionType = 1
+            connectionType = Conn_RS232
             connectionOvalShape.FillColor = Color.Red
             lstCOMPorts.Text = "Searching for Ports ..."
             btnConnect.Enabled = False
@@ -544,7 +544,7 @@ Partial Public Class ConnectionForm
     End Sub
     Private Sub btnUSBCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUSBCheck.CheckedChanged
         If btnUSBCheck.Checked Then
-            connectionType = 2
+            connectionType = Conn_USB
             connectionOvalShape.FillColor = Color.Red
             lstCOMPorts.Text = "Searching for Ports ..."
             btnConnect.Enabled = False
@@ -556,7 +556,7 @@ Partial Public Class ConnectionForm
     End Sub
     Private Sub btnLineModemCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLineModemCheck.CheckedChanged
         If btnLineModemCheck.Checked Then
-            connectionType = 3
+            connectionType = Conn_LineModem
             ' Only the modem types load an initialising string; this one uses the line-modem
             ' value.
             InitialisingString = LineModemInitialisingString
@@ -571,7 +571,7 @@ Partial Public Class ConnectionForm
     End Sub
     Private Sub btnGSMCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGSMCheck.CheckedChanged
         If btnGSMCheck.Checked Then
-            connectionType = 4
+            connectionType = Conn_GSMModem
             InitialisingString = GSMModemInitialisingString
             connectionOvalShape.FillColor = Color.Red
             lstCOMPorts.Text = "Searching for Ports ..."
