@@ -69,8 +69,8 @@ Partial Public Class ConnectionForm
         ArrayOfPasswords(nl * 2) = ((AllParamAllLifts(LiftN, 77) * 256 + AllParamAllLifts(LiftN, 78)).ToString("###000")) + ((AllParamAllLifts(LiftN, 79) * 256 + AllParamAllLifts(LiftN, 80)).ToString("###000"))
         ArrayOfPasswords(nl * 2 + 1) = ((AllParamAllLifts(LiftN, 73) * 256 + AllParamAllLifts(LiftN, 74)).ToString("###000")) + ((AllParamAllLifts(LiftN, 75) * 256 + AllParamAllLifts(LiftN, 76)).ToString("###000"))
 
-        collective = AllParamAllLifts(LiftN, HUB_EraseFaultsSUBFC)
-        basements = AllParamAllLifts(LiftN, Ack_HUBIdle)
+        collective = AllParamAllLifts(LiftN, Parameters.collective_type)
+        basements = AllParamAllLifts(LiftN, Parameters.gf)
         ' First stop is bit 4 of parameter 4. VVVFEn below tests whether the low two bits of the
         ' same parameter equal 2.
         firstStop(LiftN) = (AllParamAllLifts(LiftN, 4) And (1 << 4)) >> 4
@@ -81,16 +81,16 @@ Partial Public Class ConnectionForm
         Next
 
 
-        InOut(LiftN).OSpare1 = SOPArray(AllParamAllLifts(LiftN, Ack_setConnParamSubFC))
-        InOut(LiftN).OSpare2 = SOPArray(AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC_v3_3))
+        InOut(LiftN).OSpare1 = SOPArray(AllParamAllLifts(LiftN, Parameters.Spare1_Function))
+        InOut(LiftN).OSpare2 = SOPArray(AllParamAllLifts(LiftN, Parameters.Spare2_Function))
         ' The third and fourth spare outputs are set only for version 4.
         If EvdelinVersion(LiftN) = 4 Then
-            InOut(LiftN).OSpare3 = SOPArray(AllParamAllLifts(LiftN, HUB_NormalDataBytesReceived))
+            InOut(LiftN).OSpare3 = SOPArray(AllParamAllLifts(LiftN, Parameters.Spare3_Function))
             InOut(LiftN).OSpare4 = SOPArray(AllParamAllLifts(LiftN, 42))
         End If
-        InOut(LiftN).DzEn = (AllParamAllLifts(LiftN, 4) And HUB_NormalDataSUBFC) = HUB_NormalDataSUBFC
+        InOut(LiftN).DzEn = (AllParamAllLifts(LiftN, 4) And &H20) = &H20
         InOut(LiftN).EncoderEn = AllParamAllLifts(LiftN, 63) = 1
-        InOut(LiftN).SwingDoor = AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 0
+        InOut(LiftN).SwingDoor = AllParamAllLifts(LiftN, Parameters.door_type) = 0
         InOut(LiftN).VVVFEn = (AllParamAllLifts(LiftN, 4) And &H3) = 2
         InOut(LiftN).V3_4 = EvdelinVersion(LiftN) = 4
 
@@ -108,7 +108,7 @@ Partial Public Class ConnectionForm
     End Sub
     ''' <summary>
     ''' Advances arr along its cycle in place. Values 7 to 12 wrap back to 7, values 15 to 18 wrap
-    ''' to 13, 13 goes to 14, and 14 goes to DelayForReqInfo. Any other value is left unchanged.
+    ''' to 13, 13 goes to 14, and 14 goes to 15. Any other value is left unchanged.
     ''' </summary>
     Sub UpdateArrows(ByRef arr As Integer)
         Select Case arr
@@ -127,7 +127,7 @@ Partial Public Class ConnectionForm
             Case 13
                 arr = 14
             Case 14
-                arr = DelayForReqInfo
+                arr = 15
             Case 15
                 arr = 16
             Case 16
@@ -300,7 +300,7 @@ Partial Public Class ConnectionForm
         Else
             zoomOutBtnLoc.Height = 420
         End If
-        zoomOutBtnLoc.Width = (loc.X) + HUB_RegisterCallsBytes
+        zoomOutBtnLoc.Width = (loc.X) + 20
         SCADA.ZoomOut.Size = zoomOutBtnLoc
 
 
@@ -391,10 +391,10 @@ Partial Public Class ConnectionForm
             newSize.Height = 360
             PanelCarArray(NoLift).Size = newSize
             newSize.Width = 133
-            newSize.Height = HUB_RegisterCallsSUBFC
+            newSize.Height = 33
             liftStatus(NoLift).Size = newSize
             liftStatus(NoLift).Font = newFontMediumBold
-            newLoc.X = DelayForReqInfo
+            newLoc.X = 15
             newLoc.Y = 331
             TripsLab(NoLift).Location = newLoc
             newLoc.X = 59
@@ -412,7 +412,7 @@ Partial Public Class ConnectionForm
             newLoc.Y = 303
             HomingLab(NoLift).Location = newLoc
             newLoc.X = 148
-            newLoc.Y = Ack_HUBIdle
+            newLoc.Y = 30
             PanelDisplayArray(NoLift).Location = newLoc
             newLoc.X = 250
             newLoc.Y = 120
@@ -421,7 +421,7 @@ Partial Public Class ConnectionForm
             newLoc.Y = 143
             LampLift(NoLift).Location = newLoc
             newLoc.X = 147
-            newLoc.Y = HUBCode
+            newLoc.Y = 102
             DoorType(NoLift).Location = newLoc
             newSize.Width = 128
             newSize.Height = 181
@@ -437,7 +437,7 @@ Partial Public Class ConnectionForm
             newLoc.Y = 320
             speedStatus(NoLift).Location = newLoc
             newSize.Width = 139
-            newSize.Height = HUB_RegisterCallsBytes
+            newSize.Height = 20
             speedStatus(NoLift).Size = newSize
             speedStatus(NoLift).Font = newFontGrasBig
             newLoc.X = 156
@@ -448,7 +448,7 @@ Partial Public Class ConnectionForm
             DistanceDisplayed(NoLift).Size = newSize
             DistanceDisplayed(NoLift).Font = newFontGrasBig
 
-            For i As Integer = 0 To HUB_PCReqInfoSUBFC
+            For i As Integer = 0 To 31
                 newSize.Width = 29
                 newSize.Height = 18
                 CarCallsLift(NoLift, i).Size = newSize
@@ -456,8 +456,8 @@ Partial Public Class ConnectionForm
                 ' and higher calls going up, then into the next column.
                 RowInTheMatrix = i \ 8
                 ColInTheMatrix = i Mod 8
-                newLoc.X = 5 + RowInTheMatrix * HUB_PCReqInfoSUBFC
-                newLoc.Y = 258 - ColInTheMatrix * Ack_HUBIdle
+                newLoc.X = 5 + RowInTheMatrix * 31
+                newLoc.Y = 258 - ColInTheMatrix * 30
                 CarCallsLift(NoLift, i).Location = newLoc
             Next
             lampOn = My.Resources.LampOnBig
@@ -505,7 +505,7 @@ Partial Public Class ConnectionForm
             newLoc.X = 74
             newLoc.Y = 178
             OOS_Array(NoLift).Location = newLoc
-            newLoc.X = HUB_CRCErrSUBFC
+            newLoc.X = 45
             newLoc.Y = 179
             HomingLab(NoLift).Location = newLoc
 
@@ -521,14 +521,14 @@ Partial Public Class ConnectionForm
             newLoc.X = 111
             newLoc.Y = 75
             DoorType(NoLift).Location = newLoc
-            newSize.Width = messageToScrollLength
+            newSize.Width = 100
             newSize.Height = 129
             DoorType(NoLift).Size = newSize
             newLoc.X = 111
             newLoc.Y = 204
             DoorStatus(NoLift).Location = newLoc
             newSize.Width = 140
-            newSize.Height = DelayForReqInfo
+            newSize.Height = 15
             DoorStatus(NoLift).Size = newSize
             DoorStatus(NoLift).Font = newFontBold
             newLoc.X = 110
@@ -544,7 +544,7 @@ Partial Public Class ConnectionForm
             newSize.Height = 13
             DistanceDisplayed(NoLift).Size = newSize
             DistanceDisplayed(NoLift).Font = newFont
-            For i As Integer = 0 To HUB_PCReqInfoSUBFC
+            For i As Integer = 0 To 31
                 newSize.Width = 19
                 newSize.Height = 13
                 CarCallsLift(NoLift, i).Size = newSize

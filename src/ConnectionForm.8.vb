@@ -41,16 +41,16 @@ Partial Public Class ConnectionForm
 
             ' The lift row comes from the hub address; for example, address 10 gives row 1.
             LiftN = hubX_Adress - 9
-            ' The floor count is the byte at HUB_ReqToSetConnParamSUBFC plus one. The grids and
+            ' The floor count is frame byte 38 plus one. The grids and
             ' layout below are rebuilt only when this count changes, not on every frame.
-            If nbreOfFloors(LiftN) <> NormalDataFrame(LiftN, HUB_ReqToSetConnParamSUBFC) + 1 Then
-                nbreOfFloors(LiftN) = NormalDataFrame(LiftN, HUB_ReqToSetConnParamSUBFC) + 1
+            If nbreOfFloors(LiftN) <> NormalDataFrame(LiftN, 38) + 1 Then
+                nbreOfFloors(LiftN) = NormalDataFrame(LiftN, 38) + 1
 
-                ' A count below 2 or above HUB_NormalDataSUBFC is replaced by one derived from the
+                ' A count below 2 or above 32 is replaced by one derived from the
                 ' stored mode and parameters. The collective mode used further down is read only
                 ' here.
-                If nbreOfFloors(LiftN) > HUB_NormalDataSUBFC Or nbreOfFloors(LiftN) < 2 Then
-                    collective = AllParamAllLifts(LiftN, HUB_EraseFaultsSUBFC)
+                If nbreOfFloors(LiftN) > 32 Or nbreOfFloors(LiftN) < 2 Then
+                    collective = AllParamAllLifts(LiftN, Parameters.collective_type)
                     Select Case collective
                         Case 1, 2 'collective & car up/down
                             x = 8
@@ -68,7 +68,7 @@ Partial Public Class ConnectionForm
 
                     ' For example, selective mode (x = 5, y = 1) with a stored parameter of 3
                     ' gives 5 * 4 + 1 = 21 floors.
-                    nbreOfFloors(LiftN) = x * (AllParamAllLifts(LiftN, HUB_HomingReqSUBFC) + 1) + y
+                    nbreOfFloors(LiftN) = x * (AllParamAllLifts(LiftN, Parameters.extension) + 1) + y
                 End If
 
                 'find minimum
@@ -87,9 +87,9 @@ Partial Public Class ConnectionForm
                             Parameters.DGV_DAP.Rows(y).Visible = True
                         Next 'y
 
-                        ' Grid rows from the minimum up to index HUB_PCReqInfoSUBFC are hidden, so
-                        ' both grids must have at least HUB_PCReqInfoSUBFC + 1 rows.
-                        For y = nbreOfFloorsMin To HUB_PCReqInfoSUBFC
+                        ' Grid rows from the minimum up to index 31 are hidden, so
+                        ' both grids must have at least 32 rows.
+                        For y = nbreOfFloorsMin To 31
                             Parameters.DGV_FloorPos.Rows(y).Visible = False
                             Parameters.DGV_DAP.Rows(y).Visible = False
                         Next 'y
@@ -105,7 +105,7 @@ Partial Public Class ConnectionForm
                             Parameters.MakeThemAccessible()
                         End If
                     Else   'no encoder
-                        For y = 0 To HUB_PCReqInfoSUBFC
+                        For y = 0 To 31
                             Parameters.DGV_FloorPos.Rows(y).Visible = False
                             Parameters.DGV_DAP.Rows(y).Visible = False
                         Next 'y
@@ -140,7 +140,7 @@ Partial Public Class ConnectionForm
                               NormalDataFrame(LiftN, 12)
 
             'DOWN hall calls
-            otherByte = NormalDataFrame(LiftN, 13) * byte3Mult + NormalDataFrame(LiftN, 14) * &H10000 + NormalDataFrame(LiftN, DelayForReqInfo) * &H100 + _
+            otherByte = NormalDataFrame(LiftN, 13) * byte3Mult + NormalDataFrame(LiftN, 14) * &H10000 + NormalDataFrame(LiftN, 15) * &H100 + _
                              NormalDataFrame(LiftN, 16)
 
             'registered car calls
@@ -156,7 +156,7 @@ Partial Public Class ConnectionForm
                              RegisteredHallCalls(6) * &H100 + RegisteredHallCalls(7)
 
             'Car call and hall call lamps on scada
-            For i = 0 To HUB_PCReqInfoSUBFC
+            For i = 0 To 31
                 ' Bit i of each 32-bit mask stands for floor i. A lamp is lit when either the
                 ' controller frame or the locally registered calls have that bit set.
                 bitMask = mult << i
@@ -227,7 +227,7 @@ Partial Public Class ConnectionForm
                     Else
                         HallCalls2(i).Visible = False
                     End If
-                ElseIf i < HUB_PCReqInfoSUBFC Then
+                ElseIf i < 31 Then
                     HallCalls2(i).Visible = False
                 End If
             Next
@@ -245,7 +245,7 @@ Partial Public Class ConnectionForm
             '                    --definesOutOfService_Alarm1 --> (byte 20 MSB) - Car
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
-            inOutStatus = NormalDataFrame(LiftN, 22) * byte5Mult + NormalDataFrame(LiftN, 21) * 2 ^ 32 + NormalDataFrame(LiftN, HUB_RegisterCallsBytes) * 2 ^ 24 + _
+            inOutStatus = NormalDataFrame(LiftN, 22) * byte5Mult + NormalDataFrame(LiftN, 21) * 2 ^ 32 + NormalDataFrame(LiftN, 20) * 2 ^ 24 + _
                           NormalDataFrame(LiftN, 19) * 2 ^ 16 + NormalDataFrame(LiftN, 18) * 2 ^ 8 + NormalDataFrame(LiftN, 17)
 
             ' inOutStatus puts byte 22 highest (shift 40) and byte 17 lowest. The 2 ^ n terms are
@@ -271,19 +271,19 @@ Partial Public Class ConnectionForm
                 InOut(LiftN).IO = i
             Next
 
-            arrow_up = (inOutStatus And (mult << HUB_ReqToSetConnParamSUBFC)) = (mult << HUB_ReqToSetConnParamSUBFC)
-            arrow_dn = (inOutStatus And (mult << HUB_ReqToSetParamSUBFC)) = (mult << HUB_ReqToSetParamSUBFC)
+            arrow_up = (inOutStatus And (mult << 38)) = (mult << 38)
+            arrow_dn = (inOutStatus And (mult << 37)) = (mult << 37)
 
-            If arrow_up And arrow_dn And (AllParamAllLifts(LiftN, HUB_CommErrSUBFC) = 2) Then
+            If arrow_up And arrow_dn And (AllParamAllLifts(LiftN, Parameters.indicator_type) = 2) Then
             End If
 
             ' The fault bit wins over the warning bit, and either wins over the direction arrows.
             ' An arrows index already inside 7..12 (fault) or 13..18 (warning) is left as it is,
             ' so only an index outside the range is reset. When both bits are set, the direction
             ' checks decide.
-            If ((inOutStatus And (mult << NbreOfPossibleFaults)) = (mult << NbreOfPossibleFaults)) And ((inOutStatus And (mult << 26)) = 0) Then 'hp fault
+            If ((inOutStatus And (mult << 28)) = (mult << 28)) And ((inOutStatus And (mult << 26)) = 0) Then 'hp fault
                 If (arrows(LiftN) < 7) Or (arrows(LiftN) > 12) Then arrows(LiftN) = 7
-            ElseIf ((inOutStatus And (mult << 26)) = (mult << 26)) And ((inOutStatus And (mult << NbreOfPossibleFaults)) = 0) Then  'hp warning
+            ElseIf ((inOutStatus And (mult << 26)) = (mult << 26)) And ((inOutStatus And (mult << 28)) = 0) Then  'hp warning
 
                 If (arrows(LiftN) < 13) Or (arrows(LiftN) > 18) Then arrows(LiftN) = 13
             ElseIf (Not arrow_dn And Not arrow_up) Or (arrow_dn And arrow_up) Then
@@ -440,7 +440,7 @@ Partial Public Class ConnectionForm
             End Select
 
             'Shows or hides the door real status:
-            If AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 0 Then 'most left door on C1 side = @ Machine room side
+            If AllParamAllLifts(LiftN, Parameters.door_type) = 0 Then 'most left door on C1 side = @ Machine room side
                 ' DRSVisHide_Array holds True while the panel is hidden, so Visible is set only
                 ' when the door type moves between 0 and non-zero.
                 If DRSVisHide_Array(LiftN) = False Then
@@ -462,7 +462,7 @@ Partial Public Class ConnectionForm
 
                     DoorStatus(LiftN).Text = "Closed"
 
-                    Select Case AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC)
+                    Select Case AllParamAllLifts(LiftN, Parameters.door_type)
                         Case 0 'Case swing door - to modify in case of use of auto and semi-auto doors
                             DoorType(LiftN).Image = SwingDoorClosed
                         Case 1 'Automatic door
@@ -481,7 +481,7 @@ Partial Public Class ConnectionForm
                 Case 1 'opened
 
                     DoorStatus(LiftN).Text = "Opened"
-                    Select Case AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC)
+                    Select Case AllParamAllLifts(LiftN, Parameters.door_type)
                         Case 0 'Case swing door - to modify in case of use of auto and semi-auto doors
                             DoorType(LiftN).Image = SwingDoorOpened
                         Case 1 'Automatic door
@@ -505,12 +505,12 @@ Partial Public Class ConnectionForm
                 Case 2 'locking
 
                     DoorStatus(LiftN).Text = "Locking..."
-                    If AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) <> 0 Then ' swing door by default
-                        ' The door type at index HUB_PCReqInfoSUBFC is rewritten by the door
+                    If AllParamAllLifts(LiftN, Parameters.door_type) <> 0 Then ' swing door by default
+                        ' The door type parameter is rewritten by the door
                         ' state. Locking and locked set 1 to 0, and opening, closing, half open
                         ' and unknown set 0 to 1. The picture chosen later depends on this
                         ' rewritten value.
-                        AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 0 'to modify in case of use of auto and semi-auto doors
+                        AllParamAllLifts(LiftN, Parameters.door_type) = 0 'to modify in case of use of auto and semi-auto doors
                         DoorType(LiftN).Image = SwingDoorClosed
                     End If
 
@@ -523,10 +523,10 @@ Partial Public Class ConnectionForm
 
                 Case 3 'locked
 
-                    If AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 2 Then
+                    If AllParamAllLifts(LiftN, Parameters.door_type) = 2 Then
                         DoorType(LiftN).Image = SemiAutoDoor1Closed
-                    ElseIf AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 1 Then 'Automatic door
-                        AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 0 'to modify in case of use of auto and semi-auto doors
+                    ElseIf AllParamAllLifts(LiftN, Parameters.door_type) = 1 Then 'Automatic door
+                        AllParamAllLifts(LiftN, Parameters.door_type) = 0 'to modify in case of use of auto and semi-auto doors
                         DoorType(LiftN).Image = SwingDoorClosed
 
                     End If
@@ -541,9 +541,9 @@ Partial Public Class ConnectionForm
 
                 Case 4 'opening
                     DoorStatus(LiftN).Text = "Opening..."
-                    Select Case AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC)
+                    Select Case AllParamAllLifts(LiftN, Parameters.door_type)
                         Case 0 'Case swing door - to modify in case of use of auto and semi-auto doors
-                            AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 1
+                            AllParamAllLifts(LiftN, Parameters.door_type) = 1
                             DoorType(LiftN).Image = AutoDoor2SemiOpened
                         Case 1 'Automatic door
                             DoorType(LiftN).Image = AutoDoor2SemiOpened
@@ -561,9 +561,9 @@ Partial Public Class ConnectionForm
                 Case 5 'closing
 
                     DoorStatus(LiftN).Text = "Closing..."
-                    Select Case AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC)
+                    Select Case AllParamAllLifts(LiftN, Parameters.door_type)
                         Case 0 'Case swing door - to modify in case of use of auto and semi-auto doors
-                            AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 1
+                            AllParamAllLifts(LiftN, Parameters.door_type) = 1
                             DoorType(LiftN).Image = AutoDoor2SemiOpened
                         Case 1 'Automatic door
                             DoorType(LiftN).Image = AutoDoor2SemiOpened
@@ -582,9 +582,9 @@ Partial Public Class ConnectionForm
 
                     DoorStatus(LiftN).Text = "1/2 Opn"
 
-                    Select Case AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC)
+                    Select Case AllParamAllLifts(LiftN, Parameters.door_type)
                         Case 0 'Case swing door - to modify in case of use of auto and semi-auto doors
-                            AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 1
+                            AllParamAllLifts(LiftN, Parameters.door_type) = 1
                             DoorType(LiftN).Image = AutoDoor2SemiOpened
                         Case 1 'case of auto door
                             DoorType(LiftN).Image = AutoDoor2SemiOpened
@@ -603,9 +603,9 @@ Partial Public Class ConnectionForm
 
                     DoorStatus(LiftN).Text = "Unknown"
 
-                    Select Case AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC)
+                    Select Case AllParamAllLifts(LiftN, Parameters.door_type)
                         Case 0 'Case swing door - to modify in case of use of auto and semi-auto doors
-                            AllParamAllLifts(LiftN, HUB_PCReqInfoSUBFC) = 1
+                            AllParamAllLifts(LiftN, Parameters.door_type) = 1
                             DoorType(LiftN).Image = AutoDoor4Unknown
                         Case 1 'Automatic door
                             DoorType(LiftN).Image = AutoDoor4Unknown
@@ -640,10 +640,10 @@ Partial Public Class ConnectionForm
             LiftSpeed(LiftN).Text = "Speed  : " + (tempo / 1000).ToString("f3") + "  m/s"
 
             'displays the position of the cabins
-            positionce = (CInt(NormalDataFrame(LiftN, NbreOfPossibleFaults)) << 24) _
+            positionce = (CInt(NormalDataFrame(LiftN, 28)) << 24) _
                        Or (NormalDataFrame(LiftN, 29) * &H10000) _
-                       Or (NormalDataFrame(LiftN, Ack_HUBIdle) * &H100) _
-                       Or (NormalDataFrame(LiftN, HUB_PCReqInfoSUBFC))
+                       Or (NormalDataFrame(LiftN, 30) * &H100) _
+                       Or (NormalDataFrame(LiftN, 31))
 
             ' The position is a big-endian value in mm, shown in metres; for example, 12345 is
             ' shown as 12.345. A floor byte above 99 shows "-.---" instead.
@@ -651,8 +651,8 @@ Partial Public Class ConnectionForm
                                             + IIf(NormalDataFrame(LiftN, 4) < 0 Or NormalDataFrame(LiftN, 4) > 99, "-.---", (positionce / 1000).ToString("f3")) + "  m"
 
             'displays the number of trips
-            total_positionc = NormalDataFrame(LiftN, HUB_EraseFaultsSUBFC) * byte3Mult + NormalDataFrame(LiftN, HUB_HomingReqSUBFC) * &H10000 _
-                       + NormalDataFrame(LiftN, HUB_ViewFaultsSUBFC) * &H100 + NormalDataFrame(LiftN, HUB_ReqToSetParamSUBFC)
+            total_positionc = NormalDataFrame(LiftN, 34) * byte3Mult + NormalDataFrame(LiftN, 35) * &H10000 _
+                       + NormalDataFrame(LiftN, 36) * &H100 + NormalDataFrame(LiftN, 37)
             ' The trip count is a big-endian 32-bit value built from four frame bytes.
             Total_Trips(LiftN).Text = total_positionc
 
