@@ -73,7 +73,7 @@ Partial Public Class ConnectionForm
         basements = AllParamAllLifts(LiftN, Parameters.gf)
         ' First stop is bit 4 of parameter 4. VVVFEn below tests whether the low two bits of the
         ' same parameter equal 2.
-        firstStop(LiftN) = (AllParamAllLifts(LiftN, 4) And (1 << 4)) >> 4
+        firstStop(LiftN) = (AllParamAllLifts(LiftN, Parameters.x_elev_settings) And (1 << 4)) >> 4
         For i As Integer = 0 To 3
             ' Basements and first stop are pushed to all four elevator views, not only to LiftN.
             Elevator(i).Basements = basements
@@ -84,19 +84,19 @@ Partial Public Class ConnectionForm
         InOut(LiftN).OSpare1 = SOPArray(AllParamAllLifts(LiftN, Parameters.Spare1_Function))
         InOut(LiftN).OSpare2 = SOPArray(AllParamAllLifts(LiftN, Parameters.Spare2_Function))
         ' The third and fourth spare outputs are set only for version 4.
-        If EvdelinVersion(LiftN) = 4 Then
+        If EvdelinVersion(LiftN) = EvdelinV3_4 Then
             InOut(LiftN).OSpare3 = SOPArray(AllParamAllLifts(LiftN, Parameters.Spare3_Function))
-            InOut(LiftN).OSpare4 = SOPArray(AllParamAllLifts(LiftN, 42))
+            InOut(LiftN).OSpare4 = SOPArray(AllParamAllLifts(LiftN, Parameters.Spare4_Function))
         End If
-        InOut(LiftN).DzEn = (AllParamAllLifts(LiftN, 4) And &H20) = &H20
-        InOut(LiftN).EncoderEn = AllParamAllLifts(LiftN, 63) = 1
+        InOut(LiftN).DzEn = (AllParamAllLifts(LiftN, Parameters.x_elev_settings) And &H20) = &H20
+        InOut(LiftN).EncoderEn = AllParamAllLifts(LiftN, Parameters.encoder_feature) = 1
         InOut(LiftN).SwingDoor = AllParamAllLifts(LiftN, Parameters.door_type) = 0
-        InOut(LiftN).VVVFEn = (AllParamAllLifts(LiftN, 4) And &H3) = 2
-        InOut(LiftN).V3_4 = EvdelinVersion(LiftN) = 4
+        InOut(LiftN).VVVFEn = (AllParamAllLifts(LiftN, Parameters.x_elev_settings) And &H3) = 2
+        InOut(LiftN).V3_4 = EvdelinVersion(LiftN) = EvdelinV3_4
 
         ' Speed and distance are shown only when parameter 63 is 1, which is the same test as
         ' EncoderEn.
-        If AllParamAllLifts(LiftN, 63) = 1 Then
+        If AllParamAllLifts(LiftN, Parameters.encoder_feature) = 1 Then
             speedStatus(LiftN).Visible = True
             DistanceDisplayed(LiftN).Visible = True
         Else
@@ -219,7 +219,7 @@ Partial Public Class ConnectionForm
 
     Private Sub LiftsToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles LiftsToolStripMenuItem3.Click
 
-        currentForm = 1
+        currentForm = ConnectionF
         ' currentForm tells Login which form to open after login. A user who is already logged in
         ' goes straight to SCADA.
         If securityLevel = 0 Then
@@ -623,7 +623,7 @@ Partial Public Class ConnectionForm
             ' With no lift left, the tool returns to the connection screen and logs out. Call
             ' state and broadcast counters are reset so broadcast requests start again.
             Me.Show()
-            currentForm = 1
+            currentForm = ConnectionF
             MenuStrip1.Enabled = False
             SCADA.MenuStrip1.Enabled = True
             EnabledControlsAfterSendingRegistringCalls()

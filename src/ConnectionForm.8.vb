@@ -40,7 +40,7 @@ Partial Public Class ConnectionForm
 
 
             ' The lift row comes from the hub address; for example, address 10 gives row 1.
-            LiftN = hubX_Adress - 9
+            LiftN = hubX_Adress - hub1_Adress
             ' The floor count is frame byte 38 plus one. The grids and
             ' layout below are rebuilt only when this count changes, not on every frame.
             If nbreOfFloors(LiftN) <> NormalDataFrame(LiftN, 38) + 1 Then
@@ -97,10 +97,10 @@ Partial Public Class ConnectionForm
                         Parameters.ColorDataGridView(Parameters.DGV_FloorPos, 14)
 
                         'Make some parameters not modified
-                        If AccessibilityOfSomeParam(LiftN) = 0 Or AccessibilityOfSomeParam(LiftN) = 2 Then '2 case after retreive from BBDD
+                        If AccessibilityOfSomeParam(LiftN) = NotAccessible Or AccessibilityOfSomeParam(LiftN) = MaybeAccessOrNot Then '2 case after retreive from BBDD
                             Parameters.MakeSomeNotAccessible()
                             ' State 2 is folded into 0 once the parameters are locked.
-                            AccessibilityOfSomeParam(LiftN) = 0
+                            AccessibilityOfSomeParam(LiftN) = NotAccessible
                         Else
                             Parameters.MakeThemAccessible()
                         End If
@@ -263,7 +263,7 @@ Partial Public Class ConnectionForm
                     ' Bit 21 is shown inverted when parameter 27 of this lift is 1. Its shown
                     ' value is kept in reopenActive, which picks the semi-automatic "opened" door
                     ' picture further down.
-                    If AllParamAllLifts(LiftN, 27) = 1 Then
+                    If AllParamAllLifts(LiftN, Parameters.reopen_logic) = 1 Then
                         InOut(LiftN).IO_OnOff = Not (InOut(LiftN).IO_OnOff)
                     End If
                     reopenActive = InOut(LiftN).IO_OnOff
@@ -297,8 +297,8 @@ Partial Public Class ConnectionForm
             End If
             ' displays the car call lamp on displayed by the lifts
             If ((inOutStatus And (mult << 24)) = (mult << 24) And _
-            AllParamAllLifts(LiftN, 16) = 0) Or _
-            ((inOutStatus And (mult << 24)) = 0 And AllParamAllLifts(LiftN, 16) = 1) Then
+            AllParamAllLifts(LiftN, Parameters.light_inverted) = 0) Or _
+            ((inOutStatus And (mult << 24)) = 0 And AllParamAllLifts(LiftN, Parameters.light_inverted) = 1) Then
 
 
                 ' Parameter 16 sets the polarity of bit 24. The lamp is on when the bit is 1 with
@@ -315,44 +315,44 @@ Partial Public Class ConnectionForm
             ' flag is a single value, not one per lift. A state value that matches no case leaves
             ' the text and the flag unchanged.
             Select Case NormalDataFrame(LiftN, 23) 'States----MNormalDataFrame
-                Case 0 'Inspection 
+                Case Inspection 'Inspection 
                     liftStatus(LiftN).Text = "Inspection"
                     ' Inspection unlocks the restricted parameters only for the lift selected in
                     ' the parameter form (liftNo - 1 = LiftN), and only while that form is open.
                     ' Normal locks them again, and state 2 is treated like the locked state.
-                    If (AccessibilityOfSomeParam(LiftN) = 0 Or AccessibilityOfSomeParam(LiftN) = 2) And _
+                    If (AccessibilityOfSomeParam(LiftN) = NotAccessible Or AccessibilityOfSomeParam(LiftN) = MaybeAccessOrNot) And _
                        parametersFormLoaded And (liftNo - 1) = LiftN And nowInParamForm Then
                         Parameters.canSelectFirstCell = True
                         Parameters.MakeThemAccessible()
-                        AccessibilityOfSomeParam(LiftN) = 1
+                        AccessibilityOfSomeParam(LiftN) = Accessible
                     End If
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 1 'Homing
+                Case Homing 'Homing
                     liftStatus(LiftN).Text = "Homing"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 2 'Reservation
+                Case Reservation 'Reservation
                     liftStatus(LiftN).Text = "Reservation"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 3 'Full_Load
+                Case FullLoad 'Full_Load
                     liftStatus(LiftN).Text = "Full Load"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 4 'Fault
+                Case Fault 'Fault
                     ' The fault text is looked up in TabOfPossibleFaults by byte 25. A byte
                     ' outside the table throws and ends this update silently.
                     liftStatus(LiftN).Text = TabOfPossibleFaults(NormalDataFrame(LiftN, 25))
@@ -361,60 +361,60 @@ Partial Public Class ConnectionForm
                         isLearningOrCalcDist = False
                     End If
 
-                Case 5 'Landing
+                Case Landing 'Landing
                     liftStatus(LiftN).Text = "Landing"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 6 'ReLevel
+                Case Re_Leveling 'ReLevel
                     liftStatus(LiftN).Text = "Re-Leveling"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 7 'Fire_Ev
+                Case FiremenEv 'Fire_Ev
                     liftStatus(LiftN).Text = "Firemen Ev"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 8 'Out_Of_Service
+                Case OutOfServ 'Out_Of_Service
                     liftStatus(LiftN).Text = "Out Of Serv"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 9 'CRC Error
+                Case CRCError 'CRC Error
                     liftStatus(LiftN).Text = "CRC Error"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 10 'Evacuation
+                Case Evacuation 'Evacuation
                     liftStatus(LiftN).Text = "Evacuation"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 11 'Over_Loaded
+                Case Overloaded 'Over_Loaded
                     liftStatus(LiftN).Text = "Over Loaded"
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
                         isLearningOrCalcDist = False
                     End If
 
-                Case 12 'Learning
+                Case Learning 'Learning
                     liftStatus(LiftN).Text = "Learning"
                     isLearningOrCalcDist = True
 
-                Case 13 'Calculate distances
+                Case CalcDist 'Calculate distances
                     liftStatus(LiftN).Text = "Calc Dist"
                     isLearningOrCalcDist = True
 
@@ -427,11 +427,11 @@ Partial Public Class ConnectionForm
 
                 Case Normal 'Normal
                     liftStatus(LiftN).Text = "Normal"
-                    If (AccessibilityOfSomeParam(LiftN) = 1 Or AccessibilityOfSomeParam(LiftN) = 2) And _
+                    If (AccessibilityOfSomeParam(LiftN) = Accessible Or AccessibilityOfSomeParam(LiftN) = MaybeAccessOrNot) And _
                        parametersFormLoaded And (liftNo - 1) = LiftN And nowInParamForm Then
                         Parameters.canSelectFirstCell = True
                         Parameters.MakeSomeNotAccessible()
-                        AccessibilityOfSomeParam(LiftN) = 0
+                        AccessibilityOfSomeParam(LiftN) = NotAccessible
                     End If
                     If isLearningOrCalcDist = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
@@ -458,7 +458,7 @@ Partial Public Class ConnectionForm
             ' above 7 leave the door text and picture as they were.
             dummy = NormalDataFrame(LiftN, 24) And 127 'Deletes last bit reserved when only max possible location on door status
             Select Case dummy 'Door status display
-                Case 0 'closed
+                Case Clsde 'closed
 
                     DoorStatus(LiftN).Text = "Closed"
 
@@ -478,7 +478,7 @@ Partial Public Class ConnectionForm
                         Scada.refreshMyGroupBoxes = True
                     End If
 
-                Case 1 'opened
+                Case Opned 'opened
 
                     DoorStatus(LiftN).Text = "Opened"
                     Select Case AllParamAllLifts(LiftN, Parameters.door_type)
@@ -502,7 +502,7 @@ Partial Public Class ConnectionForm
                         Scada.refreshMyGroupBoxes = True
                     End If
 
-                Case 2 'locking
+                Case Locking 'locking
 
                     DoorStatus(LiftN).Text = "Locking..."
                     If AllParamAllLifts(LiftN, Parameters.door_type) <> 0 Then ' swing door by default
@@ -521,7 +521,7 @@ Partial Public Class ConnectionForm
                         Scada.refreshMyGroupBoxes = True
                     End If
 
-                Case 3 'locked
+                Case Locked 'locked
 
                     If AllParamAllLifts(LiftN, Parameters.door_type) = 2 Then
                         DoorType(LiftN).Image = SemiAutoDoor1Closed
@@ -539,7 +539,7 @@ Partial Public Class ConnectionForm
                     CamLift(LiftN).Visible = True
                     camApp(LiftN) = True
 
-                Case 4 'opening
+                Case Opening 'opening
                     DoorStatus(LiftN).Text = "Opening..."
                     Select Case AllParamAllLifts(LiftN, Parameters.door_type)
                         Case 0 'Case swing door - to modify in case of use of auto and semi-auto doors
@@ -558,7 +558,7 @@ Partial Public Class ConnectionForm
                         Scada.refreshMyGroupBoxes = True
                     End If
 
-                Case 5 'closing
+                Case Closin 'closing
 
                     DoorStatus(LiftN).Text = "Closing..."
                     Select Case AllParamAllLifts(LiftN, Parameters.door_type)
@@ -578,7 +578,7 @@ Partial Public Class ConnectionForm
                         Scada.refreshMyGroupBoxes = True
                     End If
 
-                Case 6 '1/2 opn
+                Case DemiOpen '1/2 opn
 
                     DoorStatus(LiftN).Text = "1/2 Opn"
 
@@ -599,7 +599,7 @@ Partial Public Class ConnectionForm
                         Scada.refreshMyGroupBoxes = True
                     End If
 
-                Case 7 'unknown
+                Case Unknown 'unknown
 
                     DoorStatus(LiftN).Text = "Unknown"
 

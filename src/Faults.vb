@@ -64,7 +64,7 @@ Public Class Faults
         Dim NewGrid As New Size(FaultsDGV.Width, FaultsDGV.Height)
         Dim NewBtnLocation As New Point(0, 417)
 
-        rtcinst = ConnectionForm.AllParamAllLifts(ConnectionForm.liftNo - 1, 62) = 1
+        rtcinst = ConnectionForm.AllParamAllLifts(ConnectionForm.liftNo - 1, Parameters.xram_installed) = 1
         If rtcinst Then
             FaultsDGV.Columns(3).Visible = True
             NewForm.Width = 485
@@ -138,12 +138,12 @@ Public Class Faults
         Dim pos As Integer = 0
         For pos = 0 To 5
             ' The hub ID is the 6 characters at buffParam offsets 982-987.
-            hubIdent += Chr(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 982 + pos))
+            hubIdent += Chr(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, Parameters.Hub_ID + pos))
         Next
         ws.Cells(1, 2) = hubIdent
 
         ws.Cells(2, 1) = "Board Address"
-        ws.Cells(2, 2) = ConnectionForm.AllParamAllLifts(ConnectionForm.liftNo - 1, 45).ToString
+        ws.Cells(2, 2) = ConnectionForm.AllParamAllLifts(ConnectionForm.liftNo - 1, Parameters.BoardAddress).ToString
 
         ' Headers go on row 6 and data starts on row 8. Without the clock, the last column (date)
         ' is left out.

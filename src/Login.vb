@@ -96,7 +96,7 @@ Public Class Login
     Private Sub Login_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
-        If ConnectionForm.currentForm = 1 Then
+        If ConnectionForm.currentForm = ConnectionForm.ConnectionF Then
             ' Disabled while the dialog is open; Login_FormClosing enables it again whether or not
             ' the login succeeded.
             ConnectionForm.btnDisconnect.Enabled = False
@@ -125,7 +125,7 @@ Public Class Login
         ' Runs for OK, Cancel and the window close button alike; only a validated password leads
         ' anywhere.
         With ConnectionForm
-            If .currentForm = 1 Then
+            If .currentForm = ConnectionForm.ConnectionF Then
                 If ok Then 'Ok button has been pressed and passwords have been validated
                     SCADA.Show()
                     ConnectionForm.Hide()
@@ -154,7 +154,7 @@ Public Class Login
                         ' and only once.
                         If ConnectionForm.offsetAppliedToApply Then
                             For j As Integer = 0 To 3
-                                ConnectionForm.AllParamAllLifts(ConnectionForm.liftNo - 1, 913 + j) = ConnectionForm.tempOffsetApplied_Array(j)
+                                ConnectionForm.AllParamAllLifts(ConnectionForm.liftNo - 1, Parameters.DownOffset + j) = ConnectionForm.tempOffsetApplied_Array(j)
                             Next
                             ConnectionForm.offsetAppliedToApply = False
                         End If
@@ -175,7 +175,7 @@ Public Class Login
                         With ConnectionForm
                             Parameters.canSelectFirstCell = True
                             ' A value of 0 for this lift hides some parameters from the user.
-                            If .AccessibilityOfSomeParam(.liftNo - 1) = 0 Then Parameters.MakeSomeNotAccessible() Else Parameters.MakeThemAccessible()
+                            If .AccessibilityOfSomeParam(.liftNo - 1) = ConnectionForm.NotAccessible Then Parameters.MakeSomeNotAccessible() Else Parameters.MakeThemAccessible()
                         End With
                     End If
                     Parameters.Show()

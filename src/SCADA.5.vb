@@ -260,7 +260,7 @@ Partial Public Class SCADA
             Next
             ' currentForm is set before Login is shown, so the value is in place when the login
             ' opens.
-            ConnectionForm.currentForm = 2
+            ConnectionForm.currentForm = ConnectionForm.SCADAF
             Login.Show()
         End If
     End Sub
@@ -272,27 +272,27 @@ Partial Public Class SCADA
     ''' </summary>
     Private Sub ParametersLift1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ParametersLift1ToolStripMenuItem.Click
         ConnectionForm.liftNo = 1
-        ConnectionForm.currentForm = 2
+        ConnectionForm.currentForm = ConnectionForm.SCADAF
         Login.Show()
     End Sub
 
     Private Sub ParametersLidt2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ParametersLift2ToolStripMenuItem.Click
 
         ConnectionForm.liftNo = 2
-        ConnectionForm.currentForm = 2
+        ConnectionForm.currentForm = ConnectionForm.SCADAF
         Login.Show()
 
     End Sub
 
     Private Sub ParametersLift3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ParametersLift3ToolStripMenuItem.Click
         ConnectionForm.liftNo = 3
-        ConnectionForm.currentForm = 2
+        ConnectionForm.currentForm = ConnectionForm.SCADAF
         Login.Show()
     End Sub
 
     Private Sub ParametersLift4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ParametersLift4ToolStripMenuItem.Click
         ConnectionForm.liftNo = 4
-        ConnectionForm.currentForm = 2
+        ConnectionForm.currentForm = ConnectionForm.SCADAF
         Login.Show()
     End Sub
 
