@@ -24,13 +24,13 @@ Partial Public Class Parameters
                 ElseIf driveType = 2 Then
                     combocell8.Items.Clear()
                     combocell8.Items.AddRange("Disabled", "DZ Based")
-                    ' For UVVS2, stored values below 8 select "Disabled". From 8 up to activ_ml
-                    ' the value is offset by 8, so 8 gives "Disabled", 9 gives "DZ Based" and 10
-                    ' gives "10". Any other value becomes the third item and is selected.
+                    ' For UVVS2, stored values below 8 select "Disabled". Values 8 and 9 are offset by 8,
+                    ' so 8 gives "Disabled", 9 gives "DZ Based" and 10 gives "10". Any other value
+                    ' becomes the third item and is selected.
                     If ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17) < 8 Then
                         combocell8.Items.Add("10")
                         combocell8.Value = combocell8.Items.Item(0)
-                    ElseIf ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17) < activ_ml Then
+                    ElseIf ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17) < 10 Then
                         combocell8.Items.Add("10")
                         combocell8.Value = combocell8.Items.Item(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17) - 8)
                     Else
@@ -71,8 +71,8 @@ Partial Public Class Parameters
         ColorDataGridView(DGV_3, 21)
         ColorDataGridView(DGV_4, 14)
         ColorDataGridView(DGV_5, 7)
-        ColorDataGridView(DGV_FloorPos, perm_closing)
-        ColorDataGridView(DGV_DAP, perm_closing)
+        ColorDataGridView(DGV_FloorPos, 32)
+        ColorDataGridView(DGV_DAP, 32)
         canSelectFirstCell = False
         ' Value 0 means restricted access. Every other value opens all parameters.
         If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Then
@@ -106,8 +106,8 @@ Partial Public Class Parameters
         ColorDataGridView(DGV_3, 21)
         ColorDataGridView(DGV_4, 14)
         ColorDataGridView(DGV_5, 7)
-        ColorDataGridView(DGV_FloorPos, perm_closing)
-        ColorDataGridView(DGV_DAP, perm_closing)
+        ColorDataGridView(DGV_FloorPos, 32)
+        ColorDataGridView(DGV_DAP, 32)
         canSelectFirstCell = False
 
         'make parameters accessible or not depending on the access level of the user
@@ -138,8 +138,8 @@ Partial Public Class Parameters
         ColorDataGridView(DGV_3, 21)
         ColorDataGridView(DGV_4, 14)
         ColorDataGridView(DGV_5, 7)
-        ColorDataGridView(DGV_FloorPos, perm_closing)
-        ColorDataGridView(DGV_DAP, perm_closing)
+        ColorDataGridView(DGV_FloorPos, 32)
+        ColorDataGridView(DGV_DAP, 32)
         canSelectFirstCell = False
 
         'make parameters accessible or not depending on the access level of the user
@@ -177,7 +177,7 @@ Partial Public Class Parameters
     End Sub
     Private Sub Parameters_FormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
         ConnectionForm.parametersFormLoaded = True
-        ConnectionForm.nbreOfFloorsMin = perm_closing
+        ConnectionForm.nbreOfFloorsMin = 32
         ' Order matters: the grids must exist before the buffer is filled and copied into them.
         ' The visibility flags must be read from the buffer before ParametersVisibility uses them.
         InitializeDataGridView()
@@ -186,8 +186,8 @@ Partial Public Class Parameters
         Dim pos As Point
         ' "/" yields a Double, and assigning it to X or Y rounds half to even. For example, 601 /
         ' 2 = 300.5 becomes 300.
-        pos.X = (MaximumSize.Width - myBoardAddress.Width - activ_ml) / 2
-        pos.Y = (MaximumSize.Height + activ_ml - myBoardAddress.Height - MenuStrip1.Height - StatusStrip1.Height) / 2
+        pos.X = (MaximumSize.Width - myBoardAddress.Width - 10) / 2
+        pos.Y = (MaximumSize.Height + 10 - myBoardAddress.Height - MenuStrip1.Height - StatusStrip1.Height) / 2
         myBoardAddress.Location = pos
     End Sub
 
@@ -246,11 +246,11 @@ Partial Public Class Parameters
                 End If
             Next
             If paramIndexes.Count > 0 Then
-                ' Div counts the packages of DelayForReqInfo parameters including a partial last
+                ' Div counts the packages of 15 parameters including a partial last
                 ' one, and Mod is the size of that partial package (0 when the last one is full).
                 .indexesOfParamToSet = paramIndexes.ToArray()
-                .nbreOfParamToSetDiv = (paramIndexes.Count + ConnectionForm.DelayForReqInfo - 1) \ ConnectionForm.DelayForReqInfo
-                .nbreOfParamToSetMod = paramIndexes.Count Mod ConnectionForm.DelayForReqInfo
+                .nbreOfParamToSetDiv = (paramIndexes.Count + 15 - 1) \ 15
+                .nbreOfParamToSetMod = paramIndexes.Count Mod 15
                 .paramToSetPackageNo = 0
                 .UpdateParam(liftIndex) = True
             End If
@@ -285,8 +285,8 @@ Partial Public Class Parameters
         ColorDataGridView(DGV_3, 21)
         ColorDataGridView(DGV_4, 14)
         ColorDataGridView(DGV_5, 7)
-        ColorDataGridView(DGV_FloorPos, perm_closing)
-        ColorDataGridView(DGV_DAP, perm_closing)
+        ColorDataGridView(DGV_FloorPos, 32)
+        ColorDataGridView(DGV_DAP, 32)
 
         'make parameters accessible or not depending on the access level of the user
         If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Or ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 2 Then
@@ -415,8 +415,8 @@ Partial Public Class Parameters
             ColorDataGridView(DGV_3, 21)
             ColorDataGridView(DGV_4, 14)
             ColorDataGridView(DGV_5, 7)
-            ColorDataGridView(DGV_FloorPos, perm_closing)
-            ColorDataGridView(DGV_DAP, perm_closing)
+            ColorDataGridView(DGV_FloorPos, 32)
+            ColorDataGridView(DGV_DAP, 32)
             If ConnectionForm.AccessibilityOfSomeParam(liftIndex) = 0 Then
                 MakeSomeNotAccessible()
             Else

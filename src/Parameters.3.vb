@@ -132,9 +132,8 @@ Partial Public Class Parameters
         ' Columns of DGV_DAP and DGV_FloorPos are not added in this method, so they must already
         ' exist: at least five on DGV_DAP and three on DGV_FloorPos.
         With Me.DGV_DAP
-            ' The DAP loop below writes rows 0 to door_type, so this count has to be greater than
-            ' door_type.
-            .Rows.Add(perm_closing)
+            ' The DAP loop below writes rows 0 to 31, so this count must be at least 32.
+            .Rows.Add(32)
 
             .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
             .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
@@ -147,7 +146,7 @@ Partial Public Class Parameters
         With Me.DGV_FloorPos
             ' The floor-position section writes rows 0 to 31 by explicit position, so this count
             ' must be at least 32.
-            .Rows.Add(perm_closing)
+            .Rows.Add(32)
 
             .Columns(0).ReadOnly = True
             .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
@@ -896,10 +895,10 @@ Partial Public Class Parameters
 
         ' ******* DAP *********
         With Me.DGV_DAP
-            ' The upper bound is inclusive: door_type = 7 fills rows 0 to 7, eight rows. Columns 1
+            ' The upper bound is inclusive: rows 0 to 31 are filled, 32 rows. Columns 1
             ' to 4 get the "0.000" format, so 2.5 shows as "2.500". Label column 0 is left
             ' unformatted.
-            For row_Index = 0 To door_type
+            For row_Index = 0 To 31
                 .Item(0, row_Index).Value = "Floor " & row_Index.ToString
                 For col_Index = 1 To 4
                     .Item(col_Index, row_Index).Style.Format = "0.000"

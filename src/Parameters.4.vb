@@ -159,9 +159,7 @@ Partial Public Class Parameters
             .buffParam(i, perm_closing) = 0
             .buffParam(i, pre_opening_feature) = 0 'disabled
 
-            ' This stores the constant activ_ml, which is 10, not the contents of slot 10. The
-            ' same holds for slots 2 and 13.
-            .buffParam(i, 6) = activ_ml     ' low_speed_time
+            .buffParam(i, 6) = 10     ' low_speed_time
             .buffParam(i, 7) = 0       ' don't generate the ratio message
             .buffParam(i, 8) = 30           ' only used when it is individual
             .buffParam(i, 9) = 30           ' only used when it is individual
@@ -217,7 +215,7 @@ Partial Public Class Parameters
             .buffParam(i, extension) = 0 'saranno aggiustati
 
             'DOOR PARAM REAR
-            .buffParam(i, 2) = activ_ml 'aggiustati
+            .buffParam(i, 2) = 10 'aggiustati
 
             .buffParam(i, 5) = 90
             .buffParam(i, 3) = 30
@@ -225,7 +223,7 @@ Partial Public Class Parameters
             .buffParam(i, 12) = 0
             ' ApplyParametersToAllParametersTab later copies slot 13 into second(), so this
             ' default becomes 10 there.
-            .buffParam(i, 13) = activ_ml '13 byte nella load mem
+            .buffParam(i, 13) = 10 '13 byte nella load mem
 
             .buffParam(i, max_fatal_count) = 10
             .buffParam(i, BoardAddress) = 1
@@ -239,9 +237,9 @@ Partial Public Class Parameters
             Next
             ' After the For loop, k equals the name length, so padding starts right after the
             ' name. The 14-character name fills slots 46 to 59, and slots 60 and 61 get
-            ' perm_closing, that is 32.
+            ' 32, a space.
             While k < 16
-                .buffParam(i, company_name + k) = perm_closing
+                .buffParam(i, company_name + k) = 32
                 k = k + 1
             End While
 

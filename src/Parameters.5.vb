@@ -12,7 +12,7 @@ Partial Public Class Parameters
         Dim liftIdx As Object = ConnectionForm.liftNo - 1
         With ConnectionForm
             .buffParam(liftIdx, 2) = DGV_3(1, iLightTime).Value
-            .buffParam(liftIdx, 3) = DGV_3(1, iFloorStoppingTime).Value * activ_ml
+            .buffParam(liftIdx, 3) = DGV_3(1, iFloorStoppingTime).Value * 10
             Dim param4 As Byte = 0
             ' Packs five options into one byte: combocell1 at bit 6, combocell21 at bit 5,
             ' combocell23 at bit 4, combocell29 from bit 2, and combocell30 in the low bits.
@@ -31,14 +31,14 @@ Partial Public Class Parameters
                 ' 115.
                 .buffParam(liftIdx, 5) = DGV_0(1, iDoorNudgingDelay).Value + (100 * combocell2.Items.IndexOf(combocell2.Value))
             End If
-            .buffParam(liftIdx, 6) = DGV_1(1, iHydraulicStartTime).Value * activ_ml
+            .buffParam(liftIdx, 6) = DGV_1(1, iHydraulicStartTime).Value * 10
 
             ' A negative delay is shifted up by 199, so the scaled value is stored above zero
             ' instead of as a negative number.
-            .buffParam(liftIdx, 7) = IIf(DGV_1(1, iVVVFStartDelay).Value < 0, (DGV_1(1, iVVVFStartDelay).Value * activ_ml) + 199, DGV_1(1, iVVVFStartDelay).Value * activ_ml)
-            .buffParam(liftIdx, 8) = IIf(DGV_1(1, iVVVFStopDelay).Value < 0, (DGV_1(1, iVVVFStopDelay).Value * activ_ml) + 199, DGV_1(1, iVVVFStopDelay).Value * activ_ml)
+            .buffParam(liftIdx, 7) = IIf(DGV_1(1, iVVVFStartDelay).Value < 0, (DGV_1(1, iVVVFStartDelay).Value * 10) + 199, DGV_1(1, iVVVFStartDelay).Value * 10)
+            .buffParam(liftIdx, 8) = IIf(DGV_1(1, iVVVFStopDelay).Value < 0, (DGV_1(1, iVVVFStopDelay).Value * 10) + 199, DGV_1(1, iVVVFStopDelay).Value * 10)
 
-            .buffParam(liftIdx, 9) = DGV_3(1, iGongTime).Value * activ_ml
+            .buffParam(liftIdx, 9) = DGV_3(1, iGongTime).Value * 10
             .buffParam(liftIdx, activ_ml) = combocell3.Items.IndexOf(combocell3.Value)
             ' Index 0 stores 100; any other choice stores the displayed value itself rather than
             ' its index.
@@ -64,8 +64,8 @@ Partial Public Class Parameters
             End If
             .buffParam(liftIdx, eos_test) = combocell9.Items.IndexOf(combocell9.Value)
             .buffParam(liftIdx, cam_engage_time_byte) = DGV_0(1, iCamEngageTime).Value
-            .buffParam(liftIdx, cam_close_delay_byte) = DGV_0(1, iCamCloseDelay).Value * activ_ml
-            .buffParam(liftIdx, 21) = DGV_2(1, iContactorStartDel).Value * activ_ml
+            .buffParam(liftIdx, cam_close_delay_byte) = DGV_0(1, iCamCloseDelay).Value * 10
+            .buffParam(liftIdx, 21) = DGV_2(1, iContactorStartDel).Value * 10
             .buffParam(liftIdx, lock_feature) = combocell11.Items.IndexOf(combocell11.Value)
             ' Index 0 maps to a fixed default (0 here, 4 for the next two). Other choices store
             ' their displayed value.
@@ -114,10 +114,10 @@ Partial Public Class Parameters
                 .buffParam(liftIdx, company_name + j) = AscW(localChar(j))
             Next
             ' j continues from the end of the name, so only the unused positions through offset 15
-            ' are filled with perm_closing. A name longer than 16 characters is written in full
+            ' are filled with spaces (32). A name longer than 16 characters is written in full
             ' and this loop does nothing.
             For j = j To 15
-                .buffParam(liftIdx, company_name + j) = perm_closing
+                .buffParam(liftIdx, company_name + j) = 32
             Next
 
             .buffParam(liftIdx, xram_installed) = combocell39.Items.IndexOf(combocell39.Value)
@@ -177,10 +177,10 @@ Partial Public Class Parameters
 
             auxHex = DGV_3(1, iTotalTrips).Value
             ' Total trips is spread over four consecutive bytes.
-            .buffParam(liftIdx, total_trips) = auxHex >> car_jammed_byte
-            .buffParam(liftIdx, 104) = (auxHex << 8) >> car_jammed_byte
-            .buffParam(liftIdx, 105) = (auxHex << 16) >> car_jammed_byte
-            .buffParam(liftIdx, 106) = (auxHex << car_jammed_byte) >> car_jammed_byte
+            .buffParam(liftIdx, total_trips) = auxHex >> 24
+            .buffParam(liftIdx, 104) = (auxHex << 8) >> 24
+            .buffParam(liftIdx, 105) = (auxHex << 16) >> 24
+            .buffParam(liftIdx, 106) = (auxHex << 24) >> 24
 
 
             Dim auxLong As UInt32
@@ -195,49 +195,49 @@ Partial Public Class Parameters
 
                 auxLong = DGV_4(1, iPulseRevolution).Value
                 .buffParam(liftIdx, pulses_revolution) = auxLong >> 8
-                .buffParam(liftIdx, 120) = (auxLong << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 120) = (auxLong << 24) >> 24
 
                 locSpeed = DGV_4(1, iNominalRPM).Value
                 .buffParam(liftIdx, Nominal_RPM) = locSpeed >> 8
-                .buffParam(liftIdx, 122) = (locSpeed << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 122) = (locSpeed << 24) >> 24
 
                 ' Speeds and distances are scaled by 1000 and stored high byte first. 1.6 becomes
                 ' 1600, stored as 0x06, 0x40.
                 locMachineSpd = DGV_4(1, iMachineSpeed).Value * 1000
                 .buffParam(liftIdx, EncoderRelatedSpd_Dist) = locMachineSpd >> 8
-                .buffParam(liftIdx, 128) = (locMachineSpd << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 128) = (locMachineSpd << 24) >> 24
 
                 auxHex = DGV_4(1, iHiSpeedReached).Value * 1000
                 .buffParam(liftIdx, 129) = auxHex >> 8
-                .buffParam(liftIdx, 130) = (auxHex << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 130) = (auxHex << 24) >> 24
 
                 auxHex = DGV_4(1, iIntSpeedReached).Value * 1000
                 .buffParam(liftIdx, 131) = auxHex >> 8
-                .buffParam(liftIdx, 132) = (auxHex << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 132) = (auxHex << 24) >> 24
 
                 auxHex = DGV_4(1, iLoSpeedReached).Value * 1000
                 .buffParam(liftIdx, 133) = auxHex >> 8
-                .buffParam(liftIdx, 134) = (auxHex << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 134) = (auxHex << 24) >> 24
 
                 auxHex = DGV_4(1, iRllSpdReached).Value * 1000
                 .buffParam(liftIdx, 135) = auxHex >> 8
-                .buffParam(liftIdx, 136) = (auxHex << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 136) = (auxHex << 24) >> 24
 
                 auxHex = DGV_4(1, iSlowDnDist).Value * 1000
                 .buffParam(liftIdx, 137) = auxHex >> 8
-                .buffParam(liftIdx, 138) = (auxHex << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 138) = (auxHex << 24) >> 24
 
                 auxHex = DGV_4(1, iIntSlowDnDist).Value * 1000
                 .buffParam(liftIdx, 139) = auxHex >> 8
-                .buffParam(liftIdx, 140) = (auxHex << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 140) = (auxHex << 24) >> 24
 
                 auxHex = DGV_4(1, iLoSlowDnDist).Value * 1000
                 .buffParam(liftIdx, 141) = auxHex >> 8
-                .buffParam(liftIdx, 142) = (auxHex << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 142) = (auxHex << 24) >> 24
 
                 auxHex = DGV_4(1, iRllSlowDnDist).Value * 1000
                 .buffParam(liftIdx, 143) = auxHex >> 8
-                .buffParam(liftIdx, 144) = (auxHex << car_jammed_byte) >> car_jammed_byte
+                .buffParam(liftIdx, 144) = (auxHex << 24) >> 24
 
                 ' The roping ratio is stored as a power of two: index 0, 1, 2 give 1, 2, 4.
                 i8 = CByte(2 ^ combocell27.Items.IndexOf(combocell27.Value))
@@ -258,7 +258,7 @@ Partial Public Class Parameters
                     ' ratio 1, 1024 pulses and machine speed 1.0 gives 12800, stored as 42800. A
                     ' machine speed of zero makes the division throw.
                     locDownOffset = (locOffset * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd) + 30000
-                    .buffParam(liftIdx, DownOffset) = (locDownOffset And &HFF000000L) >> car_jammed_byte
+                    .buffParam(liftIdx, DownOffset) = (locDownOffset And &HFF000000L) >> 24
                     .buffParam(liftIdx, 914) = (locDownOffset And &HFF0000) >> 16
                     .buffParam(liftIdx, 915) = (locDownOffset And &HFF00) >> 8
                     .buffParam(liftIdx, 916) = locDownOffset And &HFF
@@ -272,7 +272,7 @@ Partial Public Class Parameters
                     For i = 0 To 7
                         auxSpd = CDec((.buffParam(liftIdx, (i * 2) + EncoderRelatedSpd_Dist + 2) * 256) + .buffParam(liftIdx, (i * 2) + EncoderRelatedSpd_Dist + 3))
                         locDownOffset = (auxSpd * locSpeed * i8 * auxLong) / (60 * locMachineSpd)
-                        .buffParam(liftIdx, (i * 4) + EncoderRelatedPulses) = (locDownOffset And &HFF000000L) >> car_jammed_byte
+                        .buffParam(liftIdx, (i * 4) + EncoderRelatedPulses) = (locDownOffset And &HFF000000L) >> 24
                         .buffParam(liftIdx, (i * 4) + EncoderRelatedPulses + 1) = (locDownOffset And &HFF0000) >> 16
                         .buffParam(liftIdx, (i * 4) + EncoderRelatedPulses + 2) = (locDownOffset And &HFF00) >> 8
                         .buffParam(liftIdx, (i * 4) + EncoderRelatedPulses + 3) = locDownOffset And &HFF
@@ -287,14 +287,14 @@ Partial Public Class Parameters
                         For i = 0 To ConnectionForm.nbreOfFloorsMin - 1
                             floorPos = CDec(DGV_FloorPos(1, i).Value)
                             locDownOffset = ((floorPos * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd)) + 30000
-                            .buffParam(liftIdx, (i * 4) + FloorPositionUp) = (locDownOffset And &HFF000000L) >> car_jammed_byte
+                            .buffParam(liftIdx, (i * 4) + FloorPositionUp) = (locDownOffset And &HFF000000L) >> 24
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 1) = (locDownOffset And &HFF0000) >> 16
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 2) = (locDownOffset And &HFF00) >> 8
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 3) = locDownOffset And &HFF
 
                             floorPos = CDec(DGV_FloorPos(2, i).Value)
                             locDownOffset = ((floorPos * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd)) + 30000
-                            .buffParam(liftIdx, (i * 4) + FloorPositionDn) = (locDownOffset And &HFF000000L) >> car_jammed_byte
+                            .buffParam(liftIdx, (i * 4) + FloorPositionDn) = (locDownOffset And &HFF000000L) >> 24
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn + 1) = (locDownOffset And &HFF0000) >> 16
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn + 2) = (locDownOffset And &HFF00) >> 8
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn + 3) = locDownOffset And &HFF
@@ -368,9 +368,9 @@ Partial Public Class Parameters
                 ' Digits are stored as values, not characters: '7' becomes 7.
                 .buffParam(liftIdx, PhoneNumber + j) = AscW(locPhoneNbre(j)) - &H30
             Next j
-            ' Positions after the number, up to eos_test - 1, are filled with activ_ml.
-            For j = j To eos_test - 1
-                .buffParam(liftIdx, PhoneNumber + j) = activ_ml
+            ' Positions after the number, up to PhoneNumber + 17, are filled with 10.
+            For j = j To 17
+                .buffParam(liftIdx, PhoneNumber + j) = 10
             Next j
         End With
 

@@ -21,8 +21,8 @@ Partial Public Class Parameters
 
                 DGV_3.Item(1, iLightTime).Value = CInt(.buffParam(i, 2))
                 DGV_3.Item(1, iFloorStoppingTime).Value = CDec(.buffParam(i, 3) / 10)
-                combocell1.Value = combocell1.Items(((.buffParam(i, 4)) And RampWinsp) >> 6)
-                combocell21.Value = combocell21.Items(((.buffParam(i, 4)) And perm_closing) >> 5)
+                combocell1.Value = combocell1.Items(((.buffParam(i, 4)) And &H40) >> 6)
+                combocell21.Value = combocell21.Items(((.buffParam(i, 4)) And &H20) >> 5)
                 ' Bit 4 of byte 4, bit 2 and the low two bits each select an item.
                 combocell23.Value = combocell23.Items(((.buffParam(i, 4)) And 16) >> 4)
                 combocell29.Value = combocell29.Items(((.buffParam(i, 4)) And 4) >> 2)
@@ -64,7 +64,7 @@ Partial Public Class Parameters
                 ' value the list from the previous load is kept.
                 If (.buffParam(i, 4) And 3) = 2 Then
                     combocell8.Items.Clear()
-                    combocell8.Items.AddRange("Disabled", "DZ Based", IIf(.buffParam(i, 17) <= activ_ml, activ_ml, .buffParam(i, 17).ToString))
+                    combocell8.Items.AddRange("Disabled", "DZ Based", IIf(.buffParam(i, 17) <= 10, 10, .buffParam(i, 17).ToString))
                 ElseIf (.buffParam(i, 4) And 3) = 1 Then
                     combocell8.Items.Clear()
                     combocell8.Items.AddRange("Always", "Selective")
@@ -196,7 +196,7 @@ Partial Public Class Parameters
                     ' The floor tables are read only when encoder_feature in AllParamAllLifts is
                     ' 1, not the copy in buffParam.
                     If ConnectionForm.AllParamAllLifts(i, encoder_feature) = 1 Then
-                        For j = 0 To door_type
+                        For j = 0 To 31
                             FloorPosition = .buffParam(i, j * 4 + FloorPositionUp) * indexWMulFact + .buffParam(i, j * 4 + FloorPositionUp + 1) * 65536 + .buffParam(i, j * 4 + FloorPositionUp + 2) * 256 + .buffParam(i, j * 4 + FloorPositionUp + 3)
                             offsetvalue = ((FloorPosition - 30000) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
                             DGV_FloorPos.Item(1, j).Value = Math.Floor(offsetvalue * 1000) / 1000
@@ -206,7 +206,7 @@ Partial Public Class Parameters
                             DGV_FloorPos.Item(2, j).Value = Math.Floor(offsetvalue * 1000) / 1000
                         Next
                         For j = 0 To 1 'Cycle to be repeated once for Door1 then for Door2
-                            For k = 0 To door_type
+                            For k = 0 To 31
                                 For l = 0 To 1 'Cycle to be repeated for Up and for Down direction
                                     ' Each door owns a 256-byte block, each floor 8 bytes and each
                                     ' direction 4. Door 1, floor 2, down starts at
@@ -270,8 +270,8 @@ Partial Public Class Parameters
                 phoneNbr = ""
                 j = 0
                 ' Each byte is one digit, and Chr(d + 48) gives "0" to "9". The number ends at the
-                ' first byte of 10 or more, or after eos_test bytes.
-                While j < eos_test
+                ' first byte of 10 or more, or after 18 bytes.
+                While j < 18
                     If .buffParam(i, PhoneNumber + j) < 10 Then
                         phoneNbr = phoneNbr & Chr(.buffParam(i, PhoneNumber + j) + 48)
                     Else
@@ -293,7 +293,7 @@ Partial Public Class Parameters
             ' the user back to the connection form and resets the info request counters for this
             ' lift.
             With ConnectionForm
-                .SubFC(i) = door_type
+                .SubFC(i) = ConnectionForm.HUB_PCReqInfoSUBFC
                 myBoardAddress.Enabled = False
                 .reqInfoRepeat(i) = 0
                 .infoPackageNbre(i) = 0     'Need this here to avoid the glitch caused by above

@@ -303,7 +303,7 @@ Partial Public Class Parameters
             If (correct And Not Integer.TryParse(combo0.Text, lll)) Then
                 combocell14.Value = combocell14.Items(0)
             Else
-                If Not correct Then lll = cam_close_delay_byte
+                If Not correct Then lll = 20
                 combocell14.Items(1) = lll
                 combocell14.Value = lll
             End If

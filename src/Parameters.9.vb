@@ -56,8 +56,8 @@ Partial Public Class Parameters
                     combocell12.Value = combocell12.Items(0)
                 Else
                     If (Not correct) Then
-                        ' An invalid count falls back to activ_ml (10).
-                        lll = activ_ml
+                        ' An invalid count falls back to 10.
+                        lll = 10
                     End If
                     combocell12.Items(1) = lll
                     combocell12.Value = lll
@@ -67,8 +67,8 @@ Partial Public Class Parameters
                     combocell13.Value = combocell13.Items(0)
                 Else
                     If (Not correct) Then
-                        ' An invalid delay falls back to door_jammed_byte (25).
-                        lll = door_jammed_byte
+                        ' An invalid delay falls back to 25.
+                        lll = 25
                     End If
                     combocell13.Items(1) = lll
                     combocell13.Value = lll
@@ -224,7 +224,7 @@ Partial Public Class Parameters
                             If minute(ConnectionForm.liftNo - 1) >= 0 And minute(ConnectionForm.liftNo - 1) <= 9 And second(ConnectionForm.liftNo - 1) >= 0 And second(ConnectionForm.liftNo - 1) <= 59 Then
                                 ' Anything under 0:10 is rejected. For example, "0:09" fails and
                                 ' "0:10" passes.
-                                If minute(ConnectionForm.liftNo - 1) = 0 And second(ConnectionForm.liftNo - 1) < activ_ml Then
+                                If minute(ConnectionForm.liftNo - 1) = 0 And second(ConnectionForm.liftNo - 1) < 10 Then
                                     correct = False
                                 End If
                             Else
@@ -343,7 +343,7 @@ Partial Public Class Parameters
 
     End Sub
     ''' <summary>
-    ''' Accepts activ_ml (10) to 100, or any prefix of "disabled" or "dz based".
+    ''' Accepts 10 to 100, or any prefix of "disabled" or "dz based".
     ''' </summary>
     Private Sub ComboBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         correct = True
@@ -354,7 +354,7 @@ Partial Public Class Parameters
             If str <> "" Then
                 If Integer.TryParse(str, lll) Then
 
-                    If lll < activ_ml Or lll > 100 Then
+                    If lll < 10 Or lll > 100 Then
                         correct = False
                     End If
 
