@@ -16,10 +16,10 @@ Partial Public Class Parameters
                     ' For Feedback Pulse, byte 17 of the lift's buffer is used directly as the
                     ' item index. Any value above 1 falls back to "Always" so the index stays
                     ' inside the two items.
-                    If ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17) > 1 Then
+                    If ConnectionForm.buffParam(ConnectionForm.liftNo - 1, releveling_feature) > 1 Then
                         combocell8.Value = combocell8.Items.Item(0)
                     Else
-                        combocell8.Value = combocell8.Items.Item(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17))
+                        combocell8.Value = combocell8.Items.Item(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, releveling_feature))
                     End If
                 ElseIf driveType = 2 Then
                     combocell8.Items.Clear()
@@ -27,14 +27,14 @@ Partial Public Class Parameters
                     ' For UVVS2, stored values below 8 select "Disabled". Values 8 and 9 are offset by 8,
                     ' so 8 gives "Disabled", 9 gives "DZ Based" and 10 gives "10". Any other value
                     ' becomes the third item and is selected.
-                    If ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17) < 8 Then
+                    If ConnectionForm.buffParam(ConnectionForm.liftNo - 1, releveling_feature) < 8 Then
                         combocell8.Items.Add("10")
                         combocell8.Value = combocell8.Items.Item(0)
-                    ElseIf ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17) < 10 Then
+                    ElseIf ConnectionForm.buffParam(ConnectionForm.liftNo - 1, releveling_feature) < 10 Then
                         combocell8.Items.Add("10")
-                        combocell8.Value = combocell8.Items.Item(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17) - 8)
+                        combocell8.Value = combocell8.Items.Item(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, releveling_feature) - 8)
                     Else
-                        combocell8.Items.Add(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, 17).ToString())
+                        combocell8.Items.Add(ConnectionForm.buffParam(ConnectionForm.liftNo - 1, releveling_feature).ToString())
                         combocell8.Value = combocell8.Items.Item(2)
                     End If
                 End If
@@ -395,7 +395,7 @@ Partial Public Class Parameters
             ' count_hours.
             If ConnectionForm.securityLevel = 1 Then
                 For i = 0 To 3
-                    ConnectionForm.buffParam(liftIndex, 73 + i) = ConnectionForm.AllParamAllLifts(liftIndex, 73 + i)
+                    ConnectionForm.buffParam(liftIndex, user_password + i) = ConnectionForm.AllParamAllLifts(liftIndex, user_password + i)
                 Next
                 ConnectionForm.buffParam(liftIndex, lock_feature) = ConnectionForm.AllParamAllLifts(liftIndex, lock_feature)
                 ConnectionForm.buffParam(liftIndex, total_days) = ConnectionForm.AllParamAllLifts(liftIndex, total_days)

@@ -92,7 +92,7 @@ Partial Public Class Parameters
         With ConnectionForm
             ' liftNo counts from 1, while the buffer rows count from 0.
             i = ConnectionForm.liftNo - 1
-            .buffParam(i, 4) = 0
+            .buffParam(i, x_elev_settings) = 0
             .buffParam(i, collective_type) = 1
             .buffParam(i, door_type) = 0
             .buffParam(i, car_jammed_byte) = 25
@@ -130,7 +130,7 @@ Partial Public Class Parameters
             .buffParam(i, notice_reopen) = 0
             .buffParam(i, CC_priority) = 0
             .buffParam(i, IntSpd_Config) = 0
-            .buffParam(i, 38) = 0
+            .buffParam(i, HomingSpd_Config) = 0
 
             .buffParam(i, Spare1_Function) = 3
             .buffParam(i, Spare2_Function) = 2
@@ -146,33 +146,33 @@ Partial Public Class Parameters
             .buffParam(i, indicator_type) = 0
             .buffParam(i, cam_close_delay_byte) = 0    ' empty byte
             .buffParam(i, cam_engage_time_byte) = 5 ' default 5 seconds
-            .buffParam(i, 21) = 5
+            .buffParam(i, contact_start_byte) = 5
             .buffParam(i, lcd_language) = 0
             .buffParam(i, activ_ml) = 0
 
-            .buffParam(i, 14) = 0
+            .buffParam(i, activ_ptc) = 0
             .buffParam(i, power_on_homing) = 0 'OFF
-            .buffParam(i, 16) = 0
-            .buffParam(i, 17) = 1 ' 1 second
+            .buffParam(i, light_inverted) = 0
+            .buffParam(i, releveling_feature) = 1 ' 1 second
             .buffParam(i, eos_test) = 0
 
             .buffParam(i, perm_closing) = 0
             .buffParam(i, pre_opening_feature) = 0 'disabled
 
-            .buffParam(i, 6) = 10     ' low_speed_time
-            .buffParam(i, 7) = 0       ' don't generate the ratio message
-            .buffParam(i, 8) = 30           ' only used when it is individual
-            .buffParam(i, 9) = 30           ' only used when it is individual
+            .buffParam(i, hydraulic_star_byte) = 10     ' low_speed_time
+            .buffParam(i, start_moving_byte) = 0       ' don't generate the ratio message
+            .buffParam(i, stop_moving_byte) = 30           ' only used when it is individual
+            .buffParam(i, gong_byte) = 30           ' only used when it is individual
 
-            .buffParam(i, 30) = 0
+            .buffParam(i, gf) = 0
             ' Version 1 writes slots 65, 66 and callIndication, and version 0 writes only slot
             ' 65. Any other version leaves all three unchanged.
             If .MZ_Version = 1 Then
-                .buffParam(i, 65) = 0
-                .buffParam(i, 66) = 1
+                .buffParam(i, arrowsType) = 0
+                .buffParam(i, carJammedFlt) = 1
                 .buffParam(i, callIndication) = 1 'Qallgr
             ElseIf .MZ_Version = 0 Then
-                .buffParam(i, 65) = 0
+                .buffParam(i, UpdateCounterFeature) = 0
             End If
 
             'DOOR PARAM FRONT
@@ -215,15 +215,15 @@ Partial Public Class Parameters
             .buffParam(i, extension) = 0 'saranno aggiustati
 
             'DOOR PARAM REAR
-            .buffParam(i, 2) = 10 'aggiustati
+            .buffParam(i, light_byte) = 10 'aggiustati
 
-            .buffParam(i, 5) = 90
-            .buffParam(i, 3) = 30
-            .buffParam(i, 11) = 100
-            .buffParam(i, 12) = 0
+            .buffParam(i, door_open_byte) = 90
+            .buffParam(i, close_byte) = 30
+            .buffParam(i, main_floor) = 100
+            .buffParam(i, landing_min_byte) = 0
             ' ApplyParametersToAllParametersTab later copies slot 13 into second(), so this
             ' default becomes 10 there.
-            .buffParam(i, 13) = 10 '13 byte nella load mem
+            .buffParam(i, landing_sec_byte) = 10 '13 byte nella load mem
 
             .buffParam(i, max_fatal_count) = 10
             .buffParam(i, BoardAddress) = 1
@@ -249,7 +249,7 @@ Partial Public Class Parameters
                 .buffParam(i, lock_feature) = 0
                 .buffParam(i, total_days) = 0
                 .buffParam(i, 72) = 1
-                .buffParam(i, 73) = 0
+                .buffParam(i, user_password) = 0
                 .buffParam(i, 74) = 0
                 .buffParam(i, 75) = 0
                 .buffParam(i, 76) = 0
@@ -341,8 +341,8 @@ Partial Public Class Parameters
             Next
             ' minute() and second() are indexed by the same 0-based lift number and are
             ' refreshed only when a lift is copied into the store.
-            minute(nl) = .AllParamAllLifts(nl, 12)
-            second(nl) = .AllParamAllLifts(nl, 13)
+            minute(nl) = .AllParamAllLifts(nl, landing_min_byte)
+            second(nl) = .AllParamAllLifts(nl, landing_sec_byte)
         End With
     End Sub
 

@@ -11,8 +11,8 @@ Partial Public Class Parameters
         ' liftNo is one-based and the buffer row is zero-based, so lift 1 uses row 0.
         Dim liftIdx As Object = ConnectionForm.liftNo - 1
         With ConnectionForm
-            .buffParam(liftIdx, 2) = DGV_3(1, iLightTime).Value
-            .buffParam(liftIdx, 3) = DGV_3(1, iFloorStoppingTime).Value * 10
+            .buffParam(liftIdx, light_byte) = DGV_3(1, iLightTime).Value
+            .buffParam(liftIdx, close_byte) = DGV_3(1, iFloorStoppingTime).Value * 10
             Dim param4 As Byte = 0
             ' Packs five options into one byte: combocell1 at bit 6, combocell21 at bit 5,
             ' combocell23 at bit 4, combocell29 from bit 2, and combocell30 in the low bits.
@@ -22,32 +22,32 @@ Partial Public Class Parameters
                 Or (combocell23.Items.IndexOf(combocell23.Value) << 4) Or (combocell29.Items.IndexOf(combocell29.Value) << 2) Or combocell30.Items.IndexOf(combocell30.Value)
 
 
-            .buffParam(liftIdx, 4) = param4
+            .buffParam(liftIdx, x_elev_settings) = param4
             ' When MZ_Version is neither 0 nor 1, byte 5 keeps its previous value.
             If .MZ_Version = 1 Then
-                .buffParam(liftIdx, 5) = DGV_0(1, iDoorObstructedDelay).Value
+                .buffParam(liftIdx, door_open_byte) = DGV_0(1, iDoorObstructedDelay).Value
             ElseIf .MZ_Version = 0 Then
                 ' One byte carries both settings. A delay of 15 with combocell2 index 1 stores
                 ' 115.
-                .buffParam(liftIdx, 5) = DGV_0(1, iDoorNudgingDelay).Value + (100 * combocell2.Items.IndexOf(combocell2.Value))
+                .buffParam(liftIdx, door_open_byte) = DGV_0(1, iDoorNudgingDelay).Value + (100 * combocell2.Items.IndexOf(combocell2.Value))
             End If
-            .buffParam(liftIdx, 6) = DGV_1(1, iHydraulicStartTime).Value * 10
+            .buffParam(liftIdx, hydraulic_star_byte) = DGV_1(1, iHydraulicStartTime).Value * 10
 
             ' A negative delay is shifted up by 199, so the scaled value is stored above zero
             ' instead of as a negative number.
-            .buffParam(liftIdx, 7) = IIf(DGV_1(1, iVVVFStartDelay).Value < 0, (DGV_1(1, iVVVFStartDelay).Value * 10) + 199, DGV_1(1, iVVVFStartDelay).Value * 10)
-            .buffParam(liftIdx, 8) = IIf(DGV_1(1, iVVVFStopDelay).Value < 0, (DGV_1(1, iVVVFStopDelay).Value * 10) + 199, DGV_1(1, iVVVFStopDelay).Value * 10)
+            .buffParam(liftIdx, start_moving_byte) = IIf(DGV_1(1, iVVVFStartDelay).Value < 0, (DGV_1(1, iVVVFStartDelay).Value * 10) + 199, DGV_1(1, iVVVFStartDelay).Value * 10)
+            .buffParam(liftIdx, stop_moving_byte) = IIf(DGV_1(1, iVVVFStopDelay).Value < 0, (DGV_1(1, iVVVFStopDelay).Value * 10) + 199, DGV_1(1, iVVVFStopDelay).Value * 10)
 
-            .buffParam(liftIdx, 9) = DGV_3(1, iGongTime).Value * 10
+            .buffParam(liftIdx, gong_byte) = DGV_3(1, iGongTime).Value * 10
             .buffParam(liftIdx, activ_ml) = combocell3.Items.IndexOf(combocell3.Value)
             ' Index 0 stores 100; any other choice stores the displayed value itself rather than
             ' its index.
-            .buffParam(liftIdx, 11) = IIf(combocell4.Items.IndexOf(combocell4.Value) = 0, 100, combocell4.Value)
-            .buffParam(liftIdx, 12) = minute(liftIdx)
-            .buffParam(liftIdx, 13) = second(liftIdx)
-            .buffParam(liftIdx, 14) = combocell5.Items.IndexOf(combocell5.Value)
+            .buffParam(liftIdx, main_floor) = IIf(combocell4.Items.IndexOf(combocell4.Value) = 0, 100, combocell4.Value)
+            .buffParam(liftIdx, landing_min_byte) = minute(liftIdx)
+            .buffParam(liftIdx, landing_sec_byte) = second(liftIdx)
+            .buffParam(liftIdx, activ_ptc) = combocell5.Items.IndexOf(combocell5.Value)
             .buffParam(liftIdx, power_on_homing) = combocell6.Items.IndexOf(combocell6.Value)
-            .buffParam(liftIdx, 16) = combocell7.Items.IndexOf(combocell7.Value)
+            .buffParam(liftIdx, light_inverted) = combocell7.Items.IndexOf(combocell7.Value)
 
             ' Byte 17 depends on the combocell30 mode. In mode 2, index 2 stores combocell8's
             ' numeric value and other indexes are stored plus 8. In mode 1 the plain index is
@@ -55,17 +55,17 @@ Partial Public Class Parameters
             If combocell30.Items.IndexOf(combocell30.Value) = 2 Then
                 If combocell8.Items.IndexOf(combocell8.Value) = 2 Then
                     'Full keypad
-                    .buffParam(liftIdx, 17) = CByte(combocell8.Value)
+                    .buffParam(liftIdx, releveling_feature) = CByte(combocell8.Value)
                 Else
-                    .buffParam(liftIdx, 17) = combocell8.Items.IndexOf(combocell8.Value) + 8
+                    .buffParam(liftIdx, releveling_feature) = combocell8.Items.IndexOf(combocell8.Value) + 8
                 End If
             ElseIf combocell30.Items.IndexOf(combocell30.Value) = 1 Then
-                .buffParam(liftIdx, 17) = combocell8.Items.IndexOf(combocell8.Value)
+                .buffParam(liftIdx, releveling_feature) = combocell8.Items.IndexOf(combocell8.Value)
             End If
             .buffParam(liftIdx, eos_test) = combocell9.Items.IndexOf(combocell9.Value)
             .buffParam(liftIdx, cam_engage_time_byte) = DGV_0(1, iCamEngageTime).Value
             .buffParam(liftIdx, cam_close_delay_byte) = DGV_0(1, iCamCloseDelay).Value * 10
-            .buffParam(liftIdx, 21) = DGV_2(1, iContactorStartDel).Value * 10
+            .buffParam(liftIdx, contact_start_byte) = DGV_2(1, iContactorStartDel).Value * 10
             .buffParam(liftIdx, lock_feature) = combocell11.Items.IndexOf(combocell11.Value)
             ' Index 0 maps to a fixed default (0 here, 4 for the next two). Other choices store
             ' their displayed value.
@@ -84,7 +84,7 @@ Partial Public Class Parameters
             .buffParam(liftIdx, extension) = combocell28.Items.IndexOf(combocell28.Value)
             .buffParam(liftIdx, CarCapacity) = DGV_2(1, iPassengerCap).Value
             .buffParam(liftIdx, IntSpd_Config) = combocell31.Items.IndexOf(combocell31.Value)
-            .buffParam(liftIdx, 38) = combocell32.Items.IndexOf(combocell32.Value)
+            .buffParam(liftIdx, HomingSpd_Config) = combocell32.Items.IndexOf(combocell32.Value)
             Dim i As Integer
             i = combocell33.Items.IndexOf(combocell33.Value)
             ' Indexes from 4 up are stored one higher, so code 4 is never written from this list.
@@ -125,12 +125,12 @@ Partial Public Class Parameters
             .buffParam(liftIdx, encoder_feature) = combocell26.Items.IndexOf(combocell26.Value)
 
             If .MZ_Version = 1 Then
-                .buffParam(liftIdx, 65) = combocell42.Items.IndexOf(combocell42.Value)
-                .buffParam(liftIdx, 66) = combocell43.Items.IndexOf(combocell43.Value)
+                .buffParam(liftIdx, arrowsType) = combocell42.Items.IndexOf(combocell42.Value)
+                .buffParam(liftIdx, carJammedFlt) = combocell43.Items.IndexOf(combocell43.Value)
                 .buffParam(liftIdx, callIndication) = combocell44.Items.IndexOf(combocell44.Value)
 
             ElseIf .MZ_Version = 0 Then
-                .buffParam(liftIdx, 65) = combocell10.Items.IndexOf(combocell10.Value)
+                .buffParam(liftIdx, UpdateCounterFeature) = combocell10.Items.IndexOf(combocell10.Value)
                 .buffParam(liftIdx, RampWinsp) = combocell16.Items.IndexOf(combocell16.Value)
             End If
 
@@ -146,7 +146,7 @@ Partial Public Class Parameters
             ' first. "123456" gives 123 as 0x00, 0x7B and 456 as 0x01, 0xC8. The string needs at
             ' least six characters or Substring throws.
             auxHex = DGV_3(1, iUserPass).Value.ToString.Substring(0, 3)
-            .buffParam(liftIdx, 73) = (auxHex And &HFF00) >> 8
+            .buffParam(liftIdx, user_password) = (auxHex And &HFF00) >> 8
             .buffParam(liftIdx, 74) = auxHex And &HFF
 
             auxHex = DGV_3(1, iUserPass).Value.ToString.Substring(3, 3)

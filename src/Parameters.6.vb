@@ -19,73 +19,73 @@ Partial Public Class Parameters
         Try
             With ConnectionForm
 
-                DGV_3.Item(1, iLightTime).Value = CInt(.buffParam(i, 2))
-                DGV_3.Item(1, iFloorStoppingTime).Value = CDec(.buffParam(i, 3) / 10)
-                combocell1.Value = combocell1.Items(((.buffParam(i, 4)) And &H40) >> 6)
-                combocell21.Value = combocell21.Items(((.buffParam(i, 4)) And &H20) >> 5)
+                DGV_3.Item(1, iLightTime).Value = CInt(.buffParam(i, light_byte))
+                DGV_3.Item(1, iFloorStoppingTime).Value = CDec(.buffParam(i, close_byte) / 10)
+                combocell1.Value = combocell1.Items(((.buffParam(i, x_elev_settings)) And &H40) >> 6)
+                combocell21.Value = combocell21.Items(((.buffParam(i, x_elev_settings)) And &H20) >> 5)
                 ' Bit 4 of byte 4, bit 2 and the low two bits each select an item.
-                combocell23.Value = combocell23.Items(((.buffParam(i, 4)) And 16) >> 4)
-                combocell29.Value = combocell29.Items(((.buffParam(i, 4)) And 4) >> 2)
-                combocell30.Value = combocell30.Items((.buffParam(i, 4)) And 3)
+                combocell23.Value = combocell23.Items(((.buffParam(i, x_elev_settings)) And 16) >> 4)
+                combocell29.Value = combocell29.Items(((.buffParam(i, x_elev_settings)) And 4) >> 2)
+                combocell30.Value = combocell30.Items((.buffParam(i, x_elev_settings)) And 3)
                 ' MZ_Version chooses how byte 5 is read. Any other version leaves these cells
                 ' unchanged.
                 If ConnectionForm.MZ_Version = 1 Then
-                    DGV_0.Item(1, iDoorObstructedDelay).Value = .buffParam(i, 5)
+                    DGV_0.Item(1, iDoorObstructedDelay).Value = .buffParam(i, door_open_byte)
                 ElseIf ConnectionForm.MZ_Version = 0 Then
                     ' On this version one byte holds two settings. 247 selects item 2 here and
                     ' shows a nudging delay of 47.
-                    combocell2.Value = combocell2.Items(Math.Floor(.buffParam(i, 5) / 100))
-                    DGV_0.Item(1, iDoorNudgingDelay).Value = .buffParam(i, 5) Mod 100
+                    combocell2.Value = combocell2.Items(Math.Floor(.buffParam(i, door_open_byte) / 100))
+                    DGV_0.Item(1, iDoorNudgingDelay).Value = .buffParam(i, door_open_byte) Mod 100
                     combocell16.Value = combocell16.Items(.buffParam(i, RampWinsp))
                 End If
-                DGV_1.Item(1, iHydraulicStartTime).Value = CDec(.buffParam(i, 6) / 10)
+                DGV_1.Item(1, iHydraulicStartTime).Value = CDec(.buffParam(i, hydraulic_star_byte) / 10)
                 ' Raw values above 99 are moved down by 199 before scaling, so 189 shows -1.0 and
                 ' 25 shows 2.5.
-                DGV_1.Item(1, iVVVFStartDelay).Value = IIf(.buffParam(i, 7) > 99, CDec((.buffParam(i, 7) - 199) / 10), (.buffParam(i, 7)) / 10)
-                DGV_1.Item(1, iVVVFStopDelay).Value = IIf(.buffParam(i, 8) > 99, CDec((.buffParam(i, 8) - 199) / 10), (.buffParam(i, 8)) / 10)
-                DGV_3.Item(1, iGongTime).Value = CDec(.buffParam(i, 9) / 10)
+                DGV_1.Item(1, iVVVFStartDelay).Value = IIf(.buffParam(i, start_moving_byte) > 99, CDec((.buffParam(i, start_moving_byte) - 199) / 10), (.buffParam(i, start_moving_byte)) / 10)
+                DGV_1.Item(1, iVVVFStopDelay).Value = IIf(.buffParam(i, stop_moving_byte) > 99, CDec((.buffParam(i, stop_moving_byte) - 199) / 10), (.buffParam(i, stop_moving_byte)) / 10)
+                DGV_3.Item(1, iGongTime).Value = CDec(.buffParam(i, gong_byte) / 10)
                 combocell3.Value = combocell3.Items((.buffParam(i, activ_ml)))
                 ' 100 selects the first item and hides the row below the main landing. Any other
                 ' value is written into item 1 so the cell shows the actual number.
-                If .buffParam(i, 11) = 100 Then
+                If .buffParam(i, main_floor) = 100 Then
                     combocell4.Value = combocell4.Items(0)
                     DGV_3.Rows.Item(iMainLanding + 1).Visible = False
                 Else
-                    combocell4.Items(1) = CInt(.buffParam(i, 11))
+                    combocell4.Items(1) = CInt(.buffParam(i, main_floor))
                     combocell4.Value = combocell4.Items(1)
                     DGV_3.Rows.Item(iMainLanding + 1).Visible = True
                 End If
                 ' Hours and minutes are joined with the minutes padded to two digits, so 7 and 5
                 ' show "7 : 05".
-                DGV_3.Item(1, iMainLandingDelay).Value = .buffParam(i, 12) & " : " & IIf(.buffParam(i, 13) <= 9, "0", "") & .buffParam(i, 13)
-                combocell5.Value = combocell5.Items(.buffParam(i, 14))
-                combocell7.Value = combocell7.Items(.buffParam(i, 16))
+                DGV_3.Item(1, iMainLandingDelay).Value = .buffParam(i, landing_min_byte) & " : " & IIf(.buffParam(i, landing_sec_byte) <= 9, "0", "") & .buffParam(i, landing_sec_byte)
+                combocell5.Value = combocell5.Items(.buffParam(i, activ_ptc))
+                combocell7.Value = combocell7.Items(.buffParam(i, light_inverted))
                 ' The items of combocell8 depend on the low two bits of byte 4. For any other bit
                 ' value the list from the previous load is kept.
-                If (.buffParam(i, 4) And 3) = 2 Then
+                If (.buffParam(i, x_elev_settings) And 3) = 2 Then
                     combocell8.Items.Clear()
-                    combocell8.Items.AddRange("Disabled", "DZ Based", IIf(.buffParam(i, 17) <= 10, 10, .buffParam(i, 17).ToString))
-                ElseIf (.buffParam(i, 4) And 3) = 1 Then
+                    combocell8.Items.AddRange("Disabled", "DZ Based", IIf(.buffParam(i, releveling_feature) <= 10, 10, .buffParam(i, releveling_feature).ToString))
+                ElseIf (.buffParam(i, x_elev_settings) And 3) = 1 Then
                     combocell8.Items.Clear()
                     combocell8.Items.AddRange("Always", "Selective")
                 End If
                 ' Values 0 and 1 map directly and 8 and 9 map to items 0 and 1. Any other value
                 ' replaces the third item, so the list never grows past three.
-                If (.buffParam(i, 17) < 2) Then
-                    combocell8.Value = combocell8.Items(.buffParam(i, 17))
-                ElseIf (.buffParam(i, 17) = 8) Or (.buffParam(i, 17) = 9) Then
-                    combocell8.Value = combocell8.Items(.buffParam(i, 17) - 8)
+                If (.buffParam(i, releveling_feature) < 2) Then
+                    combocell8.Value = combocell8.Items(.buffParam(i, releveling_feature))
+                ElseIf (.buffParam(i, releveling_feature) = 8) Or (.buffParam(i, releveling_feature) = 9) Then
+                    combocell8.Value = combocell8.Items(.buffParam(i, releveling_feature) - 8)
                 Else
                     If combocell8.Items.Count = 3 Then
                         combocell8.Items.RemoveAt(2)
                     End If
-                    combocell8.Items.Add(.buffParam(i, 17))
+                    combocell8.Items.Add(.buffParam(i, releveling_feature))
                     combocell8.Value = combocell8.Items(2)
                 End If
                 combocell9.Value = combocell9.Items(.buffParam(i, eos_test))
                 DGV_0.Item(1, iCamEngageTime).Value = CInt(.buffParam(i, cam_engage_time_byte))
                 DGV_0.Item(1, iCamCloseDelay).Value = CDec(.buffParam(i, cam_close_delay_byte) / 10)
-                DGV_2.Item(1, iContactorStartDel).Value = CDec(.buffParam(i, 21) / 10)
+                DGV_2.Item(1, iContactorStartDel).Value = CDec(.buffParam(i, contact_start_byte) / 10)
                 combocell11.Value = combocell11.Items(.buffParam(i, lock_feature))
                 If .buffParam(i, max_fatal_count) = 0 Then
                     combocell12.Value = combocell12.Items(0)
@@ -119,7 +119,7 @@ Partial Public Class Parameters
                 combocell28.Value = combocell28.Items(.buffParam(i, extension))
                 DGV_2.Item(1, iPassengerCap).Value = CInt(.buffParam(i, CarCapacity))
                 combocell31.Value = combocell31.Items(.buffParam(i, IntSpd_Config))
-                combocell32.Value = combocell32.Items(.buffParam(i, 38))
+                combocell32.Value = combocell32.Items(.buffParam(i, HomingSpd_Config))
                 Dim Spare1byte As Byte = .buffParam(i, Spare1_Function)
                 ' Spare1 values above 3 are shifted down one item, so 5 selects item 4.
                 combocell33.Value = combocell33.Items(IIf(Spare1byte > 3, Spare1byte - 1, Spare1byte))
@@ -137,18 +137,18 @@ Partial Public Class Parameters
                 While j < 16
                     ' All 16 bytes are kept, with no trimming, so padding bytes become part of the
                     ' name.
-                    companyName = companyName & Chr(.buffParam(i, 46 + j))
+                    companyName = companyName & Chr(.buffParam(i, company_name + j))
                     j = j + 1
                 End While
                 DGV_3.Item(1, iCompanyName).Value = companyName
                 combocell39.Value = combocell39.Items(.buffParam(i, xram_installed))
                 combocell26.Value = combocell26.Items(.buffParam(i, encoder_feature))
                 If ConnectionForm.MZ_Version = 1 Then
-                    combocell42.Value = combocell42.Items(.buffParam(i, 65))
-                    combocell43.Value = combocell43.Items(.buffParam(i, 66))
+                    combocell42.Value = combocell42.Items(.buffParam(i, arrowsType))
+                    combocell43.Value = combocell43.Items(.buffParam(i, carJammedFlt))
                     combocell44.Value = combocell44.Items(.buffParam(i, callIndication))
                 ElseIf ConnectionForm.MZ_Version = 0 Then
-                    combocell10.Value = combocell10.Items(.buffParam(i, 65))
+                    combocell10.Value = combocell10.Items(.buffParam(i, UpdateCounterFeature))
                 End If
                 ' The items are rebuilt before a value is set, because the value must match one of
                 ' the cell's items. An index outside the list raises an exception and ends up in
