@@ -65,12 +65,12 @@ Partial Public Class Parameters
                 End If
                 ParametersVisibility()
         End Select
-        ColorDataGridView(DGV_0, 12)
-        ColorDataGridView(DGV_1, 14)
-        ColorDataGridView(DGV_2, 14)
-        ColorDataGridView(DGV_3, 21)
-        ColorDataGridView(DGV_4, 14)
-        ColorDataGridView(DGV_5, 7)
+        ColorDataGridView(DGV_0, Door_ParamNbre)
+        ColorDataGridView(DGV_1, Drive_ParamNbre)
+        ColorDataGridView(DGV_2, Site_ParamNbre)
+        ColorDataGridView(DGV_3, General_ParamNbre)
+        ColorDataGridView(DGV_4, DAP_ParamNbre)
+        ColorDataGridView(DGV_5, Connection_ParamNbre)
         ColorDataGridView(DGV_FloorPos, 32)
         ColorDataGridView(DGV_DAP, 32)
         canSelectFirstCell = False
@@ -100,12 +100,12 @@ Partial Public Class Parameters
                 DGV_0.Rows(iPreOpening).Cells(1).ReadOnly = RllExist
                 ParametersVisibility()
         End Select
-        ColorDataGridView(DGV_0, 12)
-        ColorDataGridView(DGV_1, 14)
-        ColorDataGridView(DGV_2, 14)
-        ColorDataGridView(DGV_3, 21)
-        ColorDataGridView(DGV_4, 14)
-        ColorDataGridView(DGV_5, 7)
+        ColorDataGridView(DGV_0, Door_ParamNbre)
+        ColorDataGridView(DGV_1, Drive_ParamNbre)
+        ColorDataGridView(DGV_2, Site_ParamNbre)
+        ColorDataGridView(DGV_3, General_ParamNbre)
+        ColorDataGridView(DGV_4, DAP_ParamNbre)
+        ColorDataGridView(DGV_5, Connection_ParamNbre)
         ColorDataGridView(DGV_FloorPos, 32)
         ColorDataGridView(DGV_DAP, 32)
         canSelectFirstCell = False
@@ -132,12 +132,12 @@ Partial Public Class Parameters
                 RTCInstalled = IIf(combo3.SelectedIndex = 1, True, False)
                 ParametersVisibility()
         End Select
-        ColorDataGridView(DGV_0, 12)
-        ColorDataGridView(DGV_1, 14)
-        ColorDataGridView(DGV_2, 14)
-        ColorDataGridView(DGV_3, 21)
-        ColorDataGridView(DGV_4, 14)
-        ColorDataGridView(DGV_5, 7)
+        ColorDataGridView(DGV_0, Door_ParamNbre)
+        ColorDataGridView(DGV_1, Drive_ParamNbre)
+        ColorDataGridView(DGV_2, Site_ParamNbre)
+        ColorDataGridView(DGV_3, General_ParamNbre)
+        ColorDataGridView(DGV_4, DAP_ParamNbre)
+        ColorDataGridView(DGV_5, Connection_ParamNbre)
         ColorDataGridView(DGV_FloorPos, 32)
         ColorDataGridView(DGV_DAP, 32)
         canSelectFirstCell = False
@@ -173,7 +173,7 @@ Partial Public Class Parameters
                 End If
         End Select
         ' Only DGV_5 is recoloured, since this handler changes rows of that grid alone.
-        ColorDataGridView(DGV_5, 7)
+        ColorDataGridView(DGV_5, Connection_ParamNbre)
     End Sub
     Private Sub Parameters_FormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
         ConnectionForm.parametersFormLoaded = True
@@ -216,12 +216,12 @@ Partial Public Class Parameters
         BuffParamToDGVParam()
         UpdateParamAffectingVisibility()
         ParametersVisibility()
-        ColorDataGridView(DGV_0, 12)
-        ColorDataGridView(DGV_1, 14)
-        ColorDataGridView(DGV_2, 14)
-        ColorDataGridView(DGV_3, 21)
-        ColorDataGridView(DGV_4, 14)
-        ColorDataGridView(DGV_5, 7)
+        ColorDataGridView(DGV_0, Door_ParamNbre)
+        ColorDataGridView(DGV_1, Drive_ParamNbre)
+        ColorDataGridView(DGV_2, Site_ParamNbre)
+        ColorDataGridView(DGV_3, General_ParamNbre)
+        ColorDataGridView(DGV_4, DAP_ParamNbre)
+        ColorDataGridView(DGV_5, Connection_ParamNbre)
         ' If the grid's board address differs from the current lift number, the new address is
         ' remembered until it is applied.
         If (ConnectionForm.liftNo <> DGV_2(1, iBoardAddress).Value) Then
@@ -279,12 +279,12 @@ Partial Public Class Parameters
         BuffParamToDGVParam()
         UpdateParamAffectingVisibility()
         ParametersVisibility()
-        ColorDataGridView(DGV_0, 12)
-        ColorDataGridView(DGV_1, 14)
-        ColorDataGridView(DGV_2, 14)
-        ColorDataGridView(DGV_3, 21)
-        ColorDataGridView(DGV_4, 14)
-        ColorDataGridView(DGV_5, 7)
+        ColorDataGridView(DGV_0, Door_ParamNbre)
+        ColorDataGridView(DGV_1, Drive_ParamNbre)
+        ColorDataGridView(DGV_2, Site_ParamNbre)
+        ColorDataGridView(DGV_3, General_ParamNbre)
+        ColorDataGridView(DGV_4, DAP_ParamNbre)
+        ColorDataGridView(DGV_5, Connection_ParamNbre)
         ColorDataGridView(DGV_FloorPos, 32)
         ColorDataGridView(DGV_DAP, 32)
 
@@ -409,12 +409,12 @@ Partial Public Class Parameters
             BuffParamToDGVParam()
             UpdateParamAffectingVisibility()
             ParametersVisibility()
-            ColorDataGridView(DGV_0, 12)
-            ColorDataGridView(DGV_1, 14)
-            ColorDataGridView(DGV_2, 14)
-            ColorDataGridView(DGV_3, 21)
-            ColorDataGridView(DGV_4, 14)
-            ColorDataGridView(DGV_5, 7)
+            ColorDataGridView(DGV_0, Door_ParamNbre)
+            ColorDataGridView(DGV_1, Drive_ParamNbre)
+            ColorDataGridView(DGV_2, Site_ParamNbre)
+            ColorDataGridView(DGV_3, General_ParamNbre)
+            ColorDataGridView(DGV_4, DAP_ParamNbre)
+            ColorDataGridView(DGV_5, Connection_ParamNbre)
             ColorDataGridView(DGV_FloorPos, 32)
             ColorDataGridView(DGV_DAP, 32)
             If ConnectionForm.AccessibilityOfSomeParam(liftIndex) = 0 Then

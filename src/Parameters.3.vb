@@ -30,9 +30,9 @@ Partial Public Class Parameters
                 ' 1 fills 11 rows. Version 0 fills 12, because the nudging switch and its delay
                 ' take two rows in place of the single obstruction row. Adding or removing a
                 ' parameter there means changing both counts.
-                .Rows.Add(11)
+                .Rows.Add(Door_ParamNbre_IST)
             ElseIf ConnectionForm.MZ_Version = 0 Then
-                .Rows.Add(12)
+                .Rows.Add(Door_ParamNbre)
             End If
 
             ' The two columns take 200 + 257 = 457 pixels in each of the six parameter grids.
@@ -53,9 +53,9 @@ Partial Public Class Parameters
             If ConnectionForm.MZ_Version = 1 Then
                 ' 13 rows on version 1. Version 0 has 14, adding the ramp-to-stop row after
                 ' Inspection Speed.
-                .Rows.Add(13)
+                .Rows.Add(Drive_ParamNbre_IST)
             ElseIf ConnectionForm.MZ_Version = 0 Then
-                .Rows.Add(14)
+                .Rows.Add(Drive_ParamNbre)
             End If
 
             .Columns(0).Width = 200
@@ -72,9 +72,9 @@ Partial Public Class Parameters
             If ConnectionForm.MZ_Version = 1 Then
                 ' 17 rows on version 1, which adds Arrows type, Car jammed fault and Call
                 ' indication after the contactor delay. Version 0 has 14.
-                .Rows.Add(17)
+                .Rows.Add(Site_ParamNbre_IST)
             ElseIf ConnectionForm.MZ_Version = 0 Then
-                .Rows.Add(14)
+                .Rows.Add(Site_ParamNbre)
             End If
             .Columns(0).Width = 200
             .Columns(0).ReadOnly = True
@@ -88,7 +88,7 @@ Partial Public Class Parameters
             .Columns.Add("Parameters", "Parameters")
             .Columns.Add("Values", "Values")
             ' 21 rows, one per entry in the LOOPS section, the same on both versions.
-            .Rows.Add(21)
+            .Rows.Add(General_ParamNbre)
 
             .Columns(0).Width = 200
             .Columns(0).ReadOnly = True
@@ -102,7 +102,7 @@ Partial Public Class Parameters
             .Columns.Add("Parameters", "Parameters")
             .Columns.Add("Values", "Values")
             ' 14 rows, which includes the hidden Offset Applied row.
-            .Rows.Add(14)
+            .Rows.Add(DAP_ParamNbre)
 
             .Columns(0).Width = 200
             .Columns(0).ReadOnly = True
@@ -116,7 +116,7 @@ Partial Public Class Parameters
             .Columns.Add("Parameters", "Parameters")
             .Columns.Add("Values", "Values")
             ' 7 rows, for the network and modem entries filled at the end of this method.
-            .Rows.Add(7)
+            .Rows.Add(Connection_ParamNbre)
 
             .Columns(0).Width = 200
             .Columns(0).ReadOnly = True

@@ -208,9 +208,9 @@ Partial Public Class Parameters
                     DGV_2.Rows(iReLeveling).Cells(1).ReadOnly = False
                     ' Restriping removes the pale shading of the cells just unlocked. For these
                     ' three grids the counts passed in are replaced inside ColorDataGridView.
-                    ColorDataGridView(DGV_2, 14)
-                    ColorDataGridView(DGV_1, 14)
-                    ColorDataGridView(DGV_0, 12)
+                    ColorDataGridView(DGV_2, Site_ParamNbre)
+                    ColorDataGridView(DGV_1, Drive_ParamNbre)
+                    ColorDataGridView(DGV_0, Door_ParamNbre)
 
                     ConnectionForm.nbreOfFloors(ConnectionForm.liftNo - 1) -= 1
 
@@ -346,11 +346,11 @@ Partial Public Class Parameters
             ' For DGV_0, DGV_1 and DGV_2 the row count comes from MZ_Version. For example, DGV_0
             ' gets 11 rows on version 1 and 12 otherwise. The argument is used only for other
             ' grids, and it must not exceed the grid's row count.
-            paramNbre = IIf(ConnectionForm.MZ_Version = 1, 11, 12)
+            paramNbre = IIf(ConnectionForm.MZ_Version = 1, Door_ParamNbre_IST, Door_ParamNbre)
         ElseIf DGV.Name = DGV_1.Name Then 'Drive sensor
-            paramNbre = IIf(ConnectionForm.MZ_Version = 1, 13, 14)
+            paramNbre = IIf(ConnectionForm.MZ_Version = 1, Drive_ParamNbre_IST, Drive_ParamNbre)
         ElseIf DGV.Name = DGV_2.Name Then 'Door sensor
-            paramNbre = IIf(ConnectionForm.MZ_Version = 1, 17, 14)
+            paramNbre = IIf(ConnectionForm.MZ_Version = 1, Site_ParamNbre_IST, Site_ParamNbre)
         End If
 
         For j = 0 To paramNbre - 1

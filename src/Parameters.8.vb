@@ -195,10 +195,10 @@ Partial Public Class Parameters
 
         DGV_0(1, iDoorType).ReadOnly = False
 
-        ColorDataGridView(DGV_0, 12)
-        ColorDataGridView(DGV_1, 14)
-        ColorDataGridView(DGV_2, 14)
-        ColorDataGridView(DGV_4, 14)
+        ColorDataGridView(DGV_0, Door_ParamNbre)
+        ColorDataGridView(DGV_1, Drive_ParamNbre)
+        ColorDataGridView(DGV_2, Site_ParamNbre)
+        ColorDataGridView(DGV_4, DAP_ParamNbre)
         FactorySettingsbtn.Enabled = True
 
     End Sub

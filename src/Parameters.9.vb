@@ -41,7 +41,7 @@ Partial Public Class Parameters
                         DGV_3.Rows(iMainLanding + 1).Visible = True
                     End If
                 End If
-                ColorDataGridView(Me.DGV_3, 21)
+                ColorDataGridView(Me.DGV_3, General_ParamNbre)
             Case iMainLanding + 1
                 If correct Then
                     ' Rebuilds the time from the stored parts, padding seconds to two digits. For
@@ -458,12 +458,12 @@ Partial Public Class Parameters
 
         ' Every grid is recoloured because the visibility changes above can affect rows in any of
         ' them.
-        ColorDataGridView(Me.DGV_0, 12)
-        ColorDataGridView(Me.DGV_1, 14)
-        ColorDataGridView(Me.DGV_2, 14)
-        ColorDataGridView(Me.DGV_3, 21)
-        ColorDataGridView(Me.DGV_4, 14)
-        ColorDataGridView(Me.DGV_5, 7)
+        ColorDataGridView(Me.DGV_0, Door_ParamNbre)
+        ColorDataGridView(Me.DGV_1, Drive_ParamNbre)
+        ColorDataGridView(Me.DGV_2, Site_ParamNbre)
+        ColorDataGridView(Me.DGV_3, General_ParamNbre)
+        ColorDataGridView(Me.DGV_4, DAP_ParamNbre)
+        ColorDataGridView(Me.DGV_5, Connection_ParamNbre)
         ColorDataGridView(Me.DGV_FloorPos, 32)
         ColorDataGridView(Me.DGV_DAP, 32)
 
