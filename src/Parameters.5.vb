@@ -257,7 +257,7 @@ Partial Public Class Parameters
                     ' already carries the ×1000, so that factor cancels. Offset 0.5 at 1500 RPM,
                     ' ratio 1, 1024 pulses and machine speed 1.0 gives 12800, stored as 42800. A
                     ' machine speed of zero makes the division throw.
-                    locDownOffset = (locOffset * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd) + 30000
+                    locDownOffset = (locOffset * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd) + PulsesOffset
                     .buffParam(liftIdx, DownOffset) = (locDownOffset And &HFF000000L) >> 24
                     .buffParam(liftIdx, 914) = (locDownOffset And &HFF0000) >> 16
                     .buffParam(liftIdx, 915) = (locDownOffset And &HFF00) >> 8
@@ -286,14 +286,14 @@ Partial Public Class Parameters
                         .floorPositionUpdated = False
                         For i = 0 To ConnectionForm.nbreOfFloorsMin - 1
                             floorPos = CDec(DGV_FloorPos(1, i).Value)
-                            locDownOffset = ((floorPos * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd)) + 30000
+                            locDownOffset = ((floorPos * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd)) + PulsesOffset
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp) = (locDownOffset And &HFF000000L) >> 24
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 1) = (locDownOffset And &HFF0000) >> 16
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 2) = (locDownOffset And &HFF00) >> 8
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 3) = locDownOffset And &HFF
 
                             floorPos = CDec(DGV_FloorPos(2, i).Value)
-                            locDownOffset = ((floorPos * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd)) + 30000
+                            locDownOffset = ((floorPos * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd)) + PulsesOffset
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn) = (locDownOffset And &HFF000000L) >> 24
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn + 1) = (locDownOffset And &HFF0000) >> 16
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn + 2) = (locDownOffset And &HFF00) >> 8

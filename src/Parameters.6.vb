@@ -190,7 +190,7 @@ Partial Public Class Parameters
                     ' 1.000, RPM 1500, roping 1, pulses 1024 gives 60000 / 1536000 = 0.0390625,
                     ' floored to 0.039.
                     If temp1 <> 0 AndAlso temp2 <> 0 AndAlso .buffParam(i, Roping_Ratio) <> 0 Then
-                        offsetvalue = ((FloorPosition - 30000) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                        offsetvalue = ((FloorPosition - PulsesOffset) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
                         DGV_4.Item(1, iOffsetApplied).Value = Math.Floor(offsetvalue * 1000) / 1000
                     End If
                     ' The floor tables are read only when encoder_feature in AllParamAllLifts is
@@ -198,11 +198,11 @@ Partial Public Class Parameters
                     If ConnectionForm.AllParamAllLifts(i, encoder_feature) = 1 Then
                         For j = 0 To 31
                             FloorPosition = .buffParam(i, j * 4 + FloorPositionUp) * indexWMulFact + .buffParam(i, j * 4 + FloorPositionUp + 1) * 65536 + .buffParam(i, j * 4 + FloorPositionUp + 2) * 256 + .buffParam(i, j * 4 + FloorPositionUp + 3)
-                            offsetvalue = ((FloorPosition - 30000) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                            offsetvalue = ((FloorPosition - PulsesOffset) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
                             DGV_FloorPos.Item(1, j).Value = Math.Floor(offsetvalue * 1000) / 1000
 
                             FloorPosition = .buffParam(i, j * 4 + FloorPositionDn) * indexWMulFact + .buffParam(i, j * 4 + FloorPositionDn + 1) * 65536 + .buffParam(i, j * 4 + FloorPositionDn + 2) * 256 + .buffParam(i, j * 4 + FloorPositionDn + 3)
-                            offsetvalue = ((FloorPosition - 30000) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                            offsetvalue = ((FloorPosition - PulsesOffset) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
                             DGV_FloorPos.Item(2, j).Value = Math.Floor(offsetvalue * 1000) / 1000
                         Next
                         For j = 0 To 1 'Cycle to be repeated once for Door1 then for Door2
@@ -212,7 +212,7 @@ Partial Public Class Parameters
                                     ' direction 4. Door 1, floor 2, down starts at
                                     ' DoorZoneCoordinates + 276 and goes to column 1 + 2 + 1 = 4.
                                     FloorPosition = .buffParam(i, 256 * j + k * 8 + l * 4 + DoorZoneCoordinates) * indexWMulFact + .buffParam(i, 256 * j + k * 8 + l * 4 + DoorZoneCoordinates + 1) * 65536 + .buffParam(i, 256 * j + k * 8 + l * 4 + DoorZoneCoordinates + 2) * 256 + .buffParam(i, 256 * j + k * 8 + l * 4 + DoorZoneCoordinates + 3)
-                                    offsetvalue = ((FloorPosition - 30000) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                                    offsetvalue = ((FloorPosition - PulsesOffset) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
                                     DGV_DAP.Item(1 + 2 * j + l, k).Value = Math.Floor(offsetvalue * 1000) / 1000
                                 Next
                             Next
