@@ -11,7 +11,7 @@ Partial Public Class ConnectionForm
     ''' </summary>
     Public Sub EnabledControlsAfterSendingRegistringCalls()
         'Reset registered Car Calls
-        Dim ftmp As Integer = 0
+        Dim liftsStillRegistering As Integer = 0
         For i As Integer = 0 To 3
             If RegistringCalls(i) = False Then
                 For j As Integer = 0 To 3
@@ -19,10 +19,10 @@ Partial Public Class ConnectionForm
                 Next
                 HomingLab(i).Enabled = True
             Else
-                ftmp += 1
+                liftsStillRegistering += 1
             End If
         Next
-        If ftmp = 0 Then
+        If liftsStillRegistering = 0 Then
             SCADA.ParametersToolStripMenuItem.Enabled = True
             SCADA.ViewFaultsToolStripMenuItem.Enabled = True
             For j As Integer = 0 To 7
@@ -269,13 +269,14 @@ Partial Public Class ConnectionForm
     End Sub
     ''' <summary>
     ''' Lays present lifts side by side after the hall-call panel, then places ZoomOut, the group
-    ''' boxes and the InOut panels. At least one lift must be present, because a_ divides by 2*temp.
+    ''' boxes and the InOut panels. At least one lift must be present, because boxMargin divides
+    ''' by 2*shownLifts.
     ''' </summary>
     Sub ResizeDisplay(toBig As Boolean)
-        Dim sizo As Size
+        Dim groupBoxSize As Size
         Dim location As Point
         Dim pastLocation As Point
-        Dim temp As Byte = 0
+        Dim shownLifts As Byte = 0
         Dim zoomOutBtnLoc = New Size
         Dim loc As Point = New Point(0, 0)
         ' The hall-call panel is resized first because its width is where the first lift starts.
@@ -287,11 +288,11 @@ Partial Public Class ConnectionForm
                 Elevator(i).LiftSizeBig = toBig
                 Elevator(i).Location = loc
                 loc.X += Elevator(i).Size.Width
-                temp += 1
+                shownLifts += 1
 
             End If
             'Update Lift sign, CarCalls location
-            ResizeLifts(i, toBig, sizo)
+            ResizeLifts(i, toBig, groupBoxSize)
 
         Next
 
@@ -304,59 +305,59 @@ Partial Public Class ConnectionForm
         SCADA.ZoomOut.Size = zoomOutBtnLoc
 
 
-        Dim a As Integer = 0
+        Dim boxIndex As Integer = 0
         ' "/" divides in floating point, and assigning the result to an Integer rounds to nearest,
         ' with halves going to even.
-        Dim c As Integer = (SCADA.MaximumSize.Width - InOut(0).Width - (SCADA.ZoomOut.Width + 10)) / 4
+        Dim inOutX As Integer = (SCADA.MaximumSize.Width - InOut(0).Width - (SCADA.ZoomOut.Width + 10)) / 4
 
-        pastLocation.X = (c * 3) + InOut(0).Width - 10
+        pastLocation.X = (inOutX * 3) + InOut(0).Width - 10
 
-        ' b is the vertical gap: the free height split into 2*temp+2 equal parts around the group
-        ' box and the temp InOut panels.
-        Dim b As Integer = (SCADA.MaximumSize.Height - 25 - (MyGroupboxArray(0).Height + StatusStrip1.Height + MenuStrip1.Height + temp * InOut(0).Height)) / (2 * temp + 2)
+        ' The vertical gap is the free height split into 2*shownLifts+2 equal parts around the
+        ' group box and the shownLifts InOut panels.
+        Dim verticalGap As Integer = (SCADA.MaximumSize.Height - 25 - (MyGroupboxArray(0).Height + StatusStrip1.Height + MenuStrip1.Height + shownLifts * InOut(0).Height)) / (2 * shownLifts + 2)
 
 
         ' With more than two lifts, ZoomOut sits just below the group boxes. Otherwise it is
         ' centred vertically between the menu and status strips.
-        pastLocation.Y = IIf(temp > 2, MyGroupboxArray(0).Location.Y + MyGroupboxArray(0).Height, MenuStrip1.Height + (SCADA.MaximumSize.Height - 25 - SCADA.ZoomOut.Height - StatusStrip1.Height - MenuStrip1.Height) / 2)
+        pastLocation.Y = IIf(shownLifts > 2, MyGroupboxArray(0).Location.Y + MyGroupboxArray(0).Height, MenuStrip1.Height + (SCADA.MaximumSize.Height - 25 - SCADA.ZoomOut.Height - StatusStrip1.Height - MenuStrip1.Height) / 2)
         SCADA.ZoomOut.Location = pastLocation
 
         'Refresh myGroupBoxArray position when resizing the Display 
 
         'Updating MyGroupBoxArray Vertical location
 
-        Dim a_ As Integer
+        Dim boxMargin As Integer
 
         If nbreOfPresentLifts > 2 Then
 
-            a_ = (SCADA.MaximumSize.Width - (temp * MyGroupboxArray(0).Width)) / (2 * temp)
+            boxMargin = (SCADA.MaximumSize.Width - (shownLifts * MyGroupboxArray(0).Width)) / (2 * shownLifts)
         Else
 
             ' With two or fewer lifts, the boxes share only the width left of ZoomOut, so ZoomOut
             ' must be placed before this line.
-            a_ = (SCADA.MaximumSize.Width - (temp * MyGroupboxArray(0).Width + (SCADA.MaximumSize.Width - SCADA.ZoomOut.Location.X))) / (2 * temp)
+            boxMargin = (SCADA.MaximumSize.Width - (shownLifts * MyGroupboxArray(0).Width + (SCADA.MaximumSize.Width - SCADA.ZoomOut.Location.X))) / (2 * shownLifts)
 
         End If
 
 
-        location.Y = b + MenuStrip1.Height
+        location.Y = verticalGap + MenuStrip1.Height
 
-        pastLocation.X = c
+        pastLocation.X = inOutX
         For i As Integer = 0 To 3
             If liftPresenceArray(i) = 1 Then
-                ' Each box gets a_ of margin on both sides. With a_ = 20 and a width of 254, the
+                ' Each box gets boxMargin on both sides. With boxMargin = 20 and a width of 254, the
                 ' first box is at X 20 and the second at 314.
-                location.X = ((2 * a + 1) * a_) + MyGroupboxArray(i).Width * a
+                location.X = ((2 * boxIndex + 1) * boxMargin) + MyGroupboxArray(i).Width * boxIndex
 
                 MyGroupboxArray(i).Location = location
 
-                ' InOut panels stack in one column at X = c, one per present lift, separated by
-                ' 2*b.
-                pastLocation.Y = MyGroupboxArray(i).Height + (2 * (a + 1) + 1) * b + (InOut(i).Height * a) + MenuStrip1.Height
+                ' InOut panels stack in one column at X = inOutX, one per present lift, separated
+                ' by 2*verticalGap.
+                pastLocation.Y = MyGroupboxArray(i).Height + (2 * (boxIndex + 1) + 1) * verticalGap + (InOut(i).Height * boxIndex) + MenuStrip1.Height
 
                 InOut(i).Location = pastLocation
 
-                a += 1
+                boxIndex += 1
             End If
         Next
         ' This flag is picked up by SCADA to redraw its group boxes.
@@ -364,10 +365,10 @@ Partial Public Class ConnectionForm
 
     End Sub
     ''' <summary>
-    ''' sizo returns the chosen group-box size. The image variables set at the end are shared by all
-    ''' lifts, so all lifts should be resized with the same toBig.
+    ''' groupBoxSize returns the chosen group-box size. The image variables set at the end are
+    ''' shared by all lifts, so all lifts should be resized with the same toBig.
     ''' </summary>
-    Sub ResizeLifts(NoLift As Integer, toBig As Boolean, ByRef sizo As Size)
+    Sub ResizeLifts(NoLift As Integer, toBig As Boolean, ByRef groupBoxSize As Size)
 
         Dim RowInTheMatrix As Integer
         Dim ColInTheMatrix As Integer
@@ -386,7 +387,7 @@ Partial Public Class ConnectionForm
             newSize.Width = 324                                 'Width
             newSize.Height = 382                                'Height
             MyGroupboxArray(NoLift).Size = newSize
-            sizo = newSize
+            groupBoxSize = newSize
             newSize.Width = 141
             newSize.Height = 360
             PanelCarArray(NoLift).Size = newSize
@@ -483,7 +484,7 @@ Partial Public Class ConnectionForm
             newSize.Width = 254
             newSize.Height = 251
             MyGroupboxArray(NoLift).Size = newSize
-            sizo = newSize
+            groupBoxSize = newSize
             newSize.Width = 107
             newSize.Height = 228
             PanelCarArray(NoLift).Size = newSize

@@ -8,11 +8,11 @@ Partial Public Class ConnectionForm
 
     Sub ShowAutomaticMsgBox(ByVal message As String, ByVal style As MsgBoxStyle, ByVal title As String)
         'abort other msgbox
-        tolay.Abort()
+        msgBoxCloser.Abort()
         'create new abort
-        tolay = New Threading.Thread(AddressOf closeMsgbox)
+        msgBoxCloser = New Threading.Thread(AddressOf closeMsgbox)
         'start new abort
-        tolay.Start(2)
+        msgBoxCloser.Start(2)
 
 
         'show msgbox

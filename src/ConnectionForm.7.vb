@@ -16,10 +16,10 @@ Partial Public Class ConnectionForm
         CRCLo = &HFF
         Dim length As Integer = receivedFrameBuffer.Length
         Dim bitNo As Integer = 0
-        Dim temp As Byte
+        Dim liftAnswers As Byte
         Dim j, k, indexDropped As Integer
         Dim n As Boolean
-        Dim pDataTemp As Object
+        Dim connParamValue As Object
         Dim buffParamIndex As Integer
         Dim loopIndex As Integer
 
@@ -41,8 +41,8 @@ Partial Public Class ConnectionForm
                                 changeInDisplay = False
                                 ' Broadcast from the HUB telling the PC which boards are present on the bus
                                 For indexLift As Integer = 0 To 3
-                                    temp = (receivedFrameBuffer(4) And (2 ^ indexLift)) >> indexLift
-                                    If temp > liftPresenceArray(indexLift) Then
+                                    liftAnswers = (receivedFrameBuffer(4) And (2 ^ indexLift)) >> indexLift
+                                    If liftAnswers > liftPresenceArray(indexLift) Then
                                         liftPresenceArray(indexLift) = 1
                                         If repetetiveBroadcast And savedLiftPresenceArray(indexLift) = 1 Then 'Only in the case when a lift had left the bus then rejoined it
                                             SubFC(indexLift) = HUB_NormalDataSUBFC
@@ -422,11 +422,11 @@ Partial Public Class ConnectionForm
                                 Parameters.MenuStrip1.Enabled = True
                             End If
                             For buffParamIndex = 0 To indexesOfConnParamToSet.Length - 1
-                                pDataTemp = buffParam(liftNo - 1, indexesOfConnParamToSet(buffParamIndex))
-                                AllParamAllLifts(0, indexesOfConnParamToSet(buffParamIndex)) = pDataTemp
-                                AllParamAllLifts(1, indexesOfConnParamToSet(buffParamIndex)) = pDataTemp
-                                AllParamAllLifts(2, indexesOfConnParamToSet(buffParamIndex)) = pDataTemp
-                                AllParamAllLifts(3, indexesOfConnParamToSet(buffParamIndex)) = pDataTemp
+                                connParamValue = buffParam(liftNo - 1, indexesOfConnParamToSet(buffParamIndex))
+                                AllParamAllLifts(0, indexesOfConnParamToSet(buffParamIndex)) = connParamValue
+                                AllParamAllLifts(1, indexesOfConnParamToSet(buffParamIndex)) = connParamValue
+                                AllParamAllLifts(2, indexesOfConnParamToSet(buffParamIndex)) = connParamValue
+                                AllParamAllLifts(3, indexesOfConnParamToSet(buffParamIndex)) = connParamValue
                             Next buffParamIndex
                             SubFC(LiftN) = HUB_NormalDataSUBFC
                             If UpdateParam(liftNo - 1) = False Then

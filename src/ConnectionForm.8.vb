@@ -15,19 +15,19 @@ Partial Public Class ConnectionForm
         Try
             Dim currentLevel As Integer
 
-            Dim positionce As Integer
-            Dim total_positionc As Integer
+            Dim carPosition As Integer
+            Dim totalTrips As Integer
             Dim i, x, y As Integer
-            Dim dummy As Integer
-            Dim areDataRegistered, areHCRegistered As UInteger
-            Dim otherByte As UInteger
+            Dim doorStatusCode As Integer
+            Dim carCallsInFrame, upHallCallsInFrame As UInteger
+            Dim dnHallCallsInFrame As UInteger
             Dim regCarCalls, regUpHallCalls, regDnHallCalls As UInteger
             Dim inOutStatus As ULong
             Dim mult As ULong
             Dim bitMask As ULong
             Dim byte3Mult, byte5Mult As ULong
-            Dim help_trip As String
-            Dim tempo As Integer
+            Dim doorStatusText As String
+            Dim speedMmPerSec As Integer
 
             ' mult is a ULong 1 so that shifts up to 46 keep every bit; an Integer shift would
             ' wrap its count at 32 and light the wrong lamps and I/O bits.
@@ -133,14 +133,14 @@ Partial Public Class ConnectionForm
 
             'read the register-registered calls from HUB frame into 32 bits variables.
             'car calls
-            areDataRegistered = NormalDataFrame(LiftN, 5) * byte3Mult + NormalDataFrame(LiftN, 6) * &H10000 + NormalDataFrame(LiftN, 7) * &H100 + NormalDataFrame(LiftN, 8)
+            carCallsInFrame = NormalDataFrame(LiftN, 5) * byte3Mult + NormalDataFrame(LiftN, 6) * &H10000 + NormalDataFrame(LiftN, 7) * &H100 + NormalDataFrame(LiftN, 8)
 
             'UP hall calls
-            areHCRegistered = NormalDataFrame(LiftN, 9) * byte3Mult + NormalDataFrame(LiftN, 10) * &H10000 + NormalDataFrame(LiftN, 11) * &H100 + _
+            upHallCallsInFrame = NormalDataFrame(LiftN, 9) * byte3Mult + NormalDataFrame(LiftN, 10) * &H10000 + NormalDataFrame(LiftN, 11) * &H100 + _
                               NormalDataFrame(LiftN, 12)
 
             'DOWN hall calls
-            otherByte = NormalDataFrame(LiftN, 13) * byte3Mult + NormalDataFrame(LiftN, 14) * &H10000 + NormalDataFrame(LiftN, 15) * &H100 + _
+            dnHallCallsInFrame = NormalDataFrame(LiftN, 13) * byte3Mult + NormalDataFrame(LiftN, 14) * &H10000 + NormalDataFrame(LiftN, 15) * &H100 + _
                              NormalDataFrame(LiftN, 16)
 
             'registered car calls
@@ -162,7 +162,7 @@ Partial Public Class ConnectionForm
                 bitMask = mult << i
                 If i < nbreOfFloorsMin Then
                     CarCallsLift(LiftN, i).Visible = True
-                    If (areDataRegistered And bitMask) = bitMask Or (regCarCalls And bitMask) = bitMask Then
+                    If (carCallsInFrame And bitMask) = bitMask Or (regCarCalls And bitMask) = bitMask Then
                         CarCallsLift(LiftN, i).Image = lampOn
                         CarCallsLift(LiftN, i).ForeColor = Color.WhiteSmoke
                     Else
@@ -185,7 +185,7 @@ Partial Public Class ConnectionForm
                     If i <= basements Then
                         If (collective <> 2) And (collective <> 1) And (collective <> 3) Then
                             HallCalls1(i).Visible = True
-                            If ((otherByte And bitMask) = bitMask) Or ((regDnHallCalls And bitMask) = bitMask) Then
+                            If ((dnHallCallsInFrame And bitMask) = bitMask) Or ((regDnHallCalls And bitMask) = bitMask) Then
                                 HallCalls1(i).Image = DnHallOn
                             Else
                                 HallCalls1(i).Image = DnHallOff
@@ -195,7 +195,7 @@ Partial Public Class ConnectionForm
                         End If
                     ElseIf i < nbreOfFloorsMin Then
                         HallCalls1(i).Visible = True
-                        If ((otherByte And bitMask) = bitMask) Or ((regDnHallCalls And bitMask) = bitMask) Then
+                        If ((dnHallCallsInFrame And bitMask) = bitMask) Or ((regDnHallCalls And bitMask) = bitMask) Then
                             HallCalls1(i).Image = DnHallOn
                         Else
                             HallCalls1(i).Image = DnHallOff
@@ -211,7 +211,7 @@ Partial Public Class ConnectionForm
                     ' basements they are shown only in modes other than 1, 2 and 3, and never at
                     ' the top floor (i < nbreOfFloorsMin - 1).
                     HallCalls2(i).Visible = True
-                    If ((areHCRegistered And bitMask) = bitMask) Or ((regUpHallCalls And bitMask) = bitMask) Then
+                    If ((upHallCallsInFrame And bitMask) = bitMask) Or ((regUpHallCalls And bitMask) = bitMask) Then
                         HallCalls2(i).Image = UpHallOn
                     Else
                         HallCalls2(i).Image = UpHallOff
@@ -219,7 +219,7 @@ Partial Public Class ConnectionForm
                 ElseIf i < nbreOfFloorsMin - 1 Then
                     If (collective <> 2) And (collective <> 1) And (collective <> 3) Then
                         HallCalls2(i).Visible = True
-                        If ((areHCRegistered And bitMask) = bitMask) Or ((regUpHallCalls And bitMask) = bitMask) Then
+                        If ((upHallCallsInFrame And bitMask) = bitMask) Or ((regUpHallCalls And bitMask) = bitMask) Then
                             HallCalls2(i).Image = UpHallOn
                         Else
                             HallCalls2(i).Image = UpHallOff
@@ -456,8 +456,8 @@ Partial Public Class ConnectionForm
 
             ' Bit 7 of byte 24 is the reserve flag, so the door state is the low 7 bits. Values
             ' above 7 leave the door text and picture as they were.
-            dummy = NormalDataFrame(LiftN, 24) And 127 'Deletes last bit reserved when only max possible location on door status
-            Select Case dummy 'Door status display
+            doorStatusCode = NormalDataFrame(LiftN, 24) And 127 'Deletes last bit reserved when only max possible location on door status
+            Select Case doorStatusCode 'Door status display
                 Case Clsde 'closed
 
                     DoorStatus(LiftN).Text = "Closed"
@@ -620,8 +620,8 @@ Partial Public Class ConnectionForm
                         Scada.refreshMyGroupBoxes = True
                     End If
             End Select
-            help_trip = DoorStatus(LiftN).Text
-            If help_trip.Contains("/RSV") Then 'if not reserved
+            doorStatusText = DoorStatus(LiftN).Text
+            If doorStatusText.Contains("/RSV") Then 'if not reserved
                 If (NormalDataFrame(LiftN, 24) And &H80) = 0 Then
                     DoorStatus(LiftN).Text = DoorStatus(LiftN).Text.Remove(DoorStatus(LiftN).Text.IndexOf("/") - 1, 5)
                 End If
@@ -634,13 +634,13 @@ Partial Public Class ConnectionForm
             End If
 
             'displays the speed
-            tempo = NormalDataFrame(LiftN, 26) * &H100 + NormalDataFrame(LiftN, 27) ' speed in mm/s
+            speedMmPerSec = NormalDataFrame(LiftN, 26) * &H100 + NormalDataFrame(LiftN, 27) ' speed in mm/s
             ' The speed is big-endian mm/s in bytes 26 and 27. For example, 1600 is shown as
             ' "1.600  m/s".
-            LiftSpeed(LiftN).Text = "Speed  : " + (tempo / 1000).ToString("f3") + "  m/s"
+            LiftSpeed(LiftN).Text = "Speed  : " + (speedMmPerSec / 1000).ToString("f3") + "  m/s"
 
             'displays the position of the cabins
-            positionce = (CInt(NormalDataFrame(LiftN, 28)) << 24) _
+            carPosition = (CInt(NormalDataFrame(LiftN, 28)) << 24) _
                        Or (NormalDataFrame(LiftN, 29) * &H10000) _
                        Or (NormalDataFrame(LiftN, 30) * &H100) _
                        Or (NormalDataFrame(LiftN, 31))
@@ -648,13 +648,13 @@ Partial Public Class ConnectionForm
             ' The position is a big-endian value in mm, shown in metres; for example, 12345 is
             ' shown as 12.345. A floor byte above 99 shows "-.---" instead.
             DistanceDisplayed(LiftN).Text = "Position  : " _
-                                            + IIf(NormalDataFrame(LiftN, 4) < 0 Or NormalDataFrame(LiftN, 4) > 99, "-.---", (positionce / 1000).ToString("f3")) + "  m"
+                                            + IIf(NormalDataFrame(LiftN, 4) < 0 Or NormalDataFrame(LiftN, 4) > 99, "-.---", (carPosition / 1000).ToString("f3")) + "  m"
 
             'displays the number of trips
-            total_positionc = NormalDataFrame(LiftN, 34) * byte3Mult + NormalDataFrame(LiftN, 35) * &H10000 _
+            totalTrips = NormalDataFrame(LiftN, 34) * byte3Mult + NormalDataFrame(LiftN, 35) * &H10000 _
                        + NormalDataFrame(LiftN, 36) * &H100 + NormalDataFrame(LiftN, 37)
             ' The trip count is a big-endian 32-bit value built from four frame bytes.
-            Total_Trips(LiftN).Text = total_positionc
+            Total_Trips(LiftN).Text = totalTrips
 
         Catch ex As System.Exception
 

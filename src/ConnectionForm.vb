@@ -266,7 +266,7 @@ Partial Public Class ConnectionForm
     ''' InitializeComponent, but it is not started here. A Thread can be started only once; a second
     ''' Start throws ThreadStateException.
     ''' </summary>
-    Dim tolay As System.Threading.Thread = New System.Threading.Thread(AddressOf _
+    Dim msgBoxCloser As System.Threading.Thread = New System.Threading.Thread(AddressOf _
     closeMsgbox)
     '*********************************************************************************
 

@@ -28,8 +28,8 @@ Public Class Faults
                 FaultsDGV(1, k).Value = ConnectionForm.TabOfPossibleFaults(ConnectionForm.faultsBuff(i + 3) And &H1F)
                 ' Floor index is the low 2 bits of byte 2 times 8 plus the top 3 bits of byte 3.
                 ' For example, byte 2 And 3 = 1 and byte 3 = &HA0 gives 8 + 5 = 13.
-                Dim meridian24 As Integer = (ConnectionForm.faultsBuff(i + 2) And 3) * 8 + (ConnectionForm.faultsBuff(i + 3) And 224) / 32
-                Dim floorNumber As Integer = meridian24 - ConnectionForm.basements
+                Dim floorIndex As Integer = (ConnectionForm.faultsBuff(i + 2) And 3) * 8 + (ConnectionForm.faultsBuff(i + 3) And 224) / 32
+                Dim floorNumber As Integer = floorIndex - ConnectionForm.basements
                 ' Floors at or above zero are shifted by this lift's first stop, while basement
                 ' floors stay negative. For example, with basements = 2 and index 5, the result is
                 ' 3 + firstStop.
@@ -60,23 +60,23 @@ Public Class Faults
             Me.Close()
             Return
         End Try
-        Dim NewForm As New Size(Me.Width, Me.Height)
-        Dim NewGrid As New Size(FaultsDGV.Width, FaultsDGV.Height)
+        Dim formSize As New Size(Me.Width, Me.Height)
+        Dim gridSize As New Size(FaultsDGV.Width, FaultsDGV.Height)
         Dim NewBtnLocation As New Point(0, 417)
 
         rtcinst = ConnectionForm.AllParamAllLifts(ConnectionForm.liftNo - 1, Parameters.xram_installed) = 1
         If rtcinst Then
             FaultsDGV.Columns(3).Visible = True
-            NewForm.Width = 485
-            Me.Size = NewForm
-            NewGrid.Width = 478
-            FaultsDGV.Size = NewGrid
+            formSize.Width = 485
+            Me.Size = formSize
+            gridSize.Width = 478
+            FaultsDGV.Size = gridSize
         Else
             FaultsDGV.Columns(3).Visible = False
-            NewForm.Width = 255
-            Me.Size = NewForm
-            NewGrid.Width = 248
-            FaultsDGV.Size = NewGrid
+            formSize.Width = 255
+            Me.Size = formSize
+            gridSize.Width = 248
+            FaultsDGV.Size = gridSize
         End If
 
         ' The Double result is rounded into X. At width 485 with 95-wide buttons this gives 72,
@@ -110,14 +110,14 @@ Public Class Faults
 
     Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
 
-        Dim ex1 As New Microsoft.Office.Interop.Excel.ApplicationClass
+        Dim excelApp As New Microsoft.Office.Interop.Excel.ApplicationClass
         Try
         Dim Sheet As Microsoft.Office.Interop.Excel.Sheets
         Dim Wbk As Microsoft.Office.Interop.Excel.Workbook
-        Dim wsh As Microsoft.Office.Interop.Excel.Workbooks
+        Dim workbooks As Microsoft.Office.Interop.Excel.Workbooks
 
-        wsh = ex1.Workbooks
-        Wbk = wsh.Add(Microsoft.Office.Interop.Excel.XlWBATemplate.xlWBATWorksheet)
+        workbooks = excelApp.Workbooks
+        Wbk = workbooks.Add(Microsoft.Office.Interop.Excel.XlWBATemplate.xlWBATWorksheet)
         Sheet = Wbk.Worksheets
 
         Dim ws As Microsoft.Office.Interop.Excel.Worksheet = Sheet.Item(1)
@@ -156,7 +156,7 @@ Public Class Faults
         Next i
         Wbk.SaveAs(Path.GetFullPath(SaveFileDialog1.FileName))
         Finally
-            ex1.Quit()
+            excelApp.Quit()
         End Try
     End Sub
 

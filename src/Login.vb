@@ -24,9 +24,9 @@ Public Class Login
             passw = PasswordText.Text 'Password entered in the textbox by the user
             ' From the first screen, either slot of any present lift, or SASPass, grants level 1.
             If .currentForm = 1 Then
-                For i_test As Integer = 0 To 3
-                    If .liftPresenceArray(i_test) = 1 Then
-                        If (passw = .ArrayOfPasswords(2 * i_test) Or passw = .ArrayOfPasswords((2 * i_test) + 1)) Or passw = .SASPass Then
+                For liftIndex As Integer = 0 To 3
+                    If .liftPresenceArray(liftIndex) = 1 Then
+                        If (passw = .ArrayOfPasswords(2 * liftIndex) Or passw = .ArrayOfPasswords((2 * liftIndex) + 1)) Or passw = .SASPass Then
                             ok = True
                             .securityLevel = 1
                             Exit For

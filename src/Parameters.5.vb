@@ -186,7 +186,7 @@ Partial Public Class Parameters
             Dim auxLong As UInt32
             Dim locSpeed As UInt32
             Dim locMachineSpd As UInt32
-            Dim i8 As UInt32
+            Dim ropingRatio As UInt32
             ' Encoder and floor-position data are only written for version 4 units with an encoder
             ' installed.
             If encoderInstalled And ConnectionForm.EvdelinVersion(liftIdx) = 4 Then
@@ -240,8 +240,8 @@ Partial Public Class Parameters
                 .buffParam(liftIdx, 144) = (auxHex << 24) >> 24
 
                 ' The roping ratio is stored as a power of two: index 0, 1, 2 give 1, 2, 4.
-                i8 = CByte(2 ^ combocell27.Items.IndexOf(combocell27.Value))
-                .buffParam(liftIdx, Roping_Ratio) = i8
+                ropingRatio = CByte(2 ^ combocell27.Items.IndexOf(combocell27.Value))
+                .buffParam(liftIdx, Roping_Ratio) = ropingRatio
                 Dim locOffset As Decimal
                 Dim auxSpd As Decimal
                 Dim floorPos As Decimal
@@ -257,7 +257,7 @@ Partial Public Class Parameters
                     ' already carries the ×1000, so that factor cancels. Offset 0.5 at 1500 RPM,
                     ' ratio 1, 1024 pulses and machine speed 1.0 gives 12800, stored as 42800. A
                     ' machine speed of zero makes the division throw.
-                    locDownOffset = (locOffset * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd) + PulsesOffset
+                    locDownOffset = (locOffset * locSpeed * ropingRatio * auxLong * 1000) / (60 * locMachineSpd) + PulsesOffset
                     .buffParam(liftIdx, DownOffset) = (locDownOffset And &HFF000000L) >> 24
                     .buffParam(liftIdx, 914) = (locDownOffset And &HFF0000) >> 16
                     .buffParam(liftIdx, 915) = (locDownOffset And &HFF00) >> 8
@@ -271,7 +271,7 @@ Partial Public Class Parameters
                     'pusles and should be in .buffParam(slCtrlNo - 1, DownOffset - DownOffset + 1)...
                     For i = 0 To 7
                         auxSpd = CDec((.buffParam(liftIdx, (i * 2) + EncoderRelatedSpd_Dist + 2) * 256) + .buffParam(liftIdx, (i * 2) + EncoderRelatedSpd_Dist + 3))
-                        locDownOffset = (auxSpd * locSpeed * i8 * auxLong) / (60 * locMachineSpd)
+                        locDownOffset = (auxSpd * locSpeed * ropingRatio * auxLong) / (60 * locMachineSpd)
                         .buffParam(liftIdx, (i * 4) + EncoderRelatedPulses) = (locDownOffset And &HFF000000L) >> 24
                         .buffParam(liftIdx, (i * 4) + EncoderRelatedPulses + 1) = (locDownOffset And &HFF0000) >> 16
                         .buffParam(liftIdx, (i * 4) + EncoderRelatedPulses + 2) = (locDownOffset And &HFF00) >> 8
@@ -286,14 +286,14 @@ Partial Public Class Parameters
                         .floorPositionUpdated = False
                         For i = 0 To ConnectionForm.nbreOfFloorsMin - 1
                             floorPos = CDec(DGV_FloorPos(1, i).Value)
-                            locDownOffset = ((floorPos * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd)) + PulsesOffset
+                            locDownOffset = ((floorPos * locSpeed * ropingRatio * auxLong * 1000) / (60 * locMachineSpd)) + PulsesOffset
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp) = (locDownOffset And &HFF000000L) >> 24
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 1) = (locDownOffset And &HFF0000) >> 16
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 2) = (locDownOffset And &HFF00) >> 8
                             .buffParam(liftIdx, (i * 4) + FloorPositionUp + 3) = locDownOffset And &HFF
 
                             floorPos = CDec(DGV_FloorPos(2, i).Value)
-                            locDownOffset = ((floorPos * locSpeed * i8 * auxLong * 1000) / (60 * locMachineSpd)) + PulsesOffset
+                            locDownOffset = ((floorPos * locSpeed * ropingRatio * auxLong * 1000) / (60 * locMachineSpd)) + PulsesOffset
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn) = (locDownOffset And &HFF000000L) >> 24
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn + 1) = (locDownOffset And &HFF0000) >> 16
                             .buffParam(liftIdx, (i * 4) + FloorPositionDn + 2) = (locDownOffset And &HFF00) >> 8
@@ -335,31 +335,31 @@ Partial Public Class Parameters
                 .buffParam(liftIdx, _year) = myDateTimePicker.Value.Year - 2000
             End If
 
-            Dim i3 As String
-            i3 = DGV_5(1, iHub_ID).Value.ToString
+            Dim cellText As String
+            cellText = DGV_5(1, iHub_ID).Value.ToString
             ' Exactly six characters are copied. A shorter Hub ID throws.
             For j = 0 To 5
-                .buffParam(liftIdx, Hub_ID + j) = AscW(i3(j))
+                .buffParam(liftIdx, Hub_ID + j) = AscW(cellText(j))
             Next
 
             .buffParam(liftIdx, DHCP) = combocell40.Items.IndexOf(combocell40.Value)
             .buffParam(liftIdx, ModemInstalled) = combocell41.Items.IndexOf(combocell41.Value)
-            Dim i4 As String()
-            i3 = DGV_5(1, iIP_Address).Value.ToString
+            Dim addressParts As String()
+            cellText = DGV_5(1, iIP_Address).Value.ToString
             ' Each of the four dotted parts must parse as 0 to 255. Fewer than four parts throws.
-            i4 = i3.Split(CChar("."))
+            addressParts = cellText.Split(CChar("."))
             For j = 0 To 3
-                .buffParam(liftIdx, IP_Address + j) = Byte.Parse(i4(j))
+                .buffParam(liftIdx, IP_Address + j) = Byte.Parse(addressParts(j))
             Next
-            i3 = DGV_5(1, iGateway).Value.ToString
-            i4 = i3.Split(CChar("."))
+            cellText = DGV_5(1, iGateway).Value.ToString
+            addressParts = cellText.Split(CChar("."))
             For j = 0 To 3
-                .buffParam(liftIdx, Gateway + j) = Byte.Parse(i4(j))
+                .buffParam(liftIdx, Gateway + j) = Byte.Parse(addressParts(j))
             Next
-            i3 = DGV_5(1, iMask).Value.ToString
-            i4 = i3.Split(CChar("."))
+            cellText = DGV_5(1, iMask).Value.ToString
+            addressParts = cellText.Split(CChar("."))
             For j = 0 To 3
-                .buffParam(liftIdx, Mask + j) = Byte.Parse(i4(j))
+                .buffParam(liftIdx, Mask + j) = Byte.Parse(addressParts(j))
             Next
             Dim locPhoneNbre As String
             locPhoneNbre = ""

@@ -158,17 +158,17 @@ Partial Public Class Parameters
                 If ConnectionForm.EvdelinVersion(i) = 4 Then
                     combocell6.Items.AddRange("Disabled", "Enabled", "NoDZ")
                     combocell24.Items.AddRange("Full", "Down", "APB", "MUL-Dn", "MUL-F")
-                    Dim temp1 As UInt32
-                    Dim temp2 As UInt32
-                    Dim temp3 As Decimal
+                    Dim pulsesPerRevolution As UInt32
+                    Dim nominalRpm As UInt32
+                    Dim machineSpeed As Decimal
                     ' Two bytes, high byte first. 4 and 0 give 1024.
-                    temp1 = (.buffParam(i, pulses_revolution) * 256 + .buffParam(i, pulses_revolution + 1))
-                    DGV_4.Item(1, iPulseRevolution).Value = temp1
-                    temp2 = (.buffParam(i, Nominal_RPM) * 256 + .buffParam(i, Nominal_RPM + 1))
-                    DGV_4.Item(1, iNominalRPM).Value = temp2
+                    pulsesPerRevolution = (.buffParam(i, pulses_revolution) * 256 + .buffParam(i, pulses_revolution + 1))
+                    DGV_4.Item(1, iPulseRevolution).Value = pulsesPerRevolution
+                    nominalRpm = (.buffParam(i, Nominal_RPM) * 256 + .buffParam(i, Nominal_RPM + 1))
+                    DGV_4.Item(1, iNominalRPM).Value = nominalRpm
                     ' The value is stored in thousandths, so bytes 3 and 232 give 1.000.
-                    temp3 = (.buffParam(i, EncoderRelatedSpd_Dist) * 256 + .buffParam(i, EncoderRelatedSpd_Dist + 1)) / 1000
-                    DGV_4.Item(1, iMachineSpeed).Value = temp3
+                    machineSpeed = (.buffParam(i, EncoderRelatedSpd_Dist) * 256 + .buffParam(i, EncoderRelatedSpd_Dist + 1)) / 1000
+                    DGV_4.Item(1, iMachineSpeed).Value = machineSpeed
                     DGV_4.Item(1, iHiSpeedReached).Value = CDec((.buffParam(i, 129) * 256 + .buffParam(i, 130)) / 1000)
                     DGV_4.Item(1, iIntSpeedReached).Value = CDec((.buffParam(i, 131) * 256 + .buffParam(i, 132)) / 1000)
                     DGV_4.Item(1, iLoSpeedReached).Value = CDec((.buffParam(i, 133) * 256 + .buffParam(i, 134)) / 1000)
@@ -189,8 +189,8 @@ Partial Public Class Parameters
                     ' 30000) * 60 * speed / (RPM * roping * pulses). Example: count 31000, speed
                     ' 1.000, RPM 1500, roping 1, pulses 1024 gives 60000 / 1536000 = 0.0390625,
                     ' floored to 0.039.
-                    If temp1 <> 0 AndAlso temp2 <> 0 AndAlso .buffParam(i, Roping_Ratio) <> 0 Then
-                        offsetvalue = ((FloorPosition - PulsesOffset) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                    If pulsesPerRevolution <> 0 AndAlso nominalRpm <> 0 AndAlso .buffParam(i, Roping_Ratio) <> 0 Then
+                        offsetvalue = ((FloorPosition - PulsesOffset) * 60 * machineSpeed) / (nominalRpm * .buffParam(i, Roping_Ratio) * pulsesPerRevolution)
                         DGV_4.Item(1, iOffsetApplied).Value = Math.Floor(offsetvalue * 1000) / 1000
                     End If
                     ' The floor tables are read only when encoder_feature in AllParamAllLifts is
@@ -198,11 +198,11 @@ Partial Public Class Parameters
                     If ConnectionForm.AllParamAllLifts(i, encoder_feature) = 1 Then
                         For j = 0 To 31
                             FloorPosition = .buffParam(i, j * 4 + FloorPositionUp) * indexWMulFact + .buffParam(i, j * 4 + FloorPositionUp + 1) * 65536 + .buffParam(i, j * 4 + FloorPositionUp + 2) * 256 + .buffParam(i, j * 4 + FloorPositionUp + 3)
-                            offsetvalue = ((FloorPosition - PulsesOffset) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                            offsetvalue = ((FloorPosition - PulsesOffset) * 60 * machineSpeed) / (nominalRpm * .buffParam(i, Roping_Ratio) * pulsesPerRevolution)
                             DGV_FloorPos.Item(1, j).Value = Math.Floor(offsetvalue * 1000) / 1000
 
                             FloorPosition = .buffParam(i, j * 4 + FloorPositionDn) * indexWMulFact + .buffParam(i, j * 4 + FloorPositionDn + 1) * 65536 + .buffParam(i, j * 4 + FloorPositionDn + 2) * 256 + .buffParam(i, j * 4 + FloorPositionDn + 3)
-                            offsetvalue = ((FloorPosition - PulsesOffset) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                            offsetvalue = ((FloorPosition - PulsesOffset) * 60 * machineSpeed) / (nominalRpm * .buffParam(i, Roping_Ratio) * pulsesPerRevolution)
                             DGV_FloorPos.Item(2, j).Value = Math.Floor(offsetvalue * 1000) / 1000
                         Next
                         For j = 0 To 1 'Cycle to be repeated once for Door1 then for Door2
@@ -212,7 +212,7 @@ Partial Public Class Parameters
                                     ' direction 4. Door 1, floor 2, down starts at
                                     ' DoorZoneCoordinates + 276 and goes to column 1 + 2 + 1 = 4.
                                     FloorPosition = .buffParam(i, 256 * j + k * 8 + l * 4 + DoorZoneCoordinates) * indexWMulFact + .buffParam(i, 256 * j + k * 8 + l * 4 + DoorZoneCoordinates + 1) * 65536 + .buffParam(i, 256 * j + k * 8 + l * 4 + DoorZoneCoordinates + 2) * 256 + .buffParam(i, 256 * j + k * 8 + l * 4 + DoorZoneCoordinates + 3)
-                                    offsetvalue = ((FloorPosition - PulsesOffset) * 60 * temp3) / (temp2 * .buffParam(i, Roping_Ratio) * temp1)
+                                    offsetvalue = ((FloorPosition - PulsesOffset) * 60 * machineSpeed) / (nominalRpm * .buffParam(i, Roping_Ratio) * pulsesPerRevolution)
                                     DGV_DAP.Item(1 + 2 * j + l, k).Value = Math.Floor(offsetvalue * 1000) / 1000
                                 Next
                             Next

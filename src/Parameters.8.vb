@@ -297,15 +297,15 @@ Partial Public Class Parameters
 
     Private Sub DGV_0_CellEndEdit(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGV_0.CellEndEdit
 
-        If combo0 IsNot Nothing Then Integer.TryParse(combo0.Text, lll)
+        If combo0 IsNot Nothing Then Integer.TryParse(combo0.Text, parsedValue)
 
         If DGV_0.CurrentCell.RowIndex = iAutodoorOperation Then
-            If (correct And Not Integer.TryParse(combo0.Text, lll)) Then
+            If (correct And Not Integer.TryParse(combo0.Text, parsedValue)) Then
                 combocell14.Value = combocell14.Items(0)
             Else
-                If Not correct Then lll = 20
-                combocell14.Items(1) = lll
-                combocell14.Value = lll
+                If Not correct Then parsedValue = 20
+                combocell14.Items(1) = parsedValue
+                combocell14.Value = parsedValue
             End If
         End If
         DGVparamToBuffParam()
@@ -363,7 +363,7 @@ Partial Public Class Parameters
 
     Private Sub DGV_2_CellEndEdit(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGV_2.CellEndEdit
         Dim rowIndex As Integer = DGV_2.CurrentCell.RowIndex
-        If combo2 IsNot Nothing Then Integer.TryParse(combo2.Text, lll)
+        If combo2 IsNot Nothing Then Integer.TryParse(combo2.Text, parsedValue)
 
         Select Case rowIndex
             Case iReLeveling
@@ -373,8 +373,8 @@ Partial Public Class Parameters
                     ElseIf correct And combo2.Items(1).ToString.ToLower.StartsWith(combo2.Text.ToLower) Then
                         combocell8.Value = combocell8.Items(1)
                     Else
-                        combocell8.Items(2) = lll
-                        combocell8.Value = lll
+                        combocell8.Items(2) = parsedValue
+                        combocell8.Value = parsedValue
                     End If
                 End If
 

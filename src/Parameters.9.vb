@@ -21,22 +21,22 @@ Partial Public Class Parameters
         Dim rowIndex As Integer = DGV_3.CurrentCell.RowIndex()
         'this is to change the color of parameters when is 0100 from 1 auto dis
         If combo3 IsNot Nothing Then
-            ' Text such as "none" fails to parse and leaves lll at 0. The branches below then use
-            ' Items(0) instead of lll.
-            Integer.TryParse(combo3.Text, lll)
+            ' Text such as "none" fails to parse and leaves parsedValue at 0. The branches below then
+            ' use Items(0) instead of parsedValue.
+            Integer.TryParse(combo3.Text, parsedValue)
         End If
         Select Case rowIndex
             Case iMainLanding
                 ' An invalid entry or any accepted non-numeric entry shows Items(0) and hides the
                 ' go-to-office row beneath it.
-                If ((Not correct) Or (correct And Not Integer.TryParse(combo3.Text, lll))) Then   '1 auto disabled
+                If ((Not correct) Or (correct And Not Integer.TryParse(combo3.Text, parsedValue))) Then   '1 auto disabled
                     combocell4.Value = combocell4.Items(0)
                     DGV_3.Rows(iMainLanding + 1).Visible = False
                 Else
                     ' Items(1) is overwritten with the typed number so the value set next is in
                     ' the list. A combo cell whose value is not in Items raises DataError.
-                    combocell4.Items(1) = lll
-                    combocell4.Value = lll
+                    combocell4.Items(1) = parsedValue
+                    combocell4.Value = parsedValue
                     If combocell4.Value = combocell4.Items(1) Then
                         DGV_3.Rows(iMainLanding + 1).Visible = True
                     End If
@@ -52,26 +52,26 @@ Partial Public Class Parameters
                     DGV_3.CurrentCell.Value = "0 : 10"
                 End If
             Case iMaxCntOfErr
-                If (correct And Not Integer.TryParse(combo3.Text, lll)) Then 'no entry
+                If (correct And Not Integer.TryParse(combo3.Text, parsedValue)) Then 'no entry
                     combocell12.Value = combocell12.Items(0)
                 Else
                     If (Not correct) Then
                         ' An invalid count falls back to 10.
-                        lll = 10
+                        parsedValue = 10
                     End If
-                    combocell12.Items(1) = lll
-                    combocell12.Value = lll
+                    combocell12.Items(1) = parsedValue
+                    combocell12.Value = parsedValue
                 End If
             Case iCarJammedDelay
-                If (correct And Not Integer.TryParse(combo3.Text, lll)) Then   '1 auto disabled
+                If (correct And Not Integer.TryParse(combo3.Text, parsedValue)) Then   '1 auto disabled
                     combocell13.Value = combocell13.Items(0)
                 Else
                     If (Not correct) Then
                         ' An invalid delay falls back to 25.
-                        lll = 25
+                        parsedValue = 25
                     End If
-                    combocell13.Items(1) = lll
-                    combocell13.Value = lll
+                    combocell13.Items(1) = parsedValue
+                    combocell13.Value = parsedValue
                 End If
             Case iClientPass, iUserPass
                 If (Not correct) Then
@@ -210,16 +210,16 @@ Partial Public Class Parameters
             Select Case DGV_3.CurrentCell.RowIndex
                 Case iMainLanding + 1 'go to office
 
-                    Dim AscRes() As String
+                    Dim timeParts() As String
                     ' Either a comma or a colon separates minutes from seconds.
-                    AscRes = s.Split(","c, ":"c)
-                    If (AscRes.Length) <> 2 Then
+                    timeParts = s.Split(","c, ":"c)
+                    If (timeParts.Length) <> 2 Then
                         correct = False
                     Else
                         ' Integer.TryParse ignores surrounding spaces, so the "1 : 05" format
                         ' written back by CellEndEdit parses again. The parts are stored in the
                         ' per-lift arrays even when they are later rejected.
-                        If Integer.TryParse(AscRes(0), minute(ConnectionForm.liftNo - 1)) And Integer.TryParse(AscRes(1), second(ConnectionForm.liftNo - 1)) Then
+                        If Integer.TryParse(timeParts(0), minute(ConnectionForm.liftNo - 1)) And Integer.TryParse(timeParts(1), second(ConnectionForm.liftNo - 1)) Then
                             ' Accepts minutes 0 to 9 and seconds 0 to 59.
                             If minute(ConnectionForm.liftNo - 1) >= 0 And minute(ConnectionForm.liftNo - 1) <= 9 And second(ConnectionForm.liftNo - 1) >= 0 And second(ConnectionForm.liftNo - 1) <= 59 Then
                                 ' Anything under 0:10 is rejected. For example, "0:09" fails and
@@ -313,17 +313,17 @@ Partial Public Class Parameters
     ''' it is still being typed.
     ''' </summary>
     Private Sub ComboBox0_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim var2, var As Integer
+        Dim minValue, maxValue As Integer
         correct = True
         Dim s As String
         s = combo0.Text
         If DGV_0.CurrentCell.RowIndex = iAutodoorOperation Then 'Auto door operation
-            var2 = 5
-            var = 99
+            minValue = 5
+            maxValue = 99
 
             If s <> "" Then
-                If Integer.TryParse(s, lll) Then
-                    If lll < var2 Or lll > var Then
+                If Integer.TryParse(s, parsedValue) Then
+                    If parsedValue < minValue Or parsedValue > maxValue Then
                         correct = False
                     End If
                 Else
@@ -347,22 +347,22 @@ Partial Public Class Parameters
     ''' </summary>
     Private Sub ComboBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         correct = True
-        Dim AscRes As String
+        Dim lowerText As String
         Dim str As String
         str = combo2.Text
         If DGV_2.CurrentCell.RowIndex = iReLeveling Then 'ReLeveling (m_activ_ml - m_relevel = disabled)
             If str <> "" Then
-                If Integer.TryParse(str, lll) Then
+                If Integer.TryParse(str, parsedValue) Then
 
-                    If lll < 10 Or lll > 100 Then
+                    If parsedValue < 10 Or parsedValue > 100 Then
                         correct = False
                     End If
 
                 Else
-                    AscRes = str.ToLower
-                    If AscRes <> "d" And AscRes <> "di" And AscRes <> "dis" And AscRes <> "disa" And AscRes <> "disab" And AscRes <> "disabl" _
-                        And AscRes <> "disable" And AscRes <> "disabled" And AscRes <> "dz" And AscRes <> "dz " _
-                        And AscRes <> "dz b" And AscRes <> "dz ba" And AscRes <> "dz bas" And AscRes <> "dz base" And AscRes <> "dz based" Then
+                    lowerText = str.ToLower
+                    If lowerText <> "d" And lowerText <> "di" And lowerText <> "dis" And lowerText <> "disa" And lowerText <> "disab" And lowerText <> "disabl" _
+                        And lowerText <> "disable" And lowerText <> "disabled" And lowerText <> "dz" And lowerText <> "dz " _
+                        And lowerText <> "dz b" And lowerText <> "dz ba" And lowerText <> "dz bas" And lowerText <> "dz base" And lowerText <> "dz based" Then
                         correct = False
                     End If
 
@@ -385,20 +385,20 @@ Partial Public Class Parameters
     ''' </summary>
     Private Sub ComboBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         correct = True
-        Dim var2, var As Integer
+        Dim minValue, maxValue As Integer
         Dim s As String
         s = combo3.Text
         If DGV_3.CurrentCell.RowIndex = iMainLanding Or DGV_3.CurrentCell.RowIndex = iMaxCntOfErr Then
             If DGV_3.CurrentCell.RowIndex = iMainLanding Then ' main landing = 1(default)
-                var2 = 0
-                var = 31
+                minValue = 0
+                maxValue = 31
             Else
-                var2 = 1
-                var = 99
+                minValue = 1
+                maxValue = 99
             End If
             If s <> "" Then
-                If Integer.TryParse(s, lll) Then
-                    If lll < var2 Or lll > var Then
+                If Integer.TryParse(s, parsedValue) Then
+                    If parsedValue < minValue Or parsedValue > maxValue Then
                         correct = False
                     End If
                 Else
@@ -411,11 +411,11 @@ Partial Public Class Parameters
                 correct = False
             End If
         ElseIf DGV_3.CurrentCell.RowIndex = iCarJammedDelay Then 'Car jammed detection delay (60s)
-            var2 = 5
-            var = 99
+            minValue = 5
+            maxValue = 99
             If s <> "" Then
-                If Integer.TryParse(s, lll) Then
-                    If lll < var2 Or lll > var Then
+                If Integer.TryParse(s, parsedValue) Then
+                    If parsedValue < minValue Or parsedValue > maxValue Then
                         correct = False
                     End If
                 Else

@@ -105,7 +105,7 @@ Partial Public Class Parameters
     Public Const ConParaBytes = 38
     Public Const PulsesOffset = 30000
 
-    Dim lll As Integer
+    Dim parsedValue As Integer
 
     'Door Type
     Const SwingingDoor = 0

@@ -4,7 +4,7 @@ Partial Public Class SCADA
     ''' <summary>
     ''' Picks the compact or the full layout from the lift count, once, when the form first loads.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SCADA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The flag is raised before ResizeDisplay runs. Anything that reads it during the resize
         ' therefore already sees the SCADA form as loaded.

@@ -101,40 +101,40 @@ Public Class UC_Arrow
     ''' Bit n of the mask shows lamp n+1. Lamps run row by row, five per row from the left, top row
     ''' first, so &amp;H1F lights the whole top row. Bits 30 and 31 are ignored.
     ''' </summary>
-    Private Sub LedArrow(ByRef dido As Integer)
-        Me.led1.Visible = dido And &H1  '0
-        Me.led2.Visible = dido And &H2
-        Me.led3.Visible = dido And &H4
-        Me.led4.Visible = dido And &H8
-        Me.led5.Visible = dido And &H10
-        Me.led6.Visible = dido And &H20
-        Me.led7.Visible = dido And &H40
-        Me.led8.Visible = dido And &H80
+    Private Sub LedArrow(ByRef ledMask As Integer)
+        Me.led1.Visible = ledMask And &H1  '0
+        Me.led2.Visible = ledMask And &H2
+        Me.led3.Visible = ledMask And &H4
+        Me.led4.Visible = ledMask And &H8
+        Me.led5.Visible = ledMask And &H10
+        Me.led6.Visible = ledMask And &H20
+        Me.led7.Visible = ledMask And &H40
+        Me.led8.Visible = ledMask And &H80
 
-        Me.led9.Visible = dido And &H100   '8
-        Me.led10.Visible = dido And &H200     '9
-        Me.led11.Visible = dido And &H400
-        Me.led12.Visible = dido And &H800
-        Me.led13.Visible = dido And &H1000
-        Me.led14.Visible = dido And &H2000
-        Me.led15.Visible = dido And &H4000
-        Me.led16.Visible = dido And &H8000     '15
+        Me.led9.Visible = ledMask And &H100   '8
+        Me.led10.Visible = ledMask And &H200     '9
+        Me.led11.Visible = ledMask And &H400
+        Me.led12.Visible = ledMask And &H800
+        Me.led13.Visible = ledMask And &H1000
+        Me.led14.Visible = ledMask And &H2000
+        Me.led15.Visible = ledMask And &H4000
+        Me.led16.Visible = ledMask And &H8000     '15
 
-        Me.led17.Visible = dido And &H10000   '16
-        Me.led18.Visible = dido And &H20000
-        Me.led19.Visible = dido And &H40000
-        Me.led20.Visible = dido And &H80000
-        Me.led21.Visible = dido And &H100000
-        Me.led22.Visible = dido And &H200000
-        Me.led23.Visible = dido And &H400000
-        Me.led24.Visible = dido And &H800000   '23
+        Me.led17.Visible = ledMask And &H10000   '16
+        Me.led18.Visible = ledMask And &H20000
+        Me.led19.Visible = ledMask And &H40000
+        Me.led20.Visible = ledMask And &H80000
+        Me.led21.Visible = ledMask And &H100000
+        Me.led22.Visible = ledMask And &H200000
+        Me.led23.Visible = ledMask And &H400000
+        Me.led24.Visible = ledMask And &H800000   '23
 
-        Me.led25.Visible = dido And &H1000000   '24
-        Me.led26.Visible = dido And &H2000000
-        Me.led27.Visible = dido And &H4000000
-        Me.led28.Visible = dido And &H8000000
-        Me.led29.Visible = dido And &H10000000
-        Me.led30.Visible = dido And &H20000000   '29
+        Me.led25.Visible = ledMask And &H1000000   '24
+        Me.led26.Visible = ledMask And &H2000000
+        Me.led27.Visible = ledMask And &H4000000
+        Me.led28.Visible = ledMask And &H8000000
+        Me.led29.Visible = ledMask And &H10000000
+        Me.led30.Visible = ledMask And &H20000000   '29
     End Sub
 
     Private Sub _ArrowAnimation(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.myEventArrow

@@ -220,12 +220,12 @@ Public Class UC_ElevatorViewBS
     End Function
 
     ''' <summary>
-    ''' Bit n of dido lights label Floor n. Every label is set on each call, so the previously lit
-    ''' label goes back to DarkGray with black text. A zero mask clears the whole shaft.
+    ''' Bit n of floorMask lights label Floor n. Every label is set on each call, so the previously
+    ''' lit label goes back to DarkGray with black text. A zero mask clears the whole shaft.
     ''' </summary>
-    Private Sub CurrFloor(ByVal dido As UInteger)
+    Private Sub CurrFloor(ByVal floorMask As UInteger)
         Dim curr_floor_n As UInteger
-        curr_floor_n = dido
+        curr_floor_n = floorMask
 
         'floor value is 0
         If (curr_floor_n And 1) <> 0 Then

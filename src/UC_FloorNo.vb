@@ -58,45 +58,45 @@ Public Class UC_FloorNo
         End Select
     End Function
 
-    Private Sub LedNbD(ByVal dido As Integer)
-        ' Bit n of dido drives floorLed(n+1); a nonzero And result converts to True, so &H8000
+    Private Sub LedNbD(ByVal ledMask As Integer)
+        ' Bit n of ledMask drives floorLed(n+1); a nonzero And result converts to True, so &H8000
         ' shows floorLed16.
-        Me.floorLed1.Visible = dido And &H1
-        Me.floorLed2.Visible = dido And &H2
-        Me.floorLed3.Visible = dido And &H4
-        Me.floorLed4.Visible = dido And &H8
-        Me.floorLed5.Visible = dido And &H10
-        Me.floorLed6.Visible = dido And &H20
-        Me.floorLed7.Visible = dido And &H40
-        Me.floorLed8.Visible = dido And &H80
-        Me.floorLed9.Visible = dido And &H100
-        Me.floorLed10.Visible = dido And &H200
-        Me.floorLed11.Visible = dido And &H400
-        Me.floorLed12.Visible = dido And &H800
-        Me.floorLed13.Visible = dido And &H1000
-        Me.floorLed14.Visible = dido And &H2000
-        Me.floorLed15.Visible = dido And &H4000
-        Me.floorLed16.Visible = dido And &H8000
+        Me.floorLed1.Visible = ledMask And &H1
+        Me.floorLed2.Visible = ledMask And &H2
+        Me.floorLed3.Visible = ledMask And &H4
+        Me.floorLed4.Visible = ledMask And &H8
+        Me.floorLed5.Visible = ledMask And &H10
+        Me.floorLed6.Visible = ledMask And &H20
+        Me.floorLed7.Visible = ledMask And &H40
+        Me.floorLed8.Visible = ledMask And &H80
+        Me.floorLed9.Visible = ledMask And &H100
+        Me.floorLed10.Visible = ledMask And &H200
+        Me.floorLed11.Visible = ledMask And &H400
+        Me.floorLed12.Visible = ledMask And &H800
+        Me.floorLed13.Visible = ledMask And &H1000
+        Me.floorLed14.Visible = ledMask And &H2000
+        Me.floorLed15.Visible = ledMask And &H4000
+        Me.floorLed16.Visible = ledMask And &H8000
     End Sub
 
-    Private Sub LedNbU(ByVal dido As Integer)
+    Private Sub LedNbU(ByVal ledMask As Integer)
         ' Same bit layout as LedNbD, moved to floorLed17 through floorLed32 of the units cell.
-        Me.floorLed17.Visible = dido And &H1
-        Me.floorLed18.Visible = dido And &H2
-        Me.floorLed19.Visible = dido And &H4
-        Me.floorLed20.Visible = dido And &H8
-        Me.floorLed21.Visible = dido And &H10
-        Me.floorLed22.Visible = dido And &H20
-        Me.floorLed23.Visible = dido And &H40
-        Me.floorLed24.Visible = dido And &H80
-        Me.floorLed25.Visible = dido And &H100
-        Me.floorLed26.Visible = dido And &H200
-        Me.floorLed27.Visible = dido And &H400
-        Me.floorLed28.Visible = dido And &H800
-        Me.floorLed29.Visible = dido And &H1000
-        Me.floorLed30.Visible = dido And &H2000
-        Me.floorLed31.Visible = dido And &H4000
-        Me.floorLed32.Visible = dido And &H8000
+        Me.floorLed17.Visible = ledMask And &H1
+        Me.floorLed18.Visible = ledMask And &H2
+        Me.floorLed19.Visible = ledMask And &H4
+        Me.floorLed20.Visible = ledMask And &H8
+        Me.floorLed21.Visible = ledMask And &H10
+        Me.floorLed22.Visible = ledMask And &H20
+        Me.floorLed23.Visible = ledMask And &H40
+        Me.floorLed24.Visible = ledMask And &H80
+        Me.floorLed25.Visible = ledMask And &H100
+        Me.floorLed26.Visible = ledMask And &H200
+        Me.floorLed27.Visible = ledMask And &H400
+        Me.floorLed28.Visible = ledMask And &H800
+        Me.floorLed29.Visible = ledMask And &H1000
+        Me.floorLed30.Visible = ledMask And &H2000
+        Me.floorLed31.Visible = ledMask And &H4000
+        Me.floorLed32.Visible = ledMask And &H8000
     End Sub
 
     Private Sub _NumberAnimation(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.myEventNumber

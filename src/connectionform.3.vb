@@ -428,7 +428,7 @@ Partial Public Class ConnectionForm
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ConnectionForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim pt As Point
         Dim LiftNbre As Integer, HubNbre As Integer
         Dim RecordParam As FileIO.TextFieldParser
