@@ -253,7 +253,7 @@ Partial Public Class ConnectionForm
             ' bits 0 to 46 are pushed, one at a time, IO_OnOff first and then IO.
             For i = 0 To 46 'displays input - output status for each bit
                 bitMask = mult << i
-                InOut(LiftN).IO_OnOff = IIf((inOutStatus And bitMask) = bitMask, True, False)
+                InOut(LiftN).IO_OnOff = ((inOutStatus And bitMask) = bitMask)
                 ' Bits 9 and 11 are always shown inverted.
                 If i = 9 Or i = 11 Then
                     InOut(LiftN).IO_OnOff = Not (InOut(LiftN).IO_OnOff)

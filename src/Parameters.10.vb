@@ -41,19 +41,19 @@ Partial Public Class Parameters
                 ParametersVisibility()
             Case iSpare1
                 ' Index 2 is the gong choice for every spare row. Any other index clears the flag.
-                spare1Gong = IIf(combo1.SelectedIndex = 2, True, False)
+                spare1Gong = (combo1.SelectedIndex = 2)
                 ParametersVisibility()
             Case iSpare2
-                spare2Gong = IIf(combo1.SelectedIndex = 2, True, False)
+                spare2Gong = (combo1.SelectedIndex = 2)
                 ParametersVisibility()
             Case iSpare3
-                spare3Gong = IIf(combo1.SelectedIndex = 2, True, False)
+                spare3Gong = (combo1.SelectedIndex = 2)
                 ParametersVisibility()
             Case iSpare4
-                spare4Gong = IIf(combo1.SelectedIndex = 2, True, False)
+                spare4Gong = (combo1.SelectedIndex = 2)
                 ParametersVisibility()
             Case iEncoder
-                encoderInstalled = IIf(combo1.SelectedIndex = 1, True, False)
+                encoderInstalled = (combo1.SelectedIndex = 1)
                 ' With an encoder installed, the drive type and DZ cells are locked. Removing the
                 ' encoder unlocks them again.
                 If encoderInstalled = True Then
@@ -87,10 +87,10 @@ Partial Public Class Parameters
         'if selectedIndex()=2 Then safety chain is a APB
         Select Case DGV_2.CurrentCell.RowIndex
             Case iCollective
-                collectiveIsAPB = IIf(combo2.SelectedIndex = 2, True, False)
+                collectiveIsAPB = (combo2.SelectedIndex = 2)
                 ParametersVisibility()
             Case iMode
-                modeIsGroup = IIf(combo2.SelectedIndex = 1, True, False)
+                modeIsGroup = (combo2.SelectedIndex = 1)
                 ParametersVisibility()
             Case iReLeveling
                 ' Re-levelling only counts when an encoder is installed and the shown item is not
@@ -129,7 +129,7 @@ Partial Public Class Parameters
                     DGV_3.Rows(iMainLanding + 1).Visible = True
                 End If
             Case iRTCDevice
-                RTCInstalled = IIf(combo3.SelectedIndex = 1, True, False)
+                RTCInstalled = (combo3.SelectedIndex = 1)
                 ParametersVisibility()
         End Select
         ColorDataGridView(DGV_0, Door_ParamNbre)
@@ -152,7 +152,7 @@ Partial Public Class Parameters
     Private Sub ComboBox5_SelectedIndexChanged(sender As Object, e As EventArgs)
         Select Case DGV_5.CurrentCell.RowIndex
             Case iDHCP
-                DHCPConn = IIf(combo5.SelectedIndex = 1, True, False)
+                DHCPConn = (combo5.SelectedIndex = 1)
                 ' DHCP supplies the address, so the manual IP, gateway and mask rows are hidden.
                 If DHCPConn = True Then
                     DGV_5.Rows(iIP_Address).Visible = False
@@ -164,7 +164,7 @@ Partial Public Class Parameters
                     DGV_5.Rows(iMask).Visible = True
                 End If
             Case iModemInstalled
-                GSMModemInstalled = IIf(combo5.SelectedIndex = 2, True, False)
+                GSMModemInstalled = (combo5.SelectedIndex = 2)
                 ' The phone number row applies only to the GSM modem choice (index 2).
                 If GSMModemInstalled = True Then
                     DGV_5.Rows(iPhoneNumber).Visible = True

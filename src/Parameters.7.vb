@@ -16,19 +16,19 @@ Partial Public Class Parameters
 
 
         '******* Get the the value of DZinstalled in order to get Pre-opening Variable Visibility *********
-        dZInstalled = IIf(combocell21.Value = combocell21.Items(1), True, False)
-        collectiveIsAPB = IIf(combocell24.Value = combocell24.Items(2), True, False)
-        modeIsGroup = IIf(combocell29.Value = combocell29.Items(1), True, False)
-        spare1Gong = IIf(combocell33.Value = combocell33.Items(2), True, False)
-        spare2Gong = IIf(combocell34.Value = combocell34.Items(2), True, False)
+        dZInstalled = (combocell21.Value = combocell21.Items(1))
+        collectiveIsAPB = (combocell24.Value = combocell24.Items(2))
+        modeIsGroup = (combocell29.Value = combocell29.Items(1))
+        spare1Gong = (combocell33.Value = combocell33.Items(2))
+        spare2Gong = (combocell34.Value = combocell34.Items(2))
 
         ' The encoder flag, the spare 3 and 4 gong flags, RllExist and DoorPreOpening are
         ' refreshed only on EvdelinVersion 4. On other versions they keep whatever value they
         ' last had. liftNo is 1-based, hence the -1.
         If ConnectionForm.EvdelinVersion(ConnectionForm.liftNo - 1) = 4 Then
-            encoderInstalled = IIf(combocell26.Value = combocell26.Items(1), True, False)
-            spare3Gong = IIf(combocell35.Value = combocell35.Items(2), True, False)
-            spare4Gong = IIf(combocell36.Value = combocell36.Items(2), True, False)
+            encoderInstalled = (combocell26.Value = combocell26.Items(1))
+            spare3Gong = (combocell35.Value = combocell35.Items(2))
+            spare4Gong = (combocell36.Value = combocell36.Items(2))
 
             ' Needs the encoder and any combocell8 selection other than the first item. An
             ' unmatched value (index -1) also counts as nonzero here.
@@ -37,8 +37,8 @@ Partial Public Class Parameters
 
         End If
 
-        DHCPConn = IIf(combocell40.Value = combocell40.Items(1), True, False)
-        GSMModemInstalled = IIf(combocell41.Value = combocell41.Items(2), True, False)
+        DHCPConn = (combocell40.Value = combocell40.Items(1))
+        GSMModemInstalled = (combocell41.Value = combocell41.Items(2))
 
     End Sub
 

@@ -445,11 +445,11 @@ Partial Public Class Parameters
 
             Case iDZ    'door zone
                 ' Index 1 means a door zone is installed.
-                dZInstalled = CBool(IIf(combo0.SelectedIndex = 1, True, False))
+                dZInstalled = (combo0.SelectedIndex = 1)
                 ParametersVisibility()
 
             Case iPreOpening 'pre-opening
-                DoorPreOpening = CBool(IIf(combo0.SelectedIndex = 1, True, False))
+                DoorPreOpening = (combo0.SelectedIndex = 1)
                 ' Releveling is locked only while pre-opening is on and an encoder is installed.
                 DGV_2.Rows(iReLeveling).Cells(1).ReadOnly = DoorPreOpening And encoderInstalled
 
