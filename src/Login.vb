@@ -164,12 +164,12 @@ Public Class Login
                         Parameters.UpdateParamAffectingVisibility()
                         Parameters.ParametersVisibility()
 
-                        Parameters.ColorDataGridView(Parameters.DGV_0, 12)
-                        Parameters.ColorDataGridView(Parameters.DGV_1, 14)
-                        Parameters.ColorDataGridView(Parameters.DGV_2, 14)
-                        Parameters.ColorDataGridView(Parameters.DGV_3, 21)
-                        Parameters.ColorDataGridView(Parameters.DGV_4, 14)
-                        Parameters.ColorDataGridView(Parameters.DGV_5, 7)
+                        Parameters.ColorDataGridView(Parameters.DGV_0, Parameters.Door_ParamNbre)
+                        Parameters.ColorDataGridView(Parameters.DGV_1, Parameters.Drive_ParamNbre)
+                        Parameters.ColorDataGridView(Parameters.DGV_2, Parameters.Site_ParamNbre)
+                        Parameters.ColorDataGridView(Parameters.DGV_3, Parameters.General_ParamNbre)
+                        Parameters.ColorDataGridView(Parameters.DGV_4, Parameters.DAP_ParamNbre)
+                        Parameters.ColorDataGridView(Parameters.DGV_5, Parameters.Connection_ParamNbre)
                         Parameters.ColorDataGridView(Parameters.DGV_DAP, 32)
 
                         With ConnectionForm
