@@ -234,11 +234,7 @@ Partial Public Class ConnectionForm
         Else 'Ethernet Connection
 
             Try
-                Dim u As String
-
                 'The text of the combo is used to get IP
-                u = Combo_IDs.Text
-
                 If ThisIsAnIp Then 'FOR IP
                     Real_IP = System.Net.IPAddress.Parse(Combo_IDs.Text)
                 Else 'For HOST

@@ -347,22 +347,21 @@ Partial Public Class Parameters
             Dim addressParts As String()
             cellText = DGV_5(1, iIP_Address).Value.ToString
             ' Each of the four dotted parts must parse as 0 to 255. Fewer than four parts throws.
-            addressParts = cellText.Split(CChar("."))
+            addressParts = cellText.Split("."c)
             For j = 0 To 3
                 .buffParam(liftIdx, IP_Address + j) = Byte.Parse(addressParts(j))
             Next
             cellText = DGV_5(1, iGateway).Value.ToString
-            addressParts = cellText.Split(CChar("."))
+            addressParts = cellText.Split("."c)
             For j = 0 To 3
                 .buffParam(liftIdx, Gateway + j) = Byte.Parse(addressParts(j))
             Next
             cellText = DGV_5(1, iMask).Value.ToString
-            addressParts = cellText.Split(CChar("."))
+            addressParts = cellText.Split("."c)
             For j = 0 To 3
                 .buffParam(liftIdx, Mask + j) = Byte.Parse(addressParts(j))
             Next
             Dim locPhoneNbre As String
-            locPhoneNbre = ""
             locPhoneNbre = DGV_5(1, iPhoneNumber).Value.ToString
             For j = 0 To locPhoneNbre.Length - 1
                 ' Digits are stored as values, not characters: '7' becomes 7.

@@ -239,7 +239,7 @@ Partial Public Class Parameters
                 Case iClientPass, iUserPass, isn_93c86
                     ' var holds the required length, 5 for this row and 6 for passwords, and is
                     ' then reused as the parse target.
-                    var = CInt(IIf(DGV_3.CurrentCell.RowIndex = isn_93c86, 5, 6))
+                    var = If(DGV_3.CurrentCell.RowIndex = isn_93c86, 5, 6)
                     If (s <> "") Then
                         If (s.Length <> var) Then
                             correct = False
