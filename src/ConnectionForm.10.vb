@@ -222,7 +222,7 @@ Partial Public Class ConnectionForm
         currentForm = ConnectionF
         ' currentForm tells Login which form to open after login. A user who is already logged in
         ' goes straight to SCADA.
-        If securityLevel = 0 Then
+        If securityLevel = DummyLevel Then
             Login.Show()
         Else
             SCADA.Show()
@@ -629,7 +629,7 @@ Partial Public Class ConnectionForm
             SCADA.MenuStrip1.Enabled = True
             EnabledControlsAfterSendingRegistringCalls()
             SCADA.Hide()
-            securityLevel = 0
+            securityLevel = DummyLevel
             loginPassword = ""
             rememberPasswordChecked = False
             Faults.Close()

@@ -23,12 +23,12 @@ Public Class Login
             ok = False
             passw = PasswordText.Text 'Password entered in the textbox by the user
             ' From the first screen, either slot of any present lift, or SASPass, grants level 1.
-            If .currentForm = 1 Then
+            If .currentForm = ConnectionForm.ConnectionF Then
                 For liftIndex As Integer = 0 To 3
                     If .liftPresenceArray(liftIndex) = 1 Then
                         If (passw = .ArrayOfPasswords(2 * liftIndex) Or passw = .ArrayOfPasswords((2 * liftIndex) + 1)) Or passw = .SASPass Then
                             ok = True
-                            .securityLevel = 1
+                            .securityLevel = ConnectionForm.UserLevel
                             Exit For
                         End If
                     End If
@@ -43,13 +43,13 @@ Public Class Login
                 ' second slot gives 1.
                 Select Case passw
                     Case .SASPass
-                        .securityLevel = 3
+                        .securityLevel = ConnectionForm.SASlevel
                         ok = True
                     Case .ArrayOfPasswords(2 * pres_Selected_liftNo)
-                        .securityLevel = 2
+                        .securityLevel = ConnectionForm.ClientLevel
                         ok = True
                     Case .ArrayOfPasswords((2 * pres_Selected_liftNo) + 1)
-                        .securityLevel = 1
+                        .securityLevel = ConnectionForm.UserLevel
                         ok = True
                 End Select
                 If ok Then .loginPassword = passw

@@ -451,7 +451,7 @@ Partial Public Class Parameters
         ' target is kept in preLiftNo while Login is opened.
         If ConnectionForm.liftNo <> 1 Then
             ConnectionForm.preLiftNo = 1
-            ConnectionForm.currentForm = 3
+            ConnectionForm.currentForm = ConnectionForm.ParametersF
             recommendedSelection()
             Login.Show()
         End If
@@ -460,7 +460,7 @@ Partial Public Class Parameters
     Private Sub ParametersLift2ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ParametersLift2ToolStripMenuItem1.Click
         If ConnectionForm.liftNo <> 2 Then
             ConnectionForm.preLiftNo = 2
-            ConnectionForm.currentForm = 3
+            ConnectionForm.currentForm = ConnectionForm.ParametersF
             recommendedSelection()
             Login.Show()
         End If
@@ -469,7 +469,7 @@ Partial Public Class Parameters
     Private Sub ParametersLift3ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ParametersLift3ToolStripMenuItem1.Click
         If ConnectionForm.liftNo <> 3 Then
             ConnectionForm.preLiftNo = 3
-            ConnectionForm.currentForm = 3
+            ConnectionForm.currentForm = ConnectionForm.ParametersF
             recommendedSelection()
             Login.Show()
         End If
@@ -478,7 +478,7 @@ Partial Public Class Parameters
     Private Sub ParametersLift4ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ParametersLift4ToolStripMenuItem1.Click
         If ConnectionForm.liftNo <> 4 Then
             ConnectionForm.preLiftNo = 4
-            ConnectionForm.currentForm = 3
+            ConnectionForm.currentForm = ConnectionForm.ParametersF
             recommendedSelection()
             Login.Show()
         End If
