@@ -3,7 +3,7 @@ Imports System.IO
 Imports NPOI.HSSF.UserModel
 
 ''' <summary>
-''' A lift's fault log (jobs 13-15) through SCADA's View Faults and the Faults window, against the stand-in's
+''' A lift's fault log through SCADA's View Faults and the Faults window, against the stand-in's
 ''' four records of LiftData.txt.
 ''' </summary>
 Public Class FaultsTests

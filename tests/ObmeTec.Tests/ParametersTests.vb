@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
-''' Jobs 17-24: the Parameters screen of a lift, reached as a user does (SCADA, Parameters menu, Login).
+''' The Parameters screen of a lift, reached as a user does (SCADA, Parameters menu, Login).
 ''' LiftData.txt: passwords user 111222 (level 1), client 333444 (level 2), SAS 555666 (level 3);
 ''' floor stopping time byte 3 = 30 (3.0 s), light time byte 2 = 10, clock 15 June 2024 10:30.
 ''' Tests that send parameters stop the stand-in at their end, so the next test starts from LiftData.txt.

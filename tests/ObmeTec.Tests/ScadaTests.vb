@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' The SCADA screen against the HUB stand-in (jobs 9-12, 16 and 25): the program's own controls are clicked
+''' The SCADA screen against the HUB stand-in: the program's own controls are clicked
 ''' and the screen is read as the program draws it from the stand-in's status frames.
 ''' </summary>
 Public Class ScadaTests
