@@ -75,7 +75,7 @@ Partial Public Class Parameters
         ColorDataGridView(DGV_DAP, 32)
         canSelectFirstCell = False
         ' Value 0 means restricted access. Every other value opens all parameters.
-        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Then
+        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = ConnectionForm.NotAccessible Then
             MakeSomeNotAccessible()
         Else
             MakeThemAccessible()
@@ -111,7 +111,7 @@ Partial Public Class Parameters
         canSelectFirstCell = False
 
         'make parameters accessible or not depending on the access level of the user
-        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Then
+        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = ConnectionForm.NotAccessible Then
             MakeSomeNotAccessible()
         Else
             MakeThemAccessible()
@@ -143,7 +143,7 @@ Partial Public Class Parameters
         canSelectFirstCell = False
 
         'make parameters accessible or not depending on the access level of the user
-        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Then
+        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = ConnectionForm.NotAccessible Then
             MakeSomeNotAccessible()
         Else
             MakeThemAccessible()
@@ -289,9 +289,9 @@ Partial Public Class Parameters
         ColorDataGridView(DGV_DAP, 32)
 
         'make parameters accessible or not depending on the access level of the user
-        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Or ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 2 Then
+        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = ConnectionForm.NotAccessible Or ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = ConnectionForm.MaybeAccessOrNot Then
             MakeSomeNotAccessible()
-            ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0
+            ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = ConnectionForm.NotAccessible
         Else
             MakeThemAccessible()
         End If
@@ -417,7 +417,7 @@ Partial Public Class Parameters
             ColorDataGridView(DGV_5, Connection_ParamNbre)
             ColorDataGridView(DGV_FloorPos, 32)
             ColorDataGridView(DGV_DAP, 32)
-            If ConnectionForm.AccessibilityOfSomeParam(liftIndex) = 0 Then
+            If ConnectionForm.AccessibilityOfSomeParam(liftIndex) = ConnectionForm.NotAccessible Then
                 MakeSomeNotAccessible()
             Else
                 MakeThemAccessible()

@@ -470,7 +470,7 @@ Partial Public Class Parameters
         canSelectFirstCell = False
         ' The per-lift access flag decides whether some parameters are locked after each
         ' selection.
-        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = 0 Then
+        If ConnectionForm.AccessibilityOfSomeParam(ConnectionForm.liftNo - 1) = ConnectionForm.NotAccessible Then
             MakeSomeNotAccessible()
         Else
             MakeThemAccessible()
