@@ -311,9 +311,8 @@ Partial Public Class ConnectionForm
             End If
 
             ' Every state except Learning (12) and Calc Dist (13) ends a learning or distance
-            ' phase. It reloads reqInfoRepeat for this lift and clears isLearningOrCalcDist. That
-            ' flag is a single value, not one per lift. A state value that matches no case leaves
-            ' the text and the flag unchanged.
+            ' phase. It reloads reqInfoRepeat for this lift and clears its isLearningOrCalcDist flag.
+            ' A state value that matches no case leaves the text and the flag unchanged.
             Select Case NormalDataFrame(LiftN, 23) 'States----MNormalDataFrame
                 Case Inspection 'Inspection 
                     liftStatus(LiftN).Text = "Inspection"
@@ -326,103 +325,103 @@ Partial Public Class ConnectionForm
                         Parameters.MakeThemAccessible()
                         AccessibilityOfSomeParam(LiftN) = Accessible
                     End If
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Homing 'Homing
                     liftStatus(LiftN).Text = "Homing"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Reservation 'Reservation
                     liftStatus(LiftN).Text = "Reservation"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case FullLoad 'Full_Load
                     liftStatus(LiftN).Text = "Full Load"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Fault 'Fault
                     ' The fault text is looked up in TabOfPossibleFaults by byte 25. A byte
                     ' outside the table throws and ends this update silently.
                     liftStatus(LiftN).Text = TabOfPossibleFaults(NormalDataFrame(LiftN, 25))
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Landing 'Landing
                     liftStatus(LiftN).Text = "Landing"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Re_Leveling 'ReLevel
                     liftStatus(LiftN).Text = "Re-Leveling"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case FiremenEv 'Fire_Ev
                     liftStatus(LiftN).Text = "Firemen Ev"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case OutOfServ 'Out_Of_Service
                     liftStatus(LiftN).Text = "Out Of Serv"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case CRCError 'CRC Error
                     liftStatus(LiftN).Text = "CRC Error"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Evacuation 'Evacuation
                     liftStatus(LiftN).Text = "Evacuation"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Overloaded 'Over_Loaded
                     liftStatus(LiftN).Text = "Over Loaded"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Learning 'Learning
                     liftStatus(LiftN).Text = "Learning"
-                    isLearningOrCalcDist = True
+                    isLearningOrCalcDist(LiftN) = True
 
                 Case CalcDist 'Calculate distances
                     liftStatus(LiftN).Text = "Calc Dist"
-                    isLearningOrCalcDist = True
+                    isLearningOrCalcDist(LiftN) = True
 
                 Case MCI_HC_Assignment
                     liftStatus(LiftN).Text = "MCI_HC Assign"
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
 
                 Case Normal 'Normal
@@ -433,9 +432,9 @@ Partial Public Class ConnectionForm
                         Parameters.MakeSomeNotAccessible()
                         AccessibilityOfSomeParam(LiftN) = NotAccessible
                     End If
-                    If isLearningOrCalcDist = True Then
+                    If isLearningOrCalcDist(LiftN) = True Then
                         reqInfoRepeat(LiftN) = waitTimeForReqInfo
-                        isLearningOrCalcDist = False
+                        isLearningOrCalcDist(LiftN) = False
                     End If
             End Select
 

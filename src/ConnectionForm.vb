@@ -569,7 +569,7 @@ Partial Public Class ConnectionForm
 
     Public changeInDisplay = False
 
-    Public isLearningOrCalcDist As Boolean = False
+    Public isLearningOrCalcDist(3) As Boolean
     Public turnOfLiftNo As Byte
 
     ''' <summary>

@@ -3,7 +3,7 @@
 ' frames "address 66 code length data CRC-hi CRC-lo" with CRC-16/MODBUS sent high byte first. Each reply is
 ' computed from the request and a small simulated state per lift (parameter image, floor, calls, door, faults).
 ' Usage: mono HubStandIn.exe [--bind ADDR] [--lifts N] [--data FILE] [--inspection N]; a line "reset" on standard
-' input resets the HUB.
+' input resets the HUB, a line "learn N" starts or ends a learning run of lift N.
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -16,7 +16,7 @@ Module HubStandIn
         Public Floor, Dir As Integer    ' Dir: 1 up, -1 down, 0 idle
         Public Car As UInteger          ' car calls, bit i = floor index i
         Public HubReq As Integer        ' bits of the last request: 1 out of service, 2 reservation, 4 door reservation
-        Public Homing, DoorOpen, Moving, Inspection As Boolean
+        Public Homing, DoorOpen, Moving, Inspection, Learning As Boolean
         Public Trips As UInteger
     End Class
 
@@ -54,10 +54,15 @@ Module HubStandIn
         Next
 
         ' A line "reset" on standard input resets the HUB: the next lift request is answered with the reset frame (55).
+        ' A line "learn N" starts lift N's learning run (state 12), the next one ends it.
         Dim commands As New Threading.Thread(Sub()
                                                  Dim line = Console.ReadLine()
                                                  While line IsNot Nothing
                                                      If line.Trim() = "reset" Then ResetPending = True
+                                                     If line.StartsWith("learn ") Then
+                                                         Dim lf = Lifts(CInt(line.Substring(6)) - 1)
+                                                         lf.Learning = Not lf.Learning
+                                                     End If
                                                      line = Console.ReadLine()
                                                  End While
                                              End Sub) With {.IsBackground = True}
@@ -258,7 +263,7 @@ Module HubStandIn
         For k = 0 To 5
             d(13 + k) = CByte((io >> (8 * k)) And 255UL)
         Next
-        d(19) = CByte(If(lf.Inspection, 0, If(lf.Homing, 1, If((lf.HubReq And 1) <> 0, 8, If((lf.HubReq And 2) <> 0, 2, If(Version = 3, 14, 15))))))
+        d(19) = CByte(If(lf.Inspection, 0, If(lf.Learning, 12, If(lf.Homing, 1, If((lf.HubReq And 1) <> 0, 8, If((lf.HubReq And 2) <> 0, 2, If(Version = 3, 14, 15)))))))
         d(20) = CByte(If(lf.DoorOpen, 1, 0) Or If((lf.HubReq And 4) <> 0, &H80, 0))
         d(21) = 0                                        ' no active fault
         If lf.Moving Then d(22) = 1000 >> 8 : d(23) = 1000 And 255   ' speed mm/s

@@ -55,6 +55,11 @@ Module Hub
         proc.StandardInput.WriteLine("reset")
     End Sub
 
+    ''' <summary>Starts lift n's learning run, or ends it when one runs.</summary>
+    Public Sub ToggleLearning(ByVal n As Integer)
+        proc.StandardInput.WriteLine("learn " & n)
+    End Sub
+
     ''' <summary>True once the stand-in has logged a line holding text.</summary>
     Public Function Logged(ByVal text As String) As Boolean
         SyncLock log

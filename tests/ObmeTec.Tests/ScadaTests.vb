@@ -161,6 +161,18 @@ Public Class ScadaTests
     End Sub
 
     <Fact>
+    Public Sub ALiftIsRereadWhenItsLearningRunEndsWhileAnotherLiftRunsNormally()
+        Hub.ConnectToScada(2)
+        Dim f = Ui.Form()
+        Hub.ToggleLearning(1)
+        Assert.True(Ui.WaitFor(Function() f.liftStatus(0).Text = "Learning" And f.liftStatus(1).Text = "Normal", 10))
+        Dim reads = Hub.Count("lift 1 <- 1F info package 0")
+        Hub.ToggleLearning(1)
+        Assert.True(Ui.WaitFor(Function() Hub.Count("lift 1 <- 1F info package 0") > reads, 10), "lift 1 was not reread after learning")
+        Hub.Disconnect()
+    End Sub
+
+    <Fact>
     Public Sub ALiftThatNoLongerAnswersLeavesTheBusAndItsDisplayIsHidden()
         Hub.ConnectToScada(2)
         Dim f = Ui.Form()
